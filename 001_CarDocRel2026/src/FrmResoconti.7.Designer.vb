@@ -1,0 +1,5 @@
+Partial Class FrmResoconti
+    Inherits System.Windows.Forms.Form
+
+    Private WithEvents GrdDatiUtili As System.Windows.Forms.DataGridView
+End Class

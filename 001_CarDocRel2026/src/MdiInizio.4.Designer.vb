@@ -1,0 +1,4 @@
+Partial Class MdiInizio
+    Inherits System.Windows.Forms.Form
+
+End Class
