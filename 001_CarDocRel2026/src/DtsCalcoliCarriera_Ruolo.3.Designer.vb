@@ -155,6 +155,8 @@ Partial Public Class DtsCalcoliCarriera_Ruolo
             Me.columnImponibileIrpef = MyBase.Columns("ImponibileIrpef")
             Me.columnIrpefLordo = MyBase.Columns("IrpefLordo")
             Me.columnIrpef = MyBase.Columns("Irpef")
+            Me.columnEtiImp07 = MyBase.Columns("EtiImp07")
+            Me.columnImp07 = MyBase.Columns("Imp07")
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
@@ -272,6 +274,10 @@ Partial Public Class DtsCalcoliCarriera_Ruolo
             MyBase.Columns.Add(Me.columnIrpefLordo)
             Me.columnIrpef = New Global.System.Data.DataColumn("Irpef", GetType(Decimal), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnIrpef)
+            Me.columnEtiImp07 = New Global.System.Data.DataColumn("EtiImp07", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnEtiImp07)
+            Me.columnImp07 = New Global.System.Data.DataColumn("Imp07", GetType(Decimal), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnImp07)
             Me.columnCodiceDipende.MaxLength = 7
             Me.columnImpRiduz02.Caption = "ImpRidur01"
             Me.columnRitTesStipendi.Caption = "TotaleStipendi"

@@ -159,6 +159,14 @@ Partial Public Class DtsCalcoliCarriera_Ruolo
             Me.columnTotale = MyBase.Columns("Totale")
             Me.columnC_Motivazione = MyBase.Columns("C_Motivazione")
             Me.columnNomeClasseStip = MyBase.Columns("NomeClasseStip")
+            Me.columnC_MansioneStipendio = MyBase.Columns("C_MansioneStipendio")
+            Me.columnFunzione = MyBase.Columns("Funzione")
+            Me.columnRapportoOre = MyBase.Columns("RapportoOre")
+            Me.columnCompensoOreinPiu = MyBase.Columns("CompensoOreinPiu")
+            Me.columnCompensoOreAggiuntive = MyBase.Columns("CompensoOreAggiuntive")
+            Me.columnImportoAggiuntivoPensione = MyBase.Columns("ImportoAggiuntivoPensione")
+            Me.columnImportoAggiuntivoBuonuscita = MyBase.Columns("ImportoAggiuntivoBuonuscita")
+            Me.columnBAKTotale = MyBase.Columns("BAKTotale")
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
@@ -220,6 +228,22 @@ Partial Public Class DtsCalcoliCarriera_Ruolo
             MyBase.Columns.Add(Me.columnC_Motivazione)
             Me.columnNomeClasseStip = New Global.System.Data.DataColumn("NomeClasseStip", GetType(String), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnNomeClasseStip)
+            Me.columnC_MansioneStipendio = New Global.System.Data.DataColumn("C_MansioneStipendio", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnC_MansioneStipendio)
+            Me.columnFunzione = New Global.System.Data.DataColumn("Funzione", GetType(Single), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnFunzione)
+            Me.columnRapportoOre = New Global.System.Data.DataColumn("RapportoOre", GetType(Single), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnRapportoOre)
+            Me.columnCompensoOreinPiu = New Global.System.Data.DataColumn("CompensoOreinPiu", GetType(Single), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnCompensoOreinPiu)
+            Me.columnCompensoOreAggiuntive = New Global.System.Data.DataColumn("CompensoOreAggiuntive", GetType(Single), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnCompensoOreAggiuntive)
+            Me.columnImportoAggiuntivoPensione = New Global.System.Data.DataColumn("ImportoAggiuntivoPensione", GetType(Decimal), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnImportoAggiuntivoPensione)
+            Me.columnImportoAggiuntivoBuonuscita = New Global.System.Data.DataColumn("ImportoAggiuntivoBuonuscita", GetType(Decimal), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnImportoAggiuntivoBuonuscita)
+            Me.columnBAKTotale = New Global.System.Data.DataColumn("BAKTotale", GetType(Decimal), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnBAKTotale)
             Me.Constraints.Add(New Global.System.Data.UniqueConstraint("Constraint1", New Global.System.Data.DataColumn() {Me.columnCodiceDipende, Me.columnDataCorrente}, true))
             Me.columnCodiceDipende.AllowDBNull = false
             Me.columnCodiceDipende.MaxLength = 7
@@ -247,6 +271,13 @@ Partial Public Class DtsCalcoliCarriera_Ruolo
             Me.columnVaria.DefaultValue = CType(0,Single)
             Me.columnTotale.DefaultValue = CType(0,Decimal)
             Me.columnC_Motivazione.MaxLength = 110
+            Me.columnFunzione.DefaultValue = CType(0,Single)
+            Me.columnRapportoOre.DefaultValue = CType(1,Single)
+            Me.columnCompensoOreinPiu.DefaultValue = CType(0,Single)
+            Me.columnCompensoOreAggiuntive.DefaultValue = CType(0,Single)
+            Me.columnImportoAggiuntivoPensione.DefaultValue = CType(0,Decimal)
+            Me.columnImportoAggiuntivoBuonuscita.DefaultValue = CType(0,Decimal)
+            Me.columnBAKTotale.DefaultValue = CType(0,Decimal)
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _

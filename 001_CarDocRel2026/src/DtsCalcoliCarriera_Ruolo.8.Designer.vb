@@ -426,6 +426,26 @@ Partial Public Class DtsCalcoliCarriera_Ruolo
     Partial Public Class StipendioMeseDataTable
         Inherits Global.System.Data.TypedTableBase(Of StipendioMeseRow)
         
+        Private columnEtiImp07 As Global.System.Data.DataColumn
+        
+        Private columnImp07 As Global.System.Data.DataColumn
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "16.0.0.0")>  _
+        Public ReadOnly Property EtiImp07Column() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnEtiImp07
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "16.0.0.0")>  _
+        Public ReadOnly Property Imp07Column() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnImp07
+            End Get
+        End Property
+        
         Private columnCodiceDipende As Global.System.Data.DataColumn
         
         Private columnCodiceMansione As Global.System.Data.DataColumn
@@ -2456,6 +2476,86 @@ Partial Public Class DtsCalcoliCarriera_Ruolo
      Global.System.Xml.Serialization.XmlSchemaProviderAttribute("GetTypedTableSchema")>  _
     Partial Public Class RiepilogoStipendi_CarrieraDataTable
         Inherits Global.System.Data.TypedTableBase(Of RiepilogoStipendi_CarrieraRow)
+        
+        Private columnC_MansioneStipendio As Global.System.Data.DataColumn
+        
+        Private columnFunzione As Global.System.Data.DataColumn
+        
+        Private columnRapportoOre As Global.System.Data.DataColumn
+        
+        Private columnCompensoOreinPiu As Global.System.Data.DataColumn
+        
+        Private columnCompensoOreAggiuntive As Global.System.Data.DataColumn
+        
+        Private columnImportoAggiuntivoPensione As Global.System.Data.DataColumn
+        
+        Private columnImportoAggiuntivoBuonuscita As Global.System.Data.DataColumn
+        
+        Private columnBAKTotale As Global.System.Data.DataColumn
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "16.0.0.0")>  _
+        Public ReadOnly Property C_MansioneStipendioColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnC_MansioneStipendio
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "16.0.0.0")>  _
+        Public ReadOnly Property FunzioneColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnFunzione
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "16.0.0.0")>  _
+        Public ReadOnly Property RapportoOreColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnRapportoOre
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "16.0.0.0")>  _
+        Public ReadOnly Property CompensoOreinPiuColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnCompensoOreinPiu
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "16.0.0.0")>  _
+        Public ReadOnly Property CompensoOreAggiuntiveColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnCompensoOreAggiuntive
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "16.0.0.0")>  _
+        Public ReadOnly Property ImportoAggiuntivoPensioneColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnImportoAggiuntivoPensione
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "16.0.0.0")>  _
+        Public ReadOnly Property ImportoAggiuntivoBuonuscitaColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnImportoAggiuntivoBuonuscita
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "16.0.0.0")>  _
+        Public ReadOnly Property BAKTotaleColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnBAKTotale
+            End Get
+        End Property
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "16.0.0.0")>  _
