@@ -123,7 +123,7 @@ Public Class ClsServiziDate_Sottrazione
                 Dim DataInizio As Date = recA("DataInizio")
                 Dim DataFine As Date = recA("DataFine")
                 Dim cls5 As New ClsDati_PeriodiTra_DataIn_e_DataFin
-                cls5.DataInizio(False) = DataInizio
+                cls5.DataIn(False) = DataInizio
                 cls5.DataFin(True) = DataFine
 
                 ' The year code is recomputed from the dates. A mismatch only raises a warning,

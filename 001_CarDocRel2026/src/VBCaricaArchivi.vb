@@ -511,11 +511,11 @@ Module VBCaricaArchivi
                 ' 01/09/2000–31/08/2001 is measured as 01/09/2000–01/09/2001.
                 CalcDiffDate(DatainizioCalcolo, Datafinecalcolo.AddDays(1), NumeroAnniServ, NumeroMesiServ, NumeroGiorniServ)
                 Dim ClTemp As New ClsDati_PeriodiTra_DataIn_e_DataFin
-                ClTemp.DataInizio() = DatainizioCalcolo
-                ClTemp.DataFin = Datafinecalcolo
+                ClTemp.DataIn() = DatainizioCalcolo
+                ClTemp.DataFin(True) = Datafinecalcolo
                 ' Only rows whose calculation succeeded are written. The others keep their earlier
                 ' values.
-                If ClTemp.CalcoloEffettuato() Then
+                If ClTemp.CalcoloEffettuato Then
                     RigaServ("CodiceAnno") = ClTemp.CodiceAnnoCorrente
                     RigaServ("Anni") = ClTemp.Anni
                     RigaServ("Mesi") = ClTemp.Mesi
@@ -1095,7 +1095,7 @@ Module VBCaricaArchivi
             Dim filtroCarrieradate As String = "CodiceLavoratore like '" & CodiceDipende & "' and CodiceMotivazione = '" & Motivazione & "'"
             Dim RigheCarrieradate As DataRow() = DsArchivi.DateCarriera.Select(filtroCarrieradate)
             If RigheCarrieradate.Length > 0 Then
-                DataTitolo = RigheCarrieradate(0)("DataCorente")
+                DataTitolo = RigheCarrieradate(0)("DataCorrente")
                 Fornita = "F"
             End If
         Catch ex As Exception

@@ -54,7 +54,7 @@ Module VBGenerali
     ''' An empty message restores "Pronto", and rPauseFlag 1 appends the waiting suffix. A
     ''' message of Nothing fails on Length.
     ''' </summary>
-    Friend Sub MsgBar(ByRef rsMsg As String, ByRef rPauseFlag As Int16)
+    Friend Sub MsgBar(ByRef rsMsg As String, Optional ByRef rPauseFlag As Int16 = 0)
 
         If rsMsg.Length = 0 Then
             MdiInizio.BarraStato.Panels(0).Text = "Pronto"
@@ -85,7 +85,7 @@ Module VBGenerali
     End Sub
 
 
-    Public Sub MostraErrore(ByVal ex As Exception, ByVal Posizione As String, Optional ByVal NomeFunzione As String = "")
+    Public Sub MostraErrore(ByVal ex As Exception, Optional ByVal Posizione As String = "", Optional ByVal NomeFunzione As String = "")
         Dim TestoMessaggio As String = ""
         If Posizione = "" Then
             TestoMessaggio = "Errore Generico "

@@ -20,7 +20,7 @@ Module VbAvvioCarriera
     Friend FlagImportiInEuro As Integer
     Friend Sep As Integer
     Friend SepC As Integer
-    Friend FoglioStampante As ClsPaginaStampa
+    Friend FoglioStampante As TipoFoglioStampa
     Friend CnArcDip As New OleDbConnection
     Friend CnArcIrpef As New OleDbConnection
     Friend CnArcStip As New OleDbConnection
@@ -69,7 +69,7 @@ Module VbAvvioCarriera
     ''' </summary>
     Friend FileSettaggio As String = "PosArc.Dat"
     Friend FileLicenza As String = "CNProgLic.dat"
-    Friend CAV_CalcoloTasse_Dll As New ClsCalcolo_Tasse
+    Friend CAV_CalcoloTasse_Dll As New ClsTabelleIRPEF
     Friend FlagCalcolaCarriera As Integer = 0
     Friend FlagCalcolaStipendio As Integer = 0
     Friend AltriAnni As Integer = 0

@@ -111,7 +111,7 @@ Module VbGestione_Archivi_Dipende
 
 		If Not BdsAnagrafe.Current.IsNull("DataConfermaInRuolo") Then
 			Dim DataConfermaRuolo As Date = CDate(BdsAnagrafe.Current("DataConfermaInRuolo"))
-			C_Anagrafe.DataConfermaInRuoloP(False) = DataConfermaRuolo.ToShortDateString
+			C_Anagrafe.DataConfermaInRuoloInseritaP(False) = DataConfermaRuolo.ToShortDateString
 		End If
 
 		If Not BdsAnagrafe.Current.IsNull("GiorniPreruolo") Then
