@@ -1,0 +1,60 @@
+Imports Mono.Data.Sqlite
+
+' The tests share the program's module state, so they run one at a time.
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+''' <summary>
+''' Starts the program's data as Sub Main does (connections, bindings, loads), on archives made
+''' afresh from Archivi/*.sql in a temporary folder.
+''' </summary>
+Friend Module Avvio
+    Private Avviato As Boolean = False
+    Friend CartellaProva As String
+
+    Friend Function CartellaSorgenti() As String
+        Dim Cartella As New DirectoryInfo(AppDomain.CurrentDomain.BaseDirectory)
+        Do Until Directory.Exists(Path.Combine(Cartella.FullName, "001_CarDocRel2026"))
+            Cartella = Cartella.Parent
+        Loop
+        Return Path.Combine(Cartella.FullName, "001_CarDocRel2026", "src")
+    End Function
+
+    Friend Function CreaArchivio(Nome As String) As String
+        Dim FileArchivio As String = Path.Combine(CartellaProva, Nome & ".mdb")
+        Using Cn As New SqliteConnection("Data Source=" & FileArchivio)
+            Cn.Open()
+            Using Cmd As New SqliteCommand(File.ReadAllText(Path.Combine(CartellaSorgenti(), "Archivi", Nome & ".sql")), Cn)
+                Cmd.ExecuteNonQuery()
+            End Using
+        End Using
+        Return FileArchivio
+    End Function
+
+    Friend Sub AvviaDati()
+        If Avviato Then Return
+        CartellaProva = Path.Combine(Path.GetTempPath(), "CarDocRel2026_" & Guid.NewGuid.ToString("N"))
+        Directory.CreateDirectory(CartellaProva)
+        RegApplicazione = "CarDocRel2026"
+        DatabaseArcDip = CreaArchivio("ArcDip")
+        DatabaseStipendi = CreaArchivio("ArcStip")
+        DatabaseIrpef = CreaArchivio("ArcIrpef")
+        Assert.True(AggiornaStringaConnessioneDatabase())
+
+        BdsAnagrafe.DataSource = DsArchivi.Anagrafe
+        BdsServiziPreruolo.DataSource = DsArchivi.ServiziPreruolo
+        BdsDati_Utili.DataSource = DsArchivi.DatiUtili
+        DvResServiziPreruolo.Table = DsArchivi.Tables("ServiziPreruolo")
+        DvMansione.Table = DsArchivi.TabMansione
+        DvDateCarriera.Table = DsArchivi.DateCarriera
+        C_DatiUtili.TabDatiUtili = DsArchivi.DatiUtili
+        C_DatiUtili.BdsDatiUtili.DataSource = DsArchivi.DatiUtili
+
+        CreaTabelladatiCarriera()
+        Separatore_Decimale()
+        CaricaDatiTabelle()
+        CaricaDsStipendi()
+        CaricaDsArchivi()
+        AggiornaDatiUtili()
+        Avviato = True
+    End Sub
+End Module

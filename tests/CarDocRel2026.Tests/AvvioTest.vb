@@ -1,0 +1,30 @@
+Public Class AvvioTest
+    <Fact>
+    Public Sub AvvioCaricaGliArchivi()
+        AvviaDati()
+        Assert.True(DsArchivi.TabMansione.Rows.Count > 0)
+        Assert.True(DsArchivi.AnniScolastici.Rows.Count > 0)
+        Assert.True(DsStipendi.Tables("Stipendi").Rows.Count > 0)
+        Assert.Equal(0, DsArchivi.Anagrafe.Rows.Count)
+    End Sub
+
+    <Fact>
+    Public Sub ProvaScadutaFermaIlProgramma()
+        Dim Registrazione As New ClsRegistrazione
+        Registrazione.DataScaProva = Date.Today.AddDays(10)
+        Assert.True(Registrazione.AvviaProgramma)
+        Registrazione.DataScaProva = Date.Today.AddDays(-1)
+        Assert.False(Registrazione.AvviaProgramma)
+        ' A trial that never started does not let the program go on either.
+        Registrazione.DataScaProva = Date.MinValue
+        Assert.False(Registrazione.AvviaProgramma)
+    End Sub
+
+    <Fact>
+    Public Sub SenzaFileLicenzaNonRegistrato()
+        Dim Registrazione As New ClsRegistrazione
+        Assert.False(File.Exists(Path.Combine(Application.StartupPath, FileLicenza)))
+        Assert.False(Registrazione.LeggeFileLic())
+        Assert.False(Registrazione.Registrazione)
+    End Sub
+End Class
