@@ -499,8 +499,8 @@ F2:     If Risp > "" And (Len(Risp) > 6 Or Len(Risp) < 11) Then
 
         Dim ArchiviPresenti As New DataView
         Try
-            ' imposta stringa di connessione
-            VbSceltaArchivi.ImpostaStringaPerConnessione(EstFile, NomeFile, StrConn, Criterio)
+            ' imposta stringa di connessione (full path: the dialog need not change the current folder)
+            VbSceltaArchivi.ImpostaStringaPerConnessione(EstFile, NomeCompleto, StrConn, Criterio)
             ' prepara apertura archivio
             Cn.ConnectionString = StrConn
             Cn.Open()
@@ -1002,6 +1002,7 @@ F2:     If Risp > "" And (Len(Risp) > 6 Or Len(Risp) < 11) Then
             DsArchivi.ServiziPreruolo.Clear()
             DsArchivi.DatiUtili.Clear()
             DsArchivi.DateCarriera.Clear()
+            DsArchivi.ServiziDetratti.Clear()
             DsArchivi.Anagrafe.Clear()
         Catch ex As Exception
             VBGenerali.MostraErrore(ex, "Cancello Dataset", "")
