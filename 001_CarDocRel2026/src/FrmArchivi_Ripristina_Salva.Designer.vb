@@ -42,7 +42,6 @@ Partial Class FrmArchivi_Ripristina_Salva
         ' LstTabelle
         ' 
         LstTabelle.Anchor = System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left
-        LstTabelle.CheckOnClick = True
         LstTabelle.IntegralHeight = False
         LstTabelle.Location = New System.Drawing.Point(12, 32)
         LstTabelle.Name = "LstTabelle"

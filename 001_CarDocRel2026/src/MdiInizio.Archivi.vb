@@ -45,7 +45,10 @@ Partial Class MdiInizio
             Scheda.Controls.Add(Griglia)
             Schede.TabPages.Add(Scheda)
         Next
+        Dim Chiudi As New Button With {.Text = "&Chiudi", .Dock = DockStyle.Bottom, .DialogResult = DialogResult.Cancel}
         Finestra.Controls.Add(Schede)
+        Finestra.Controls.Add(Chiudi)
+        Finestra.CancelButton = Chiudi
         Finestra.ShowDialog(Me)
         Finestra.Dispose()
     End Sub

@@ -462,7 +462,8 @@ F2:     If Risp > "" And (Len(Risp) > 6 Or Len(Risp) < 11) Then
     Friend Sub LeggeBackupArchivi(ByVal CodiceCor As String)
         Dim Filtro As String = "*.xls"
         Dim Criterio As String = ""
-        Dim FiltroApertura As String = "(*.xls)|*.xls"
+        ' Both cases: the export writes ".XLS", and Mono's dialog matches the pattern case-sensitively.
+        Dim FiltroApertura As String = "(*.xls)|*.xls;*.XLS"
         Dim CartellaPartenza As String = Application.StartupPath
 
         Dim OfLb As New OpenFileDialog
@@ -484,7 +485,8 @@ F2:     If Risp > "" And (Len(Risp) > 6 Or Len(Risp) < 11) Then
                 .Multiselect = False
                 .ShowReadOnly = True
                 .DefaultExt = FiltroApertura
-                .ShowDialog()
+                ' Cancel leaves FileName at the "*.xls" set above, so the answer itself is checked.
+                If .ShowDialog() <> DialogResult.OK Then Exit Sub
                 If .FileName = "" Then Exit Sub
             End With
         Catch ex As Exception

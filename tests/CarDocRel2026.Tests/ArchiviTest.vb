@@ -95,6 +95,13 @@ Public Class ArchiviTest
         End Using
         Assert.Equal(0L, ContaNellArchivio("Anagrafe", "T13R"))
 
+        ' A cancelled file dialog restores nothing and shows nothing more.
+        Using R As New Risposte(Risposte.Premi(DialogResult.Cancel))
+            LeggeBackupArchivi("")
+            R.NessunaInattesa()
+        End Using
+        Assert.Equal(0L, ContaNellArchivio("Anagrafe", "T13R"))
+
         Dim Tabelle As New List(Of String)
         Using R As New Risposte(Risposte.ApreFile(Backup),
                                 Sub(F)
