@@ -386,6 +386,7 @@ Partial Public Class FrmServiziPrestati
         Dim Riga As DataRowView = TryCast(_BdsServiziPrestati.Current, DataRowView)
         If Riga Is Nothing OrElse CampoVuoto(MTxtOrarioSvolto) Then Exit Sub
         Scrivi(Riga, "OrarioSvolto", CShort(Val(MTxtOrarioSvolto.Text)))
+        MostraServizio()
     End Sub
 
     ''' <summary>The role gives the hours of the role (TrovaNomeMansione) and the title.</summary>
@@ -407,6 +408,7 @@ Partial Public Class FrmServiziPrestati
         Dim Codice As String = CStr(CmbTipoNomina.SelectedValue)
         If TrovaTipoNomina(Codice) = "" Then Exit Sub
         Scrivi(Riga, "CodiceTipoNomina", Codice)
+        MostraServizio()
     End Sub
 
     Private Sub CmbTipoScuola_Leave(sender As Object, e As EventArgs) Handles CmbTipoScuola.Leave
@@ -418,6 +420,7 @@ Partial Public Class FrmServiziPrestati
 
     Private Sub CkPossessoTitoloPerInsegnare_Leave(sender As Object, e As EventArgs) Handles CkPossessoTitoloPerInsegnare.Leave
         AggiornaPossessoTitolo()
+        MostraServizio()
     End Sub
 
     ''' <summary>Cells edited in the grid (title, structural reasons) go to the row and the panel.</summary>
@@ -459,6 +462,8 @@ Partial Public Class FrmServiziPrestati
         Dim Numero As Integer = 1
         AggiungiNumeroRiga(C_Anagrafe.CodiceDipende, DsArchivi.ServiziPreruolo, Numero)
         Dim Riga As DataRowView = CType(_BdsServiziPrestati.AddNew, DataRowView)
+        ' The new row is the last of the view; the position follows it (Mono leaves it where it was).
+        _BdsServiziPrestati.MoveLast()
         Riga("CodiceLavoratore") = C_Anagrafe.CodiceDipende
         Riga("Numero_Riga") = Numero
         Riga("NumeroRiga") = Numero
@@ -510,6 +515,7 @@ Partial Public Class FrmServiziPrestati
     ''' <summary>Takes back the changes of the current row not yet confirmed.</summary>
     Private Sub CmdAnnulla_Click(sender As Object, e As EventArgs) Handles CmdAnnulla.Click
         _BdsServiziPrestati.CancelEdit()
+        Modificata = True
         MostraServizio()
     End Sub
 
@@ -573,7 +579,7 @@ Partial Public Class FrmServiziPrestati
         End If
         Dim TestoInizio As String = InputBox("Data iniziale del periodo (gg/mm/aaaa)", "Servizio su più anni scolastici", If(CampoVuoto(MtxtDataIniziale), "", MtxtDataIniziale.Text))
         If TestoInizio = "" OrElse Not DataAccettata(TestoInizio) Then Exit Sub
-        Dim TestoFine As String = InputBox("Data finale del periodo (gg/mm/aaaa)", "Servizio su più anni scolastici", If(CampoVuoto(MtxtDataFinale), "", MtxtDataFinale.Text))
+        Dim TestoFine As String = InputBox("Data finale del periodo (gg/mm/aaaa)", "Servizio su più anni scolastici")
         If TestoFine = "" OrElse Not DataAccettata(TestoFine, CDate(TestoInizio)) Then Exit Sub
         ServizioPluriAnni(CDate(TestoInizio), CDate(TestoFine))
     End Sub
