@@ -423,6 +423,19 @@ Partial Public Class FrmServiziPrestati
         MostraServizio()
     End Sub
 
+    ''' <summary>
+    ''' Moving to another service ends the edit of the current one: a new service left incomplete
+    ''' is refused and dropped here, before the grid or the navigator moves (the row could not be
+    ''' ended there).
+    ''' </summary>
+    Private Sub GrdServiziPrestati_Enter(sender As Object, e As EventArgs) Handles GrdServiziPrestati.Enter
+        If Not ConfermaRiga() Then CmdAnnulla_Click(sender, e)
+    End Sub
+
+    Private Sub BdnServiziPrestati_ItemClicked(sender As Object, e As ToolStripItemClickedEventArgs) Handles BdnServiziPrestati.ItemClicked
+        If e.ClickedItem IsNot BdnCkFiltro AndAlso e.ClickedItem IsNot BdnInserisci AndAlso Not ConfermaRiga() Then CmdAnnulla_Click(sender, e)
+    End Sub
+
     ''' <summary>Cells edited in the grid (title, structural reasons) go to the row and the panel.</summary>
     Private Sub GrdServiziPrestati_Leave(sender As Object, e As EventArgs) Handles GrdServiziPrestati.Leave
         GrdServiziPrestati.EndEdit()
