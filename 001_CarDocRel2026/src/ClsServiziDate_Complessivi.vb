@@ -18,7 +18,7 @@ Public Class ClsServiziDate_Complessivi
   Friend DataTitoloMedia As Date = DataErrata
   Friend TabServiziRicalcolati As New DataTable("TabServiziRicalcolati")
   Public Sub New()
-    CreaTabella()
+    CreaTabella(TabServiziRicalcolati)
     ' The columns are created before binding, so the grid binds to the full schema. Rows added
     ' later by CompletaServiziRicalcolati appear in this same bound table.
     MdiInizio.GrdTabellaRicalcolata.DataSource = TabServiziRicalcolati
@@ -137,7 +137,7 @@ Public Class ClsServiziDate_Complessivi
     End Try
     Return False
   End Function
-  Private Sub CreaTabella()
+  Friend Shared Sub CreaTabella(TabServiziRicalcolati As DataTable)
     Try
       With TabServiziRicalcolati
         .Columns.Add("CodiceAnno", Type.GetType("System.Int16"))
@@ -214,7 +214,7 @@ Public Class ClsServiziDate_Complessivi
   ''' get a default, so unset dates stay DBNull; other columns start at the given value, so the
   ''' flags read False until set.
   ''' </summary>
-  Private Sub Valori_Colonna(Colonna As DataColumn, _Tipo As String, _Caption As String, _Lunghezza As Integer, _Predefinito As Object,
+  Private Shared Sub Valori_Colonna(Colonna As DataColumn, _Tipo As String, _Caption As String, _Lunghezza As Integer, _Predefinito As Object,
                              Optional Unico As Boolean = False, Optional Espressione As String = "")
     Try
       With Colonna
