@@ -8,11 +8,15 @@ Module GlobalVar
     ''' </summary>
     Friend Const DimensioneNumeri As Integer = 5
 
+    ''' <summary>
+    ''' The religion teachers' roles of TabMansione, as ControlloPossessoTitolo groups them: 25 and 26
+    ''' (infanzia, primaria) need the elementary title, 27 and 28 the secondary one.
+    ''' </summary>
     Friend Enum EnumRifMansioni
-        Docente_Infanzia = 4
-        Docente_Primaria = 5
-        Docente_Superiore = 8
-        Docente_Sostegno = 15
+        Docente_Infanzia = 25
+        Docente_Primaria = 26
+        Docente_Superiore = 28
+        Docente_Sostegno = 27
     End Enum
 
     Friend Enum EnumMotivazioni
