@@ -1,13 +1,12 @@
 Imports System.Reflection
 
 Public Class ServiziTest
-    Private Const Codice As String = "T9A"
 
     ''' <summary>
-    ''' Employee T9A, a primary religion teacher (role 26) with the elementary title since
+    ''' An employee, a primary religion teacher (role 26) with the elementary title since
     ''' 10/07/2015 (DateCarriera 201), saved and loaded as the program loads him.
     ''' </summary>
-    Private Sub CaricaDipendente()
+    Private Sub CaricaDipendente(Codice As String)
         AvviaDati()
         If DsArchivi.Anagrafe.FindByCodiceLavoratore(Codice) Is Nothing Then
             Dim Anagrafe As DataRow = DsArchivi.Anagrafe.NewRow()
@@ -52,7 +51,7 @@ Public Class ServiziTest
 
     <Fact>
     Public Sub DateErrateRifiutate()
-        CaricaDipendente()
+        CaricaDipendente("T9B")
         Using Frm As New FrmServiziPrestati
             Frm.Show()
             Frm.NuovoServizio()
@@ -70,6 +69,50 @@ Public Class ServiziTest
             Assert.Contains("incompleti", Assert.Single(Messaggi(Sub() Assert.False(Frm.SalvaServizi()))))
             Messaggi(Sub() Frm.Close(), DialogResult.No)
         End Using
-        Assert.Empty(DsArchivi.ServiziPreruolo.Select("CodiceLavoratore = '" & Codice & "'"))
+        Assert.Empty(DsArchivi.ServiziPreruolo.Select("CodiceLavoratore = 'T9B'"))
+        CancellaDipende("T9B")
     End Sub
+    ''' <summary>
+    ''' As the user enters them: a service with Nuovo and its dates, then July-December 2021 with
+    ''' Pluri Anni (one row per school year), Salva. The archive holds the three services with
+    ''' their school years, months and days; Calcola has both years. Elimina renumbers and saves.
+    ''' </summary>
+    <Fact>
+    Public Sub ServiziInseritiCalcolatiESalvati()
+        CaricaDipendente("T9A")
+        Using Frm As New FrmServiziPrestati
+            Frm.Show()
+            Frm.NuovoServizio()
+            Frm.MtxtDataIniziale.Text = "15/09/2020"
+            Frm.AggiornaPeriodo(Frm.MtxtDataIniziale)
+            Frm.MtxtDataFinale.Text = "30/06/2021"
+            Assert.True(Frm.AggiornaPeriodo(Frm.MtxtDataFinale))
+            Frm.ServizioPluriAnni(#7/1/2021#, #12/31/2021#)
+            Assert.True(Frm.SalvaServizi())
+            ' Calcola: 15/09/2020-31/08/2021 gives 11 months 16 days in 2020/2021, a valid year.
+            Dim Anno2020 As DataRow = C_Servizi_Prestati.TabDatiUtili_Calcolati.Select("CodiceAnno = 2020")(0)
+            Assert.Equal({11, 16, 346}, {Anno2020("MesiUtili_Carriera"), Anno2020("GiorniUtili_Carriera"), Anno2020("GiorniComplessivi")})
+            Assert.Equal(4, C_Servizi_Prestati.TabDatiUtili_Calcolati.Select("CodiceAnno = 2021")(0)("MesiUtili_Carriera"))
+            ' The panel "Complessivi Anno" shows the year of the current service, the last one added.
+            Assert.Equal({"2021/2022", "4"}, {Frm.EtiAnnoScolastico_Anno.Text, Frm.EtiMesi_Anno.Text})
+        End Using
+        Assert.Equal({"1 15/09/2020 30/06/2021 2020 9 16", "2 01/07/2021 31/08/2021 2020 2 0", "3 01/09/2021 31/12/2021 2021 4 0"}, Archivio())
+
+        Using Frm As New FrmServiziPrestati
+            Frm.Show()
+            Frm._BdsServiziPrestati.Position = 1
+            Frm.EliminaServizio()
+        End Using
+        Assert.Equal({"1 15/09/2020 30/06/2021 2020 9 16", "2 01/09/2021 31/12/2021 2021 4 0"}, Archivio())
+        CancellaDipende("T9A")
+    End Sub
+
+    ''' <summary>The employee's services as ArcDip holds them, by start date.</summary>
+    Private Shared Function Archivio() As String()
+        Dim Tabella As New DataTable
+        DaServiziPreRuolo.Fill(Tabella)
+        Return (From R In Tabella.Select("CodiceLavoratore = 'T9A'", "DataInizio")
+                Select String.Join(" ", R("NumeroRiga"), CDate(R("DataInizio")).ToString("dd/MM/yyyy"), CDate(R("DataFine")).ToString("dd/MM/yyyy"),
+                                   R("CodiceAnno"), R("Mesi"), R("Giorni"))).ToArray()
+    End Function
 End Class
