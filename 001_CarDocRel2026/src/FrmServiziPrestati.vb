@@ -127,7 +127,7 @@ Partial Public Class FrmServiziPrestati
             Cmb_Mansione.ValueMember = "CodiceMansione"
             Cmb_Mansione.DataSource = _Dvmansione
 
-            _BdsServiziPrestati.DataSource = BdsServiziPreruolo
+            _BdsServiziPrestati.DataSource = BdsServiziPreruolo.List
             GrdServiziPrestati.AutoGenerateColumns = False
             GrdServiziPrestati.DataSource = _BdsServiziPrestati
             ' The navigator's own Add and Delete would skip the row numbering: its Add runs CmdNuovo
@@ -160,7 +160,7 @@ Partial Public Class FrmServiziPrestati
     ''' of his services (BdnCkFiltro may have narrowed it to one year).
     ''' </summary>
     Private Sub FrmServiziPrestati_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
-        Dim Riga As DataRowView = TryCast(_BdsServiziPrestati.Current, DataRowView)
+        Dim Riga As DataRowView = RigaCorrente()
         If DsArchivi.ServiziPreruolo.Select("", "", DataViewRowState.Added Or DataViewRowState.ModifiedCurrent Or DataViewRowState.Deleted).Length > 0 OrElse (Riga IsNot Nothing AndAlso (Riga.IsNew OrElse Riga.IsEdit)) Then
             Select Case MsgBox("I servizi prestati sono stati modificati, li salvo?", MsgBoxStyle.YesNoCancel Or MsgBoxStyle.Question, "Attenzione")
                 Case MsgBoxResult.Yes
@@ -183,9 +183,18 @@ Partial Public Class FrmServiziPrestati
 
 #Region "Campi del servizio corrente"
 
+    ''' <summary>
+    ''' The current service; Nothing with none. Mono's CurrencyManager can keep a position past the
+    ''' end of a list that has shrunk, where Current would throw.
+    ''' </summary>
+    Private Function RigaCorrente() As DataRowView
+        If _BdsServiziPrestati.Position < 0 OrElse _BdsServiziPrestati.Position >= _BdsServiziPrestati.Count Then Return Nothing
+        Return TryCast(_BdsServiziPrestati.Current, DataRowView)
+    End Function
+
     ''' <summary>Shows the current row in the entry panel, and the totals of its school year.</summary>
     Private Sub MostraServizio()
-        Dim Riga As DataRowView = TryCast(_BdsServiziPrestati.Current, DataRowView)
+        Dim Riga As DataRowView = RigaCorrente()
         ' The grid shows the values written on the row in edit.
         If Modificata Then
             Modificata = False
@@ -255,9 +264,9 @@ Partial Public Class FrmServiziPrestati
     End Sub
 
     Private Sub AzzeraCampi()
-        CmbTipoScuola.SelectedIndex = -1
-        CmbTipoNomina.SelectedIndex = -1
-        Cmb_Mansione.SelectedIndex = -1
+        For Each Combo As ComboBox In {CmbTipoScuola, CmbTipoNomina, Cmb_Mansione}
+            ImpostaCombo(Combo, DBNull.Value)
+        Next
         MtxtDataIniziale.Clear()
         MtxtDataFinale.Clear()
         MTxtOrarioSvolto.Clear()
@@ -272,6 +281,8 @@ Partial Public Class FrmServiziPrestati
 
     Private Shared Sub ImpostaCombo(Combo As ComboBox, Valore As Object)
         If IsDBNull(Valore) Then
+            ' Once more for a bound combo that keeps its first item (a known WinForms quirk).
+            Combo.SelectedIndex = -1
             Combo.SelectedIndex = -1
         Else
             Combo.SelectedValue = Valore
@@ -319,7 +330,7 @@ Partial Public Class FrmServiziPrestati
     ''' of that school year. A refused date is not written: the field left goes back to the row.
     ''' </summary>
     Friend Function AggiornaPeriodo(Campo As MaskedTextBox) As Boolean
-        Dim Riga As DataRowView = TryCast(_BdsServiziPrestati.Current, DataRowView)
+        Dim Riga As DataRowView = RigaCorrente()
         If Riga Is Nothing OrElse CampoVuoto(Campo) Then Return False
 
         Dim Periodo As New ClsDati_PeriodiTra_DataIn_e_DataFin
@@ -368,7 +379,7 @@ Partial Public Class FrmServiziPrestati
 
     ''' <summary>The title follows the role and the start date (ControlloPossessoTitolo).</summary>
     Private Sub AggiornaPossessoTitolo()
-        Dim Riga As DataRowView = TryCast(_BdsServiziPrestati.Current, DataRowView)
+        Dim Riga As DataRowView = RigaCorrente()
         If Riga Is Nothing OrElse IsDBNull(Riga("CodiceMansione")) OrElse IsDBNull(Riga("DataInizio")) Then Exit Sub
         Scrivi(Riga, "PossessoTitolo", C_Servizi_Prestati.ControlloPossessoTitolo(CInt(Riga("CodiceMansione")), CDate(Riga("DataInizio"))))
         CkPossessoTitoloPerInsegnare.Checked = CBool(Riga("PossessoTitolo"))
@@ -383,7 +394,7 @@ Partial Public Class FrmServiziPrestati
     End Sub
 
     Private Sub MTxtOrarioSvolto_Leave(sender As Object, e As EventArgs) Handles MTxtOrarioSvolto.Leave
-        Dim Riga As DataRowView = TryCast(_BdsServiziPrestati.Current, DataRowView)
+        Dim Riga As DataRowView = RigaCorrente()
         If Riga Is Nothing OrElse CampoVuoto(MTxtOrarioSvolto) Then Exit Sub
         Scrivi(Riga, "OrarioSvolto", CShort(Val(MTxtOrarioSvolto.Text)))
         MostraServizio()
@@ -391,7 +402,7 @@ Partial Public Class FrmServiziPrestati
 
     ''' <summary>The role gives the hours of the role (TrovaNomeMansione) and the title.</summary>
     Private Sub Cmb_Mansione_Leave(sender As Object, e As EventArgs) Handles Cmb_Mansione.Leave
-        Dim Riga As DataRowView = TryCast(_BdsServiziPrestati.Current, DataRowView)
+        Dim Riga As DataRowView = RigaCorrente()
         If Riga Is Nothing OrElse Cmb_Mansione.SelectedValue Is Nothing Then Exit Sub
         Dim Codice As Integer = CInt(Cmb_Mansione.SelectedValue)
         Dim OrarioMansione As Integer = 0
@@ -403,7 +414,7 @@ Partial Public Class FrmServiziPrestati
     End Sub
 
     Private Sub CmbTipoNomina_Leave(sender As Object, e As EventArgs) Handles CmbTipoNomina.Leave
-        Dim Riga As DataRowView = TryCast(_BdsServiziPrestati.Current, DataRowView)
+        Dim Riga As DataRowView = RigaCorrente()
         If Riga Is Nothing OrElse CmbTipoNomina.SelectedValue Is Nothing Then Exit Sub
         Dim Codice As String = CStr(CmbTipoNomina.SelectedValue)
         If TrovaTipoNomina(Codice) = "" Then Exit Sub
@@ -412,7 +423,7 @@ Partial Public Class FrmServiziPrestati
     End Sub
 
     Private Sub CmbTipoScuola_Leave(sender As Object, e As EventArgs) Handles CmbTipoScuola.Leave
-        Dim Riga As DataRowView = TryCast(_BdsServiziPrestati.Current, DataRowView)
+        Dim Riga As DataRowView = RigaCorrente()
         If Riga Is Nothing OrElse CmbTipoScuola.SelectedValue Is Nothing Then Exit Sub
         Scrivi(Riga, "CodiceTipoScuola", CStr(CmbTipoScuola.SelectedValue))
         MostraServizio()
@@ -448,9 +459,13 @@ Partial Public Class FrmServiziPrestati
 
     ''' <summary>Ends the edit of the current row; an incomplete row is refused with a message.</summary>
     Private Function ConfermaRiga() As Boolean
+        Dim Riga As DataRowView = RigaCorrente()
+        Dim Nuova As Boolean = Riga IsNot Nothing AndAlso Riga.IsNew
         Try
             GrdServiziPrestati.EndEdit()
             _BdsServiziPrestati.EndEdit()
+            ' Mono's grid keeps a blank line for a new row once it is ended: the list is shown afresh.
+            If Nuova Then _BdsServiziPrestati.ResetBindings(False)
         Catch ex As NoNullAllowedException
             MsgBox("Dati incompleti: indicare tipo scuola, nomina, mansione e le date del periodo", MsgBoxStyle.Critical, "Attenzione")
             Return False
@@ -514,7 +529,7 @@ Partial Public Class FrmServiziPrestati
 
     ''' <summary>Deletes the current service, renumbers and saves (AggiornaNumeroRigaPreruolo).</summary>
     Private Sub CmdElimina_Click(sender As Object, e As EventArgs) Handles CmdElimina.Click
-        If _BdsServiziPrestati.Current Is Nothing Then Exit Sub
+        If RigaCorrente() Is Nothing Then Exit Sub
         If MsgBox("Elimino il servizio selezionato?", MsgBoxStyle.YesNo Or MsgBoxStyle.Question, "Attenzione") <> MsgBoxResult.Yes Then Exit Sub
         EliminaServizio()
     End Sub
@@ -566,7 +581,7 @@ Partial Public Class FrmServiziPrestati
     ''' <summary>Adds the school year after the current row's one, as an annual appointment.</summary>
     Private Sub CmdAggiungi_Click(sender As Object, e As EventArgs) Handles CmdAggiungi.Click
         If Not ConfermaRiga() Then Exit Sub
-        Dim Riga As DataRowView = TryCast(_BdsServiziPrestati.Current, DataRowView)
+        Dim Riga As DataRowView = RigaCorrente()
         If Riga Is Nothing OrElse IsDBNull(Riga("CodiceAnno")) Then
             MsgBox("Selezionare il servizio dell'anno precedente", MsgBoxStyle.Exclamation, "Attenzione")
             Exit Sub
@@ -585,7 +600,7 @@ Partial Public Class FrmServiziPrestati
     ''' per school year, with the school, appointment and role of the current row.
     ''' </summary>
     Private Sub CmdPluriAnni_Click(sender As Object, e As EventArgs) Handles CmdPluriAnni.Click
-        Dim Riga As DataRowView = TryCast(_BdsServiziPrestati.Current, DataRowView)
+        Dim Riga As DataRowView = RigaCorrente()
         If Riga Is Nothing OrElse IsDBNull(Riga("CodiceTipoScuola")) OrElse IsDBNull(Riga("CodiceTipoNomina")) OrElse IsDBNull(Riga("CodiceMansione")) Then
             MsgBox("Indicare prima tipo scuola, nomina e mansione del servizio", MsgBoxStyle.Exclamation, "Attenzione")
             Exit Sub
@@ -598,7 +613,7 @@ Partial Public Class FrmServiziPrestati
     End Sub
 
     Friend Sub ServizioPluriAnni(DataIniziale As Date, DataFinale As Date)
-        Dim Riga As DataRowView = CType(_BdsServiziPrestati.Current, DataRowView)
+        Dim Riga As DataRowView = RigaCorrente()
         Dim Modello As DataRow = DsArchivi.ServiziPreruolo.NewRow
         For Each Colonna As String In {"CodiceTipoScuola", "CodiceTipoNomina", "CodiceMansione", "OrarioSvolto", "OrarioMansione", "RagioniStrutturali"}
             Modello(Colonna) = Riga(Colonna)
@@ -676,6 +691,7 @@ Partial Public Class FrmServiziPrestati
         If Not ConfermaRiga() Then Exit Sub
         If BdnCkFiltro.Checked Then
             AggiornaFiltri(C_Anagrafe.CodiceDipende)
+            _BdsServiziPrestati.ResetBindings(False)
             BdnCkFiltro.Checked = False
             BdnDataInizio.Text = ""
             BdnDataFine.Text = ""
@@ -687,7 +703,11 @@ Partial Public Class FrmServiziPrestati
         End If
         Dim CodiceAnno As Integer = CInt(BdnAnniScolastici.ComboBox.SelectedValue)
         TrovaAnnoPerCodice(CodiceAnno, DataInizioAnnoscolastico, DataFineAnnoScolastico)
+        ' The view shrinks: the position goes first to a row that stays (see RigaCorrente), then the
+        ' grid and the navigator are shown the filtered view.
+        _BdsServiziPrestati.Position = 0
         BdsServiziPreruolo.Filter = FiltroLavoratore & " AND CodiceAnno = " & CodiceAnno
+        _BdsServiziPrestati.ResetBindings(False)
         BdnDataInizio.Text = DataInizioAnnoscolastico.ToShortDateString
         BdnDataFine.Text = DataFineAnnoScolastico.ToShortDateString
         BdnCkFiltro.Checked = True
