@@ -72,6 +72,7 @@ Public Class ClsCarrieraCalcolo_2023
 
     Sub New()
         Try
+            TabDatiUtili = DsArchivi.DatiUtili
             _DvDatiUtili.Table = TabDatiUtili
         Catch Ect As Exception
             MostraErrore(Ect, "Creazione Tabelle", "Apertura Carriera_Calcolo")

@@ -88,7 +88,7 @@ Public Class ClsServizi_Prestati
     Friend TabDatiUtili_Calcolati As New DataTable("TabDatiUtili_Calcolati")
 
 
-    Friend TabTotaliServizi_Ricalcolati As New DataTable
+    Friend TabTotaliServizi_Ricalcolati As DataTable = New DtsCalcoliServizi.TotaliServiziRicalcolatiDataTable
     Friend TabServiziLordi_Complessivi As New DataTable
     Friend TabServiziNetti_Complessivi As New DataTable
     Friend TabAnno_Scolastico_Resoconto As New DataTable("TabAnno_Scolastico_Resoconto")
@@ -233,6 +233,7 @@ Public Class ClsServizi_Prestati
                 DatoErrore = "Righe Servizi Non presenti"
                 Return False
             End If
+            CalcolaDatiUtili_Ricalcolati()
 
         Catch ex As Exception
             MostraErrore(ex, "", "Calcola Servizi")
@@ -434,6 +435,7 @@ Public Class ClsServizi_Prestati
 
                 TabAnniScolastici_Servizio.Clear()
                 TabAnno_Scolastico_Calcolo.Clear()
+                TabAnno_Scolastico_Resoconto.Clear()
                 TabTotaliServizi_Ricalcolati.Clear()
 
 
