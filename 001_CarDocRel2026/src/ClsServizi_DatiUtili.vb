@@ -355,6 +355,9 @@ Public Class ClsServizi_DatiUtili
                 ' receive the same months and the same flag.
                 AggiornaRigaBdsDatiUtili(x, C_Anno)
             Next
+            ' The current row of the binding source keeps its new values as a pending edit until
+            ' the edit is ended; views and filters read the committed values.
+            BdsDatiUtili.EndEdit()
             CalcoloPreruoloEffettuato = True
 
         Catch ex As Exception

@@ -3,9 +3,9 @@ Partial Public Class FrmResoconti
     ''' <summary>
     ''' Binds a label to a column of a view; empty cells show as blank.
     ''' </summary>
-    Private Sub LegaEtichetta(Etichetta As Control, Vista As Object, Colonna As String, Optional Proprieta As String = "Text")
+    Private Sub LegaEtichetta(Etichetta As Control, Vista As Object, Colonna As String, Optional Proprieta As String = "Text", Optional Formato As String = "")
         Etichetta.DataBindings.Clear()
-        Etichetta.DataBindings.Add(Proprieta, Vista, Colonna, True, DataSourceUpdateMode.Never, If(Proprieta = "Checked", CObj(False), CObj("")))
+        Etichetta.DataBindings.Add(Proprieta, Vista, Colonna, True, DataSourceUpdateMode.Never, If(Proprieta = "Checked", CObj(False), CObj("")), Formato)
     End Sub
 
     ''' <summary>
@@ -51,19 +51,19 @@ Partial Public Class FrmResoconti
     Private Sub StipendioBinding()
         DvMesiStipendio.Table = VbAvvioCarriera.DsCalcoliRuolo.StipendioMese
 
-        LegaEtichetta(EtiStipendioBase, DvMesiStipendio, "StipendioBase")
-        LegaEtichetta(EtiContingenzaBase, DvMesiStipendio, "ContingenzaBase")
-        LegaEtichetta(EtiRetribuzioneProfessionale, DvMesiStipendio, "RetribuzioneProfessionale")
-        LegaEtichetta(EtiVacanzaContratto, DvMesiStipendio, "VacanzaContratto")
-        LegaEtichetta(EtiAumentoContratto, DvMesiStipendio, "AumentoContratto")
-        LegaEtichetta(EtiOreAggiuntive, DvMesiStipendio, "OreAggiuntive")
-        LegaEtichetta(EtiAdpersonam, DvMesiStipendio, "Adpersonam")
+        LegaEtichetta(EtiStipendioBase, DvMesiStipendio, "StipendioBase", , "N2")
+        LegaEtichetta(EtiContingenzaBase, DvMesiStipendio, "ContingenzaBase", , "N2")
+        LegaEtichetta(EtiRetribuzioneProfessionale, DvMesiStipendio, "RetribuzioneProfessionale", , "N2")
+        LegaEtichetta(EtiVacanzaContratto, DvMesiStipendio, "VacanzaContratto", , "N2")
+        LegaEtichetta(EtiAumentoContratto, DvMesiStipendio, "AumentoContratto", , "N2")
+        LegaEtichetta(EtiOreAggiuntive, DvMesiStipendio, "OreAggiuntive", , "N2")
+        LegaEtichetta(EtiAdpersonam, DvMesiStipendio, "Adpersonam", , "N2")
         LegaEtichetta(EtiImp06, DvMesiStipendio, "EtiImp06")
-        LegaEtichetta(Imp06, DvMesiStipendio, "Imp06")
+        LegaEtichetta(Imp06, DvMesiStipendio, "Imp06", , "N2")
         LegaEtichetta(EtiImp07, DvMesiStipendio, "EtiImp07")
-        LegaEtichetta(Imp07, DvMesiStipendio, "Imp07")
-        LegaEtichetta(EtiStipImpTredicesima, DvMesiStipendio, "ImpTredicesima")
-        LegaEtichetta(EtiTotaleImpStipendio, DvMesiStipendio, "TotaleImpStipendio")
+        LegaEtichetta(Imp07, DvMesiStipendio, "Imp07", , "N2")
+        LegaEtichetta(EtiStipImpTredicesima, DvMesiStipendio, "ImpTredicesima", , "N2")
+        LegaEtichetta(EtiTotaleImpStipendio, DvMesiStipendio, "TotaleImpStipendio", , "N2")
 
         Dim Riduzioni() As Label = {EtiTipoRiduzioni01, EtiTipoRiduzioni02, EtiTipoRiduzioni03, EtiTipoRiduzioni04}
         Dim DiRiduzioni() As Label = {EtiDiRiduzioni01, EtiDiRiduzioni02, EtiDiRiduzioni03, EtiDiRiduzioni04}
@@ -74,19 +74,19 @@ Partial Public Class FrmResoconti
             LegaEtichetta(Riduzioni(i), DvMesiStipendio, "EtiRiduz" & Nr)
             LegaEtichetta(DiRiduzioni(i), DvMesiStipendio, "EtiDiRiduz" & Nr)
             LegaEtichetta(SuRiduzioni(i), DvMesiStipendio, "EtiSuRiduz" & Nr)
-            LegaEtichetta(ImpRiduzioni(i), DvMesiStipendio, "ImpRiduz" & Nr)
+            LegaEtichetta(ImpRiduzioni(i), DvMesiStipendio, "ImpRiduz" & Nr, , "N2")
         Next
-        LegaEtichetta(EtiTotRitStip, DvMesiStipendio, "TotaleRiduz")
-        LegaEtichetta(EtiDeduzioneBase, DvMesiStipendio, "DeduzBase")
-        LegaEtichetta(EtiDeduzioniFamiliari, DvMesiStipendio, "DeduzFam")
-        LegaEtichetta(EtiStipImponibileIrpef, DvMesiStipendio, "ImponibileIrpef")
-        LegaEtichetta(EtiStipDetLavDip, DvMesiStipendio, "DetLavDip")
-        LegaEtichetta(EtiStipDetConiuge, DvMesiStipendio, "DEtConiuge")
-        LegaEtichetta(EtiStipDetFigli, DvMesiStipendio, "DetFigli")
-        LegaEtichetta(EtiStipDetAltri, DvMesiStipendio, "DetAltriFamiliari")
-        LegaEtichetta(EtiIrpefSuStip, DvMesiStipendio, "Irpef")
-        LegaEtichetta(EtiStipIrpefRegionale, DvMesiStipendio, "IrpefRegionale")
-        LegaEtichetta(EtiSipendioNetto, DvMesiStipendio, "StipendioNetto")
-        LegaEtichetta(EtiAnnoCalcoloStipendio, DvMesiStipendio, "DataCalcolo")
+        LegaEtichetta(EtiTotRitStip, DvMesiStipendio, "TotaleRitenute", , "N2")
+        LegaEtichetta(EtiDeduzioneBase, DvMesiStipendio, "DeduzBase", , "N2")
+        LegaEtichetta(EtiDeduzioniFamiliari, DvMesiStipendio, "DeduzFam", , "N2")
+        LegaEtichetta(EtiStipImponibileIrpef, DvMesiStipendio, "ImponibileIrpef", , "N2")
+        LegaEtichetta(EtiStipDetLavDip, DvMesiStipendio, "DetLavDip", , "N2")
+        LegaEtichetta(EtiStipDetConiuge, DvMesiStipendio, "DEtConiuge", , "N2")
+        LegaEtichetta(EtiStipDetFigli, DvMesiStipendio, "DetFigli", , "N2")
+        LegaEtichetta(EtiStipDetAltri, DvMesiStipendio, "DetAltriFamiliari", , "N2")
+        LegaEtichetta(EtiIrpefSuStip, DvMesiStipendio, "Irpef", , "N2")
+        LegaEtichetta(EtiStipIrpefRegionale, DvMesiStipendio, "IrpefRegionale", , "N2")
+        LegaEtichetta(EtiSipendioNetto, DvMesiStipendio, "StipendioNetto", , "N2")
+        LegaEtichetta(EtiAnnoCalcoloStipendio, DvMesiStipendio, "DataCalcolo", , "d")
     End Sub
 End Class

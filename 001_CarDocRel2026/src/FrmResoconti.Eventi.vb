@@ -22,21 +22,21 @@ Partial Public Class FrmResoconti
 
         With VbAvvioCarriera.C_Servizi_Prestati
             Dim Anni As Integer, Mesi As Integer, Giorni As Integer
-            AggiornaEtichetta(.AnniTot, EtiAnniSomma_TotaliPreruolo)
-            AggiornaEtichetta(.MesiTot, EtiMesiSomma_TotaliPreruolo)
-            AggiornaEtichetta(.GiorniTot, EtiGiorniSomma_TotaliPreruolo)
+            AggiornaEtichetta(.AnniTot, EtiAnniSomma_TotaliPreruolo, "0")
+            AggiornaEtichetta(.MesiTot, EtiMesiSomma_TotaliPreruolo, "0")
+            AggiornaEtichetta(.GiorniTot, EtiGiorniSomma_TotaliPreruolo, "0")
             If .GiorniTotDetratti >= 0 Then DividiGiorni(.GiorniTotDetratti, Anni, Mesi, Giorni, 0)
-            AggiornaEtichetta(Anni, EtiAnniDetratti_TotaliPreruolo)
-            AggiornaEtichetta(Mesi, EtiMesiDetratti_TotaliPreruolo)
-            AggiornaEtichetta(Giorni, EtiGiorniDetratti_TotaliPreruolo)
-            AggiornaEtichetta(.AnniEffettivi, EtiAnniEffettivi_TotaliPreruolo)
-            AggiornaEtichetta(.MesiEffettivi, EtiMesiEffettivi_TotaliPreruolo)
-            AggiornaEtichetta(.GiorniEffettivi, EtiGiorniEffettivi_TotaliPreruolo)
+            AggiornaEtichetta(Anni, EtiAnniDetratti_TotaliPreruolo, "0")
+            AggiornaEtichetta(Mesi, EtiMesiDetratti_TotaliPreruolo, "0")
+            AggiornaEtichetta(Giorni, EtiGiorniDetratti_TotaliPreruolo, "0")
+            AggiornaEtichetta(.AnniEffettivi, EtiAnniEffettivi_TotaliPreruolo, "0")
+            AggiornaEtichetta(.MesiEffettivi, EtiMesiEffettivi_TotaliPreruolo, "0")
+            AggiornaEtichetta(.GiorniEffettivi, EtiGiorniEffettivi_TotaliPreruolo, "0")
 
             Dim AnniValidi As Integer = .TabDatiUtili_Calcolati.Select("AnnoValido_Carriera = True").Length
-            AggiornaEtichetta(.TabAnniScolastici_Servizio.Rows.Count, EtiTotaleAnni)
-            AggiornaEtichetta(AnniValidi, EtiTotaleAnniValidi)
-            AggiornaEtichetta(.TabAnniScolastici_Servizio.Rows.Count - AnniValidi, EtiTotaleAnniNONValidi)
+            AggiornaEtichetta(.TabAnniScolastici_Servizio.Rows.Count, EtiTotaleAnni, "0")
+            AggiornaEtichetta(AnniValidi, EtiTotaleAnniValidi, "0")
+            AggiornaEtichetta(.TabAnniScolastici_Servizio.Rows.Count - AnniValidi, EtiTotaleAnniNONValidi, "0")
         End With
     End Sub
 

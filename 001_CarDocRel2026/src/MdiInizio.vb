@@ -72,11 +72,11 @@ Partial Public Class MdiInizio
 
         DataLocale = VbAvvioCarriera.C_Anagrafe.DataCalcoloStipendio
         ' DataTable.Select reads a #...# date literal month first, so 5 March 2026 becomes
-        ' #03/05/2026#. Only summary rows dated on or after the pay date are kept.
-        FiltroLocale = "DataCorrente >= #" & DataLocale.ToString("MM/dd/yyyy") & "#"
+        ' #03/05/2026#. The summary rows in force at the pay date are those dated on or before it.
+        FiltroLocale = "DataCorrente <= #" & DataLocale.ToString("MM/dd/yyyy") & "#"
         rRowStipendio = VbAvvioCarriera.DsCalcoliRuolo.RiepilogoStipendi_Carriera.Select(FiltroLocale)
 
-        ' An empty selection means the pay date falls after the last summary row.
+        ' An empty selection means the pay date falls before the first summary row.
         If rRowStipendio.Length = 0 Then
             MsgBox("La data dello stipendio non è compreso nel periodo della carriera", MsgBoxStyle.Critical, "Attenzione")
             Exit Sub

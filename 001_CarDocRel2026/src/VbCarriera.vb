@@ -699,8 +699,8 @@ L0:
     End Function
 
     ''' <summary>
-    ''' Builds the single StipendioMese row for C_Anagrafe.DataCalcoloStipendio. It uses the first
-    ''' summary row returned with DataCorrente on or after that date and works from annual amounts
+    ''' Builds the single StipendioMese row for C_Anagrafe.DataCalcoloStipendio. It uses the summary
+    ''' row in force at that date (the latest dated on or before it) and works from annual amounts
     ''' divided by 12.
     ''' </summary>
     Friend Function CalcolaStipendio() As Boolean
@@ -761,8 +761,9 @@ L0:
         ' Infinity or NaN instead of an exception.
         Dim RapportoSTip As Single = (MaxHours) / (MinderRif)
         Dim CurrDataCorrente As Date = DataCorrenteStipendio
-        Dim StringaSql As String = "DataCorrente >= #" & CurrDataCorrente.ToString("MM/dd/yyyy") & "#"
-        Dim RowRiepilogoSt() As DataRow = DsCalcoliRuolo.RiepilogoStipendi_Carriera.Select(StringaSql)
+        ' The summary row in force at the pay date: the latest one dated on or before it.
+        Dim StringaSql As String = "DataCorrente <= #" & CurrDataCorrente.ToString("MM/dd/yyyy") & "#"
+        Dim RowRiepilogoSt() As DataRow = DsCalcoliRuolo.RiepilogoStipendi_Carriera.Select(StringaSql, "DataCorrente DESC")
         If RowRiepilogoSt.Length = 0 Then
             MsgBar("ERRORE: Impossibile calcolare lo stipendio mensile ", 0)
             Return False

@@ -60,7 +60,9 @@ CREATE TABLE NotaxFamiglia (
 );
 INSERT INTO NotaxFamiglia VALUES ('2005-01-01 00:00:00', 78000, 3200, 2900, 3450, 2900);
 
--- Reductions (ritenute) on salary and contingenza: amount x PercDi x PercSu / 10000.
+-- Reductions (ritenute) on salary and contingenza: amount x PercDi x PercSu / 10000. The pay
+-- slip shows one line each for TES/OPR, INP, FCR and the others, so from 2007 the pension
+-- contribution is INP.
 CREATE TABLE TipoRiduzioni (
     CodiceRiduzione VARCHAR(3) NOT NULL COLLATE NOCASE PRIMARY KEY,
     NomeRiduzione   VARCHAR(60)
@@ -88,7 +90,7 @@ INSERT INTO Riduzioni VALUES
     ('OPR', '1996-01-01 00:00:00', 2.50,  80, 2.50,  80),
     ('FCR', '1996-01-01 00:00:00', 0.35, 100, 0.35, 100),
     ('ENA', '1996-01-01 00:00:00', 0.80,  80, 0.80,  80),
-    ('TES', '2007-01-01 00:00:00', 8.80, 100, 8.80, 100),
+    ('INP', '2007-01-01 00:00:00', 8.80, 100, 8.80, 100),
     ('OPR', '2007-01-01 00:00:00', 2.50,  80, 2.50,  80),
     ('FCR', '2007-01-01 00:00:00', 0.35, 100, 0.35, 100);
 

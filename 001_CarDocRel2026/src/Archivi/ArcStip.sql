@@ -8,7 +8,8 @@ PRAGMA foreign_keys = ON;
 BEGIN;
 
 -- Mansioni: 25-29 are the religion teachers the career reconstruction accepts.
--- TipoContratto 1 = scuola (rows used for salaries), 4 = dirigenza.
+-- TipoContratto 1 = scuola (rows used for salaries), 4 = dirigenza. Names fit the 30 characters
+-- the career tables give the role name (C_MansioneStipendio).
 CREATE TABLE TabMansione (
     CodiceMansione   SMALLINT NOT NULL PRIMARY KEY,
     Codice           VARCHAR(10),
@@ -19,16 +20,16 @@ CREATE TABLE TabMansione (
     TipoContratto    SMALLINT NOT NULL DEFAULT 1
 );
 INSERT INTO TabMansione VALUES
-    (21, 'DOCINF', 'Docente scuola dell''infanzia',                'Docente', 25, 6, 1),
-    (22, 'DOCPRI', 'Docente scuola primaria',                      'Docente', 24, 6, 1),
-    (23, 'DOCMED', 'Docente scuola secondaria di I grado',         'Docente', 18, 7, 1),
-    (24, 'DOCSUP', 'Docente scuola secondaria di II grado',        'Docente', 18, 8, 1),
-    (25, 'RELINF', 'Docente religione scuola dell''infanzia',      'Docente', 25, 6, 1),
-    (26, 'RELPRI', 'Docente religione scuola primaria',            'Docente', 24, 6, 1),
-    (27, 'RELMED', 'Docente religione secondaria di I grado',      'Docente', 18, 7, 1),
-    (28, 'RELSUP', 'Docente religione secondaria di II grado',     'Docente', 18, 8, 1),
-    (29, 'RELDIP', 'Docente religione diplomato II grado',         'Docente', 18, 7, 1),
-    (40, 'DIRSCO', 'Dirigente scolastico',                         'Dirigente', 36, 10, 4);
+    (21, 'DOCINF', 'Docente scuola infanzia',        'Docente', 25, 6, 1),
+    (22, 'DOCPRI', 'Docente scuola primaria',        'Docente', 24, 6, 1),
+    (23, 'DOCMED', 'Docente secondaria I grado',     'Docente', 18, 7, 1),
+    (24, 'DOCSUP', 'Docente secondaria II grado',    'Docente', 18, 8, 1),
+    (25, 'RELINF', 'Religione scuola infanzia',      'Docente', 25, 6, 1),
+    (26, 'RELPRI', 'Religione scuola primaria',      'Docente', 24, 6, 1),
+    (27, 'RELMED', 'Religione secondaria I grado',   'Docente', 18, 7, 1),
+    (28, 'RELSUP', 'Religione secondaria II grado',  'Docente', 18, 8, 1),
+    (29, 'RELDIP', 'Religione diplomato II grado',   'Docente', 18, 7, 1),
+    (40, 'DIRSCO', 'Dirigente scolastico',           'Dirigente', 36, 10, 4);
 
 -- Stipendio tabellare: one row per livello, classe (Anno) and contract start (DataInizio).
 -- Every date after 1995 is looked up on the 01/01/1996 table, so that one must be there.
