@@ -396,6 +396,7 @@ Public Class ClsAnnoScolastico_Servizi
             mRow("C_Motivazione") = RigaDati.Motivazione
             '
             mRow("AnnoValido_Carriera") = RigaDati.AnnoValido_Carriera
+            mRow("AnnoValido_Scatti") = RigaDati.AnnoValido_Scatti
             '
             If RigaDati.CodiceMotivazione = 221 Then
                 mRow("ServizioDaInizioFebbraio") = True

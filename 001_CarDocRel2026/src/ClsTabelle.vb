@@ -42,6 +42,7 @@ Public Class ClsTabelle
         AggiungeColonna(T, "C_Motivazione", GetType(String), "")
         AggiungeColonna(T, "AnnoValido_Carriera", GetType(Boolean), False)
         AggiungeColonna(T, "AnnoValido_Scatti", GetType(Boolean), False)
+        T.Columns("RagioniStrutturali").DefaultValue = False
         T.Columns("GiorniTotali").Expression = "GiorniComplessivi"
         T.Columns("AnnoValido_Calcolato").Expression = "NumeroGiorniMaggiori180 OR ServizioDaInizioFebbraio"
         AggiungeColonna(T, "Valido_Carriera", GetType(Boolean), Nothing, "AnnoValido_Carriera")

@@ -9,10 +9,10 @@ Module GlobalVar
     Friend Const DimensioneNumeri As Integer = 5
 
     Friend Enum EnumRifMansioni
-        Docente_Infanzia = 4
-        Docente_Primaria = 5
-        Docente_Superiore = 8
-        Docente_Sostegno = 15
+        Docente_Infanzia = 25
+        Docente_Primaria = 26
+        Docente_Superiore = 27
+        Docente_Sostegno = 28
     End Enum
 
     Friend Enum EnumMotivazioni
