@@ -327,21 +327,22 @@ Public Class ClsServizi_Prestati
             GiorniTotDetratti = 0
             GiorniTotValidi = 0
 
-            If TabAnno_Scolastico_Calcolo.Rows.Count = 0 Then
+            ' The day totals of each year by title and school are in the resoconto of the years.
+            If TabAnno_Scolastico_Resoconto.Rows.Count = 0 Then
                 DatoErrore = "Tabella dati anni con calcolata"
                 Exit Sub
             End If
 
 
-            GiorniTotConTitolo_ConScuolaValida = TabAnno_Scolastico_Calcolo.Compute("Sum (GiorniTotali_SiTitolo_Scuola)", "")
-            GiorniTotSenzaTitolo_SenzaScuolaValida = TabAnno_Scolastico_Calcolo.Compute("Sum (GiorniTotaliNoTitolo_NoScuola)", "")
+            GiorniTotConTitolo_ConScuolaValida = TabAnno_Scolastico_Resoconto.Compute("Sum (GiorniTotali_SiTitolo_SiScuola)", "")
+            GiorniTotSenzaTitolo_SenzaScuolaValida = TabAnno_Scolastico_Resoconto.Compute("Sum (GiorniTotaliNOTitolo_NoScuola)", "")
 
-            GiorniTotSenzaTitolo_ConScuolaValida = TabAnno_Scolastico_Calcolo.Compute("Sum ( GiorniTotaliNoTitolo)", "")
-            GiorniTotConTitolo_SenzaScuolaValida = TabAnno_Scolastico_Calcolo.Compute("Sum ( GiorniTotaliNoScuola)", "")
+            GiorniTotSenzaTitolo_ConScuolaValida = TabAnno_Scolastico_Resoconto.Compute("Sum ( GiorniTotaliNoTitolo)", "")
+            GiorniTotConTitolo_SenzaScuolaValida = TabAnno_Scolastico_Resoconto.Compute("Sum ( GiorniTotaliNoScuola)", "")
 
-            GiorniTotSomma_Titolo_Scuola = TabAnno_Scolastico_Calcolo.Compute("Sum (GiorniTotSomma_Titolo_Scuola)", "")
-            GiorniTotDetratti = TabAnno_Scolastico_Calcolo.Compute("Sum (GiorniTotaliDetratti)", "")
-            GiorniTotValidi = TabAnno_Scolastico_Calcolo.Compute("Sum (GiorniTotaliValidi)", "")
+            GiorniTotSomma_Titolo_Scuola = TabAnno_Scolastico_Resoconto.Compute("Sum (GiorniTotaliAnno)", "")
+            GiorniTotDetratti = TabAnno_Scolastico_Resoconto.Compute("Sum (GiorniTotaliDetratti)", "")
+            GiorniTotValidi = TabAnno_Scolastico_Resoconto.Compute("Sum (GiorniTotaliValidi)", "")
             ' aggiiunge i dati alla tabella riepilogo
             Dim RowTotaleServizi As DataRow = TabTotaliServizi_Ricalcolati.NewRow
             With RowTotaleServizi
