@@ -51,7 +51,8 @@ Partial Class MdiInizio
     Friend Function EseguiCalcolaStipendi(Scheda As String) As Boolean
         If Not ControllaDipendeCalcoli() Then Return False
         CalcolaStipendiCarriera()
-        If VbAvvioCarriera.C_Anagrafe.Carriera.TabCarrieraCompleta.Rows.Count = 0 Then Return False
+        ' The progress bar is full only when the calculation went through to the month's pay.
+        If ProgressCalcola.Value <> ProgressCalcola.Maximum Then Return False
         MostraResoconti(Scheda)
         Return True
     End Function

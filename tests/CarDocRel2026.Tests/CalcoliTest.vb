@@ -184,6 +184,10 @@ Public Class CalcoliTest
             Assert.Equal(5, C_Anagrafe.Carriera.TabCarrieraCompleta.Rows.Count)
             Assert.Empty(C_Anagrafe.Carriera.TabCarrieraCompleta.Select("CodiceMotivazione = 105"))
         Next
+        ' Without the grading there is no pay to compute.
+        Dim Esito As Boolean = True
+        Assert.Equal({"La Carriera non è stata aggiornata, nessun calcolo effettuato"}, Messaggi(Sub() Esito = CarDocRel_2026.My.MyProject.Forms.MdiInizio.EseguiCalcolaStipendi("SchedaStipendio")))
+        Assert.False(Esito)
     End Sub
 
     ''' <summary>
