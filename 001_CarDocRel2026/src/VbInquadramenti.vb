@@ -1149,7 +1149,8 @@ errore:
                 Return 20
             Case 3 To 7, 25, 26
                 Return 18
-            Case 8, 27
+            ' 28 goes with 27, as in the title and services rules (secondary-school teachers).
+            Case 8, 27, 28
                 Return 16
             Case 9
                 Return 24

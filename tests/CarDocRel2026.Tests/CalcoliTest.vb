@@ -34,7 +34,7 @@ Public Class CalcoliTest
     End Sub
 
     ''' <summary>
-    ''' A religion teacher (role 27: 18 hours, 26: 24 hours) with one appointment a year from
+    ''' A religion teacher (roles 27 and 28: 18 hours, 26: 24 hours) with one appointment a year from
     ''' 1 September of AnnoInizio: the first AnniBrevi years last 100 days, the others the whole
     ''' year. Dati utili of those years, the title date and the reconstruction date 1/9/2023 (role
     ''' DateCarriera 203); saved and read as the program reads an employee.
@@ -44,7 +44,7 @@ Public Class CalcoliTest
         AvviaDati()
         If DsArchivi.Anagrafe.Rows.Find(Codice) Is Nothing Then
             Dipendenti.Add(Codice)
-            Dim Ore As Integer = If(Mansione = 27, 18, 24)
+            Dim Ore As Integer = If(Mansione >= 27, 18, 24)
             Dim Dip As DataRow = DsArchivi.Anagrafe.NewRow
             Dip("CodiceLavoratore") = Codice : Dip("Cognome") = "Prova" : Dip("Nome") = Codice
             Dip("DataNascita") = #5/10/1980# : Dip("Sesso") = "F" : Dip("CodiceMansioneImmissione") = Mansione
@@ -159,13 +159,14 @@ Public Class CalcoliTest
     ''' Issue 7: the reconstruction grades at 1/9/2023 only with 1440 days (4 years) of pre-role
     ''' service. Five whole years are 1800 days: 1440 + 2/3 of 360 legal, 120 economic; the 60
     ''' months give class 0-8, and the next class (9 years) comes 52 months later. With two of
-    ''' the five years under 180 days, 1080 days: no grading, only the yearly rows.
+    ''' the five years under 180 days, 1080 days: no grading, only the yearly rows. Role 28 (upper
+    ''' secondary) recovers its economic days after 16 years, as role 27.
     ''' </summary>
     <Fact>
     Public Sub RicostruzioneCarrieraSopraESottoLaSoglia()
         For Each Norma As String In {"Vecchia", "2023"}
             Dim Nuova As Boolean = Norma = "2023"
-            CreaDipende("T11RIC1", 27, 2018, 5)
+            CreaDipende("T11RIC1", 28, 2018, 5)
             Dim Principale As MdiInizio = CarDocRel_2026.My.MyProject.Forms.MdiInizio
             Principale.CkCalcoloNuovaNorma.Checked = Nuova
             Principale.CkCalcoloVecchiaNorma.Checked = Not Nuova
