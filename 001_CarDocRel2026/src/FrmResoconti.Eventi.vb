@@ -25,7 +25,7 @@ Partial Public Class FrmResoconti
             AggiornaEtichetta(.AnniTot, EtiAnniSomma_TotaliPreruolo, "0")
             AggiornaEtichetta(.MesiTot, EtiMesiSomma_TotaliPreruolo, "0")
             AggiornaEtichetta(.GiorniTot, EtiGiorniSomma_TotaliPreruolo, "0")
-            If .GiorniTotDetratti >= 0 Then DividiGiorni(.GiorniTotDetratti, Anni, Mesi, Giorni, 0)
+            If .GiorniTotDetratti > 0 Then DividiGiorni(.GiorniTotDetratti, Anni, Mesi, Giorni, 0)
             AggiornaEtichetta(Anni, EtiAnniDetratti_TotaliPreruolo, "0")
             AggiornaEtichetta(Mesi, EtiMesiDetratti_TotaliPreruolo, "0")
             AggiornaEtichetta(Giorni, EtiGiorniDetratti_TotaliPreruolo, "0")
