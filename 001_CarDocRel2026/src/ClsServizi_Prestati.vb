@@ -88,7 +88,7 @@ Public Class ClsServizi_Prestati
     Friend TabDatiUtili_Calcolati As New DataTable("TabDatiUtili_Calcolati")
 
 
-    Friend TabTotaliServizi_Ricalcolati As New DataTable
+    Friend TabTotaliServizi_Ricalcolati As DataTable = New DtsCalcoliServizi.TotaliServiziRicalcolatiDataTable
     Friend TabServiziLordi_Complessivi As New DataTable
     Friend TabServiziNetti_Complessivi As New DataTable
     Friend TabAnno_Scolastico_Resoconto As New DataTable("TabAnno_Scolastico_Resoconto")
@@ -233,6 +233,7 @@ Public Class ClsServizi_Prestati
                 DatoErrore = "Righe Servizi Non presenti"
                 Return False
             End If
+            CalcolaDatiUtili_Ricalcolati()
 
         Catch ex As Exception
             MostraErrore(ex, "", "Calcola Servizi")
@@ -326,21 +327,22 @@ Public Class ClsServizi_Prestati
             GiorniTotDetratti = 0
             GiorniTotValidi = 0
 
-            If TabAnno_Scolastico_Calcolo.Rows.Count = 0 Then
+            ' The day totals of each year by title and school are in the resoconto of the years.
+            If TabAnno_Scolastico_Resoconto.Rows.Count = 0 Then
                 DatoErrore = "Tabella dati anni con calcolata"
                 Exit Sub
             End If
 
 
-            GiorniTotConTitolo_ConScuolaValida = TabAnno_Scolastico_Calcolo.Compute("Sum (GiorniTotali_SiTitolo_Scuola)", "")
-            GiorniTotSenzaTitolo_SenzaScuolaValida = TabAnno_Scolastico_Calcolo.Compute("Sum (GiorniTotaliNoTitolo_NoScuola)", "")
+            GiorniTotConTitolo_ConScuolaValida = TabAnno_Scolastico_Resoconto.Compute("Sum (GiorniTotali_SiTitolo_SiScuola)", "")
+            GiorniTotSenzaTitolo_SenzaScuolaValida = TabAnno_Scolastico_Resoconto.Compute("Sum (GiorniTotaliNOTitolo_NoScuola)", "")
 
-            GiorniTotSenzaTitolo_ConScuolaValida = TabAnno_Scolastico_Calcolo.Compute("Sum ( GiorniTotaliNoTitolo)", "")
-            GiorniTotConTitolo_SenzaScuolaValida = TabAnno_Scolastico_Calcolo.Compute("Sum ( GiorniTotaliNoScuola)", "")
+            GiorniTotSenzaTitolo_ConScuolaValida = TabAnno_Scolastico_Resoconto.Compute("Sum ( GiorniTotaliNoTitolo)", "")
+            GiorniTotConTitolo_SenzaScuolaValida = TabAnno_Scolastico_Resoconto.Compute("Sum ( GiorniTotaliNoScuola)", "")
 
-            GiorniTotSomma_Titolo_Scuola = TabAnno_Scolastico_Calcolo.Compute("Sum (GiorniTotSomma_Titolo_Scuola)", "")
-            GiorniTotDetratti = TabAnno_Scolastico_Calcolo.Compute("Sum (GiorniTotaliDetratti)", "")
-            GiorniTotValidi = TabAnno_Scolastico_Calcolo.Compute("Sum (GiorniTotaliValidi)", "")
+            GiorniTotSomma_Titolo_Scuola = TabAnno_Scolastico_Resoconto.Compute("Sum (GiorniTotaliAnno)", "")
+            GiorniTotDetratti = TabAnno_Scolastico_Resoconto.Compute("Sum (GiorniTotaliDetratti)", "")
+            GiorniTotValidi = TabAnno_Scolastico_Resoconto.Compute("Sum (GiorniTotaliValidi)", "")
             ' aggiiunge i dati alla tabella riepilogo
             Dim RowTotaleServizi As DataRow = TabTotaliServizi_Ricalcolati.NewRow
             With RowTotaleServizi
@@ -434,6 +436,7 @@ Public Class ClsServizi_Prestati
 
                 TabAnniScolastici_Servizio.Clear()
                 TabAnno_Scolastico_Calcolo.Clear()
+                TabAnno_Scolastico_Resoconto.Clear()
                 TabTotaliServizi_Ricalcolati.Clear()
 
 
