@@ -1,0 +1,161 @@
+Imports System.Reflection
+
+''' <summary>
+''' The Dati Input jobs of MdiInizio (issue 10), through the routines their handlers call, on a
+''' primary religion teacher (role 26) with a service in each of the school years 2016-2018.
+''' </summary>
+Public Class DatiInputTest
+
+    Private Sub CaricaDipendente(Codice As String)
+        AvviaDati()
+        If DsArchivi.Anagrafe.FindByCodiceLavoratore(Codice) Is Nothing Then
+            Dim Anagrafe As DataRow = DsArchivi.Anagrafe.NewRow()
+            Anagrafe("CodiceLavoratore") = Codice
+            Anagrafe("Cognome") = "Rossi"
+            Anagrafe("Nome") = "Maria"
+            Anagrafe("CodiceMansioneImmissione") = 26
+            DsArchivi.Anagrafe.Rows.Add(Anagrafe)
+            ' Saved first: accepting the employee row accepts his rows too.
+            DaAnagrafe.Update(DsArchivi, "Anagrafe")
+            For Anno As Integer = 2016 To 2018
+                Dim Servizio As DataRow = DsArchivi.ServiziPreruolo.NewRow
+                Servizio("CodiceLavoratore") = Codice
+                Servizio("Numero_Riga") = Anno - 2015
+                Servizio("NumeroRiga") = Anno - 2015
+                Servizio("CodiceTipoNomina") = "IncAn"
+                Servizio("CodiceMansione") = 26
+                Servizio("DataInizio") = New Date(Anno, 9, 1)
+                Servizio("DataFine") = New Date(Anno + 1, 6, 30)
+                Servizio("OrarioSvolto") = 24
+                Servizio("CodiceTipoScuola") = "ScSta"
+                Servizio("CodiceAnno") = Anno
+                Servizio("AnnoScolastico") = Anno & "/" & (Anno + 1)
+                DsArchivi.ServiziPreruolo.Rows.Add(Servizio)
+            Next
+            DaServiziPreRuolo.Update(DsArchivi, "ServiziPreruolo")
+        End If
+        Assert.Empty(Messaggi(Sub() Assert.True(LeggeBdsDipende(Codice))))
+    End Sub
+
+    ''' <summary>
+    ''' Takes the employee and his rows out of memory and of the archive, for the other tests.
+    ''' </summary>
+    Private Sub CancellaDipendente(Codice As String)
+        Dim Tabelle() As DataTable = {DsArchivi.ServiziDetratti, DsArchivi.DateCarriera, DsArchivi.DatiUtili, DsArchivi.ServiziPreruolo}
+        For Each Tabella As DataTable In Tabelle
+            For Each Riga As DataRow In Tabella.Select("CodiceLavoratore = '" & Codice & "'")
+                Riga.Delete()
+            Next
+        Next
+        DsArchivi.Anagrafe.FindByCodiceLavoratore(Codice).Delete()
+        DaServiziDetratti.Update(DsArchivi, "ServiziDetratti")
+        DaDateCarriera.Update(DsArchivi, "DateCarriera")
+        DaDatiUtili.Update(DsArchivi, "DatiUtili")
+        DaServiziPreRuolo.Update(DsArchivi, "ServiziPreruolo")
+        DaAnagrafe.Update(DsArchivi, "Anagrafe")
+    End Sub
+
+    Private Function Principale() As MdiInizio
+        Return CarDocRel_2026.My.MyProject.Forms.MdiInizio
+    End Function
+
+    ''' <summary>
+    ''' Runs Azione closing every message box it shows; gives back their texts.
+    ''' </summary>
+    Private Shared Function Messaggi(Azione As Action) As List(Of String)
+        Dim Testi As New List(Of String)
+        Using Orologio As New Timer With {.Interval = 100}
+            AddHandler Orologio.Tick,
+                Sub()
+                    For Each Finestra As Form In Application.OpenForms.Cast(Of Form).ToArray()
+                        If Finestra.GetType.Name <> "MessageBoxForm" Then Continue For
+                        Testi.Add(String.Join(" ", From Campo In Finestra.GetType.GetFields(BindingFlags.NonPublic Or BindingFlags.Instance)
+                                                   Where Campo.FieldType Is GetType(String)
+                                                   Select CStr(Campo.GetValue(Finestra))))
+                        Finestra.DialogResult = DialogResult.OK
+                    Next
+                End Sub
+            Orologio.Start()
+            Azione()
+        End Using
+        Return Testi
+    End Function
+
+    ''' <summary>
+    ''' The title date (row 201) and the reconstruction date with its role (row 203) are read
+    ''' back by TrovaDatePossessotitolo / TrovaDataRicostruzioneCarriera from the archive, and by
+    ''' LeggeBdsDipende into the career; the title makes the years of the dati utili count. A
+    ''' second date replaces the first.
+    ''' </summary>
+    <Fact>
+    Public Sub DateCarrieraRiletteDaiLettori()
+        Try
+            Assert.Empty(Messaggi(AddressOf DateCarriera))
+        Finally
+            CancellaDipendente("T10A")
+        End Try
+    End Sub
+
+    Private Sub DateCarriera()
+        CaricaDipendente("T10A")
+        Principale.InserisciDatoUtile("T10A", 2017, 26)
+        Dim Dato As DataRow = DsArchivi.DatiUtili.Select("CodiceLavoratore = 'T10A'")(0)
+        Dato("GiorniComplessivi") = 303
+        Principale.SalvaDatiUtili()
+        Assert.Equal(0, CInt(Dato("MesiUtili_Carriera")))
+
+        Principale.SalvaDateTitoloStudio("T10A", #7/1/2014#, Date.MaxValue)
+        Principale.SalvaDateTitoloStudio("T10A", #7/15/2015#, Date.MaxValue)
+        Principale.SalvaDataRicostruzione("T10A", #10/10/2019#, 26)
+        Assert.Single(DsArchivi.DateCarriera.Select("CodiceLavoratore = 'T10A' and CodiceMotivazione = 201"))
+
+        DsArchivi.DateCarriera.Clear()
+        DaDateCarriera.Fill(DsArchivi, "DateCarriera")
+        Dim DataElementare, DataMedia, DataRicostruzione As Date
+        Dim Mansione As Integer = -1
+        TrovaDatePossessotitolo("T10A", DataElementare, DataMedia)
+        TrovaDataRicostruzioneCarriera("T10A", DataRicostruzione, Mansione)
+        Assert.Equal(#7/15/2015#, DataElementare)
+        Assert.Equal(Date.MaxValue, DataMedia)
+        Assert.Equal(#10/10/2019#, DataRicostruzione)
+        Assert.Equal(26, Mansione)
+
+        Assert.True(LeggeBdsDipende("T10A"))
+        Assert.Equal(#7/15/2015#, C_Anagrafe.Carriera.DataInizioPossessoTitoloElementare)
+        Assert.Equal(#10/10/2019#, C_Anagrafe.Carriera.DataCalcolo_Ricostruzione)
+        Assert.Equal(26, C_Anagrafe.Carriera.CodiceMansione_Ricostruzione)
+        Assert.True(CBool(Dato("PossessoTitolo")))
+        Assert.Equal(220, CInt(Dato("CodiceMotivazione")))
+        Assert.Equal(12, CInt(Dato("MesiUtili_Carriera")))
+    End Sub
+
+    ''' <summary>
+    ''' An interruption inside a service is saved and taken off the net services; one in a year
+    ''' without services, or ending before it starts, is refused with the program's message and
+    ''' removed, as ControllaDateDetratte_Servizi does.
+    ''' </summary>
+    <Fact>
+    Public Sub InterruzioneFuoriDaiServiziRifiutata()
+        Try
+            Interruzioni()
+        Finally
+            CancellaDipendente("T10B")
+        End Try
+    End Sub
+
+    Private Sub Interruzioni()
+        CaricaDipendente("T10B")
+        Assert.Empty(Messaggi(Sub() Principale.InserisciServizioDetratto("T10B", #2/1/2018#, #2/15/2018#)))
+        Assert.Equal(4, C_Servizi_Prestati.TabDateServiziNetti.Rows.Count)
+
+        Assert.Contains("Errore nei dati detratti", Assert.Single(Messaggi(Sub() Principale.InserisciServizioDetratto("T10B", #3/1/2020#, #3/10/2020#))))
+        Assert.Contains("successiva", Assert.Single(Messaggi(Sub() Principale.InserisciServizioDetratto("T10B", #5/15/2018#, #5/1/2018#))))
+
+        DsArchivi.ServiziDetratti.Clear()
+        DaServiziDetratti.Fill(DsArchivi, "ServiziDetratti")
+        Dim Rimasta As DataRow = Assert.Single(DsArchivi.ServiziDetratti.Select("CodiceLavoratore = 'T10B'"))
+        Assert.Equal(#2/1/2018#, Rimasta("DataInizio"))
+        Assert.Equal(2017, CInt(Rimasta("CodiceAnno")))
+    End Sub
+
+End Class
