@@ -42,8 +42,8 @@ Partial Class MdiInizio
     End Function
 
     ''' <summary>
-    ''' Adds the employee's dato utile of the year and mansione (the other values at their
-    ''' defaults, to be given in the grid) and saves it.
+    ''' Adds the employee's dato utile of the year and mansione (the title as its dates give it,
+    ''' the other values at their defaults, to be given in the grid) and saves it.
     ''' </summary>
     Friend Sub InserisciDatoUtile(Codice As String, CodiceAnno As Integer, Mansione As Integer)
         If DsArchivi.DatiUtili.Select("CodiceLavoratore = '" & Codice & "' and CodiceAnno = " & CodiceAnno & " and CodiceMansione = " & Mansione).Length > 0 Then
@@ -60,6 +60,10 @@ Partial Class MdiInizio
         Riga("CodiceMansione") = Mansione
         Riga("CodiceTipoScuola") = "ScSta"
         DsArchivi.DatiUtili.Rows.Add(Riga)
+        ' The title held from the dates of DateCarriera 201/202, as for the other years.
+        Dim DataElementare, DataMedia As Date
+        TrovaDatePossessotitolo(Codice, DataElementare, DataMedia)
+        AggiornaPossessoTitolo(Codice, DataElementare, DataMedia)
         SalvaDatiUtili()
     End Sub
 

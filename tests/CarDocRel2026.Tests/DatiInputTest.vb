@@ -108,6 +108,8 @@ Public Class DatiInputTest
         Principale.SalvaDateTitoloStudio("T10A", #7/15/2015#, Date.MaxValue)
         Principale.SalvaDataRicostruzione("T10A", #10/10/2019#, 26)
         Assert.Single(DsArchivi.DateCarriera.Select("CodiceLavoratore = 'T10A' and CodiceMotivazione = 201"))
+        Principale.InserisciDatoUtile("T10A", 2018, 26)
+        Assert.True(CBool(DsArchivi.DatiUtili.Select("CodiceLavoratore = 'T10A' and CodiceAnno = 2018")(0)("PossessoTitolo")))
 
         DsArchivi.DateCarriera.Clear()
         DaDateCarriera.Fill(DsArchivi, "DateCarriera")
