@@ -49,6 +49,10 @@ Public Class ClsStampePreruolo
                            " Dati Utili Forniti"
                         .DefaultPageSettings.Landscape = False
                         AddHandler StampaTabella.PrintPage, AddressOf StampaDatiUtiliPreruoloForniti_StampaPagina
+                    Case "TotaliServiziPreruolo"
+                        .DocumentName = DatiAnagrafe.Cognome & " " & DatiAnagrafe.Nome & "     -   Stampa Totali Servizi Preruolo"
+                        .DefaultPageSettings.Landscape = False
+                        AddHandler StampaTabella.PrintPage, AddressOf StampaTotaliServiziPreruolo_StampaPagina
                     Case Else
                         ' An unmatched name sets DatoErrore and returns before any handler is
                         ' hooked or the preview shown.
@@ -1716,6 +1720,21 @@ Public Class ClsStampePreruolo
         End Try
         Return True
     End Function
+    ''' <summary>
+    ''' One page: the first-page header, then the C_Servizi_Prestati totals drawn by
+    ''' StampaTotaliServiziPreruolo.
+    ''' </summary>
+    Private Sub StampaTotaliServiziPreruolo_StampaPagina(sender As Object, e As PrintPageEventArgs)
+        Try
+            StampaTabella.DefaultPageSettings = DocumentoCampione.DefaultPageSettings
+            Dim YINCor As Integer = FoglioStampa.PosiYIn + 180
+            StampaInizioReportPagina1("  Totali Servizi Preruolo", "", e)
+            StampaTotaliServiziPreruolo(TabellaDati, YINCor, FoglioStampa.PosiYFin - 100, e)
+            e.HasMorePages = False
+        Catch ex As Exception
+            MostraErrore(ex, "Stampa Totali")
+        End Try
+    End Sub
     ''' <summary>
     ''' Prints a totals grid with one column per kind of day count and one row each for years,
     ''' months and days. YIN is ByRef and is moved below the grid on success; on failure it is left

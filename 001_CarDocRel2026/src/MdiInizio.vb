@@ -108,7 +108,7 @@ localerror:
 
 
     End Sub
-    Private Sub EldazaMnuImpostaPagina_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub EldazaMnuImpostaPagina_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MnuImpostaPagina.Click
         ' The dialog needs a document to show and edit its settings.
         PgImpostaPagina.Document = DocumentoCampione
         PgImpostaPagina.AllowPrinter = True

@@ -268,6 +268,41 @@ Module VbStampaFunzioni
             .Nometabella = "ServiziNettiPrestati"
         End With
     End Sub
+    ''' <summary>
+    ''' The services after the recalculation, overlaps removed (the gross table, not the net one
+    ''' of Stampa_ServiziNettiPrestati).
+    ''' </summary>
+    Friend Sub Stampa_ServiziRicalcolati(Optional ByVal _FlagStampaDiretta As Boolean = False)
+        VbAvvioCarriera.C_Servizi_Prestati.Calcola(1900)
+        Dim Rptstampa As New ClsStampaServizi
+        With Rptstampa
+            .FlagStampaDiretta = _FlagStampaDiretta
+            .TabellaDati = VbAvvioCarriera.C_Servizi_Prestati.TabServiziLordi_Ricalcolati
+            .Nometabella = "ServiziRicalcolati"
+        End With
+    End Sub
+    ''' <summary>
+    ''' The interruptions (ServiziDetratti) of the current employee, in date order.
+    ''' </summary>
+    Friend Sub Stampa_ServiziDetratti(Optional ByVal _FlagStampaDiretta As Boolean = False)
+        Dim Vista As New DataView(VbAvvioCarriera.DsArchivi.ServiziDetratti)
+        Vista.RowFilter = "CodiceLavoratore = '" & VbAvvioCarriera.C_Anagrafe.CodiceDipende & "'"
+        Vista.Sort = "DataInizio ASC"
+        Dim Rptstampa As New ClsStampaServizi
+        With Rptstampa
+            .FlagStampaDiretta = _FlagStampaDiretta
+            .TabellaDati = Vista.ToTable
+            .Nometabella = "ServiziDetratti"
+        End With
+    End Sub
+    ''' <summary>
+    ''' The pre-role totals that C_Servizi_Prestati.Calcola leaves in its Giorni fields.
+    ''' </summary>
+    Friend Sub Stampa_TotaliPreruolo()
+        VbAvvioCarriera.C_Servizi_Prestati.Calcola(1900)
+        Dim Rptstampa As New ClsStampePreruolo
+        Rptstampa.Nometabella = "TotaliServiziPreruolo"
+    End Sub
     Friend Sub Stampa_DatiUtili_Calcolati(Optional ByVal _FlagStampaDiretta As Boolean = False)
         Dim Rptstampa As New ClsStampaServizi
         ' The sort is set on the shared DefaultView before ToTable, so the copy comes out
@@ -427,7 +462,7 @@ Module VbStampaFunzioni
         Dim UsaPreview As Boolean = True
         Try
             If UsaPreview = True Then
-                Dim ppd As New System.Windows.Forms.PrintPreviewDialog
+                Dim ppd As New ClsPrintPreviewDialogSelectPrinter
                 With ppd
                     .Document = VbStampaFunzioni.DocumentoStampa
                     ' Shows two pages side by side in the preview.
