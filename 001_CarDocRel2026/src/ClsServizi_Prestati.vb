@@ -234,6 +234,7 @@ Public Class ClsServizi_Prestati
                 Return False
             End If
             CalcolaDatiUtili_Ricalcolati()
+            CalcoliGiorniFattiNel2013()
 
         Catch ex As Exception
             MostraErrore(ex, "", "Calcola Servizi")
@@ -591,13 +592,13 @@ Public Class ClsServizi_Prestati
 #End Region
 #Region "Calcolo Parametri aiuto"
     ''' <summary>
-    ''' Counts the net service days inside calendar year 2013. Only netti rows with Utile_Carriera
+    ''' Counts the net service days inside calendar year 2013. Only netti rows with Valido_Carriera
     ''' true are used, and only from school years 2012 and 2013, because only those two can overlap
     ''' that calendar year. A cast failure, such as a null date, sets the result to 0 with no
     ''' message; any other exception is shown and also gives 0.
     ''' </summary>
     Private Sub CalcoliGiorniFattiNel2013()
-        Dim _Filtro As String = "Utile_Carriera = 'True' and (CodiceAnno = '2012' or CodiceAnno = '2013')"
+        Dim _Filtro As String = "Valido_Carriera = 'True' and (CodiceAnno = '2012' or CodiceAnno = '2013')"
 
         Dim _NumMesi As Integer = 0
         Dim _NumGiorni As Integer = 0

@@ -1,0 +1,194 @@
+Imports System.Drawing
+Imports System.Drawing.Printing
+Imports System.Reflection
+
+''' <summary>
+''' The Stampa menus of MdiInizio (issue 12), clicked as the user clicks them: each print opens
+''' ClsPrintPreviewDialogSelectPrinter, whose document is rendered here with a
+''' PreviewPrintController; the table rows on its pages are counted from their rules.
+''' </summary>
+Public Class StampaTest
+
+    ''' <summary>
+    ''' A religion teacher (role 27, 18 hours, state school) with his services (start/end pairs),
+    ''' interruptions, title date and one dato utile for each school year, saved through the
+    ''' program's adapters and read as the program reads an employee.
+    ''' </summary>
+    Private Sub CreaDipende(Codice As String, Servizi As Date(), Detratti As Date())
+        AvviaDati()
+        ImpostaDocumentoCampione()
+        If DsArchivi.Anagrafe.Rows.Find(Codice) Is Nothing Then
+            Dim Dip As DataRow = DsArchivi.Anagrafe.NewRow
+            Dip("CodiceLavoratore") = Codice : Dip("Cognome") = "Prova" : Dip("Nome") = Codice
+            Dip("DataNascita") = #3/15/1980# : Dip("Sesso") = "M" : Dip("CodiceMansioneImmissione") = 27
+            DsArchivi.Anagrafe.Rows.Add(Dip)
+            ' Saved first: accepting the employee's row accepts his rows too (AcceptRejectRule).
+            CnArcDip.Open()
+            DaAnagrafe.Update(DsArchivi.Anagrafe)
+            For I As Integer = 0 To Servizi.Length - 1 Step 2
+                Dim Anno As Integer = If(Servizi(I).Month >= 9, Servizi(I).Year, Servizi(I).Year - 1)
+                Dim Servizio As DataRow = DsArchivi.ServiziPreruolo.NewRow
+                Servizio("CodiceLavoratore") = Codice : Servizio("Numero_Riga") = I \ 2 + 1 : Servizio("NumeroRiga") = I \ 2 + 1
+                Servizio("CodiceTipoNomina") = "SupTe" : Servizio("CodiceMansione") = 27
+                Servizio("DataInizio") = Servizi(I) : Servizio("DataFine") = Servizi(I + 1)
+                Servizio("OrarioSvolto") = 18 : Servizio("OrarioMansione") = 18 : Servizio("CodiceTipoScuola") = "ScSta"
+                Servizio("PossessoTitolo") = True : Servizio("RagioniStrutturali") = False
+                Servizio("CodiceAnno") = Anno : Servizio("AnnoScolastico") = Anno & "/" & (Anno + 1)
+                Servizio("Anni") = 0 : Servizio("Mesi") = 0 : Servizio("Giorni") = 0 : Servizio("GiorniComplessiviTraleDueDate") = 0
+                DsArchivi.ServiziPreruolo.Rows.Add(Servizio)
+                If DsArchivi.DatiUtili.Select("CodiceLavoratore = '" & Codice & "' AND CodiceAnno = " & Anno).Length = 0 Then
+                    Dim Dato As DataRow = DsArchivi.DatiUtili.NewRow
+                    Dato("CodiceLavoratore") = Codice : Dato("Numero_Riga") = I \ 2 + 1 : Dato("NumeroRiga") = I \ 2 + 1
+                    Dato("CodiceAnno") = Anno : Dato("CodiceMansione") = 27 : Dato("CodiceMotivazione") = 100
+                    Dato("GiorniComplessivi") = 180 : Dato("GiorniTotIncarichi") = 180 : Dato("OrarioSvolto") = 18
+                    Dato("ScuolaStatale") = True : Dato("PossessoTitolo") = True : Dato("CodiceTipoScuola") = "ScSta"
+                    DsArchivi.DatiUtili.Rows.Add(Dato)
+                End If
+            Next
+            Dim Titolo As DataRow = DsArchivi.DateCarriera.NewRow
+            Titolo("CodiceLavoratore") = Codice : Titolo("CodiceMotivazione") = 202
+            Titolo("DataCorrente") = #7/1/2010# : Titolo("CodiceMansione") = 27
+            DsArchivi.DateCarriera.Rows.Add(Titolo)
+            For I As Integer = 0 To Detratti.Length - 1 Step 2
+                Dim Anno As Integer = If(Detratti(I).Month >= 9, Detratti(I).Year, Detratti(I).Year - 1)
+                Dim Detratto As DataRow = DsArchivi.ServiziDetratti.NewRow
+                Detratto("CodiceLavoratore") = Codice : Detratto("Numero_Riga") = I \ 2 + 1 : Detratto("NumeroRiga") = I \ 2 + 1
+                Detratto("DataInizio") = Detratti(I) : Detratto("DataFine") = Detratti(I + 1)
+                Detratto("CodiceMotivazione") = 350 : Detratto("CodiceAnno") = Anno : Detratto("AnnoScolastico") = Anno & "/" & (Anno + 1)
+                Detratto("Anni") = 0 : Detratto("Mesi") = 0 : Detratto("Giorni") = 0 : Detratto("GiorniComplessiviTraleDueDate") = 0
+                DsArchivi.ServiziDetratti.Rows.Add(Detratto)
+            Next
+            DaServiziPreRuolo.Update(DsArchivi.ServiziPreruolo)
+            DaServiziDetratti.Update(DsArchivi.ServiziDetratti)
+            DaDatiUtili.Update(DsArchivi, "DatiUtili")
+            DaDateCarriera.Update(DsArchivi.DateCarriera)
+            CnArcDip.Close()
+        End If
+        Dim Letto As Boolean
+        Dim Messaggi As New List(Of String)
+        Anteprime(Sub() Letto = LeggeBdsDipende(Codice), Messaggi)
+        Assert.True(Letto)
+        Assert.Equal("", String.Join("|", Messaggi))
+    End Sub
+
+    ''' <summary>
+    ''' Runs a job; each preview it opens is rendered with a PreviewPrintController (with the
+    ''' preview's own page settings) and closed, and each message box is closed and its text kept.
+    ''' </summary>
+    Private Function Anteprime(Lavoro As Action, Optional Messaggi As List(Of String) = Nothing) As List(Of PreviewPageInfo())
+        Dim Pagine As New List(Of PreviewPageInfo())
+        Using Orologio As New Timer With {.Interval = 50}
+            AddHandler Orologio.Tick,
+                Sub()
+                    For Each Finestra As Form In Application.OpenForms.Cast(Of Form).ToList
+                        If TypeOf Finestra Is ClsPrintPreviewDialogSelectPrinter AndAlso Finestra.Visible Then
+                            Dim Documento As PrintDocument = CType(Finestra, ClsPrintPreviewDialogSelectPrinter).Document
+                            Dim Controllore As New PreviewPrintController
+                            Dim Precedente As PrintController = Documento.PrintController
+                            Documento.PrintController = Controllore
+                            Documento.Print()
+                            Documento.PrintController = Precedente
+                            Pagine.Add(Controllore.GetPreviewPageInfo)
+                            Finestra.Close()
+                        ElseIf Finestra.GetType.Name = "MessageBoxForm" Then
+                            Dim Campo As FieldInfo = Finestra.GetType.GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
+                            Messaggi?.Add(If(Campo Is Nothing, Finestra.Text, CStr(Campo.GetValue(Finestra))))
+                            Finestra.Close()
+                        End If
+                    Next
+                End Sub
+            Orologio.Start()
+            Lavoro()
+        End Using
+        Return Pagine
+    End Function
+
+    ''' <summary>The one page of the one preview a menu item opens.</summary>
+    Private Function Pagina(Voce As ToolStripMenuItem) As PreviewPageInfo
+        Dim Messaggi As New List(Of String)
+        Dim Pagine As List(Of PreviewPageInfo()) = Anteprime(Sub() Voce.PerformClick(), Messaggi)
+        Assert.Empty(Messaggi)
+        Return Assert.Single(Assert.Single(Pagine))
+    End Function
+
+    ''' <summary>
+    ''' The y of the horizontal rules running across a third of the page or more: the frames of
+    ''' the header and of the table, one more for each table row.
+    ''' </summary>
+    Private Function Righe(Pagina As PreviewPageInfo) As List(Of Integer)
+        Dim Immagine As Bitmap = CType(Pagina.Image, Bitmap)
+        Dim Linee As New List(Of Integer)
+        Dim Precedente As Boolean = False
+        For Y As Integer = 0 To Immagine.Height - 1
+            Dim Scuri As Integer = 0
+            For X As Integer = 0 To Immagine.Width - 1 Step 2
+                If Immagine.GetPixel(X, Y).GetBrightness < 0.6 Then Scuri += 1
+            Next
+            Dim Linea As Boolean = Scuri * 2 > Immagine.Width / 3
+            If Linea AndAlso Not Precedente Then Linee.Add(Y)
+            Precedente = Linea
+        Next
+        Return Linee
+    End Function
+
+    Private Function Principale() As MdiInizio
+        Return CarDocRel_2026.My.MyProject.Forms.MdiInizio
+    End Function
+
+    ''' <summary>
+    ''' The same prints for two employees: the rows each page shows are his own (four services
+    ''' in three school years, one overlapping; two interruptions) against one service and one
+    ''' interruption; the dati utili pages are landscape, the others portrait.
+    ''' </summary>
+    <Fact>
+    Public Sub StampeDalleRigheDelDipendente()
+        Dim Stampe As ToolStripMenuItem() = {Principale.MnuStampaServiziPreruoloForniti, Principale.MnuStampaServiziPreruoloRicalcolati,
+            Principale.MnuStampaInterruzioni, Principale.MnuStampaDatiUtiliForniti, Principale.MnuStampaDatiUtiliCalcolati}
+        Dim Pagine As New Dictionary(Of String, PreviewPageInfo())
+        CreaDipende("T12UNO", {#10/1/2016#, #6/30/2017#}, {#1/10/2017#, #2/20/2017#})
+        Pagine("T12UNO") = Stampe.Select(Function(Voce) Pagina(Voce)).ToArray
+        CreaDipende("T12TRE", {#9/15/2015#, #6/30/2016#, #10/1/2016#, #12/22/2016#, #12/1/2016#, #6/10/2017#, #9/12/2017#, #6/30/2018#},
+                    {#1/10/2016#, #2/20/2016#, #2/1/2018#, #3/15/2018#})
+        Pagine("T12TRE") = Stampe.Select(Function(Voce) Pagina(Voce)).ToArray
+
+        CancellaDipende("T12UNO")
+        CancellaDipende("T12TRE")
+        Dim RigheInPiu As Integer() = Enumerable.Range(0, Stampe.Length).Select(
+            Function(I) Righe(Pagine("T12TRE")(I)).Count - Righe(Pagine("T12UNO")(I)).Count).ToArray
+        ' Forniti: 4 services against 1; Ricalcolati: 5 periods (the overlap is one of its own)
+        ' against 1; Interruzioni: 2 against 1; dati utili forniti and calcolati: 3 school years
+        ' against 1.
+        Assert.Equal({3, 4, 1, 2, 2}, RigheInPiu)
+        For I As Integer = 0 To Stampe.Length - 1
+            Dim Orizzontale As Boolean = Stampe(I).OwnerItem Is Principale.MnuStampaDatiUtiliPreruolo
+            Assert.Equal(Orizzontale, Pagine("T12TRE")(I).Image.Width > Pagine("T12TRE")(I).Image.Height)
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' The totals page; the margins set on DocumentoCampione (Imposta Pagina) move the next
+    ''' print; the sample sheet of the hidden Stampa menu prints its grid.
+    ''' </summary>
+    <Fact>
+    Public Sub TotaliMarginiEFoglioCampione()
+        CreaDipende("T12TOT", {#9/1/2012#, #6/30/2013#, #9/1/2013#, #6/30/2014#}, {})
+        Dim Totali As List(Of Integer) = Righe(Pagina(Principale.MnuStampaTotaliPreruolo))
+        Assert.True(Totali.Count >= 6)
+        ' The totals it prints: of the 600 valid days (two school years of 10 months), those of
+        ' the calendar year 2013 (January-June and September-December, 6 + 4 months) are the
+        ' blocked period, taken off in the Totale column.
+        Assert.Equal(600, C_Servizi_Prestati.GiorniTotValidi)
+        Assert.Equal(300, C_Servizi_Prestati.GiorniTotDaDetrarre2013)
+
+        Dim Prima As Integer = Righe(Pagina(Principale.MnuStampaInterruzioni))(0)
+        DocumentoCampione.DefaultPageSettings.Margins.Top += 100
+        Try
+            Assert.Equal(Prima + 100, Righe(Pagina(Principale.MnuStampaInterruzioni))(0))
+        Finally
+            DocumentoCampione.DefaultPageSettings.Margins.Top -= 100
+        End Try
+
+        Assert.True(Righe(Pagina(Principale.FoglioCampioneToolStripMenuItem)).Count > 20)
+        CancellaDipende("T12TOT")
+    End Sub
+End Class
