@@ -7,18 +7,15 @@ Module VbGestioneArchivi
         Dim CodFin As String
         Dim _Cognome, _Nome As String
 
-        ' Because the parameter is ByRef, a writable argument is rewritten too, so
-        ' C_Anagrafe.Cognome and C_Anagrafe.Nome lose their spaces, apostrophes and dots before
-        ' the initials are taken below.
         _Cognome = EliminaApostrofoDaNome(C_Anagrafe.Cognome)
         _Nome = EliminaApostrofoDaNome(C_Anagrafe.Nome)
         ' Returns False with an empty code when the cleaned surname and name are both empty.
         If (_Cognome & _Nome).Length <= 0 Then _CodiceTrovato = "" : Return False
-        CodAlfanum = C_Anagrafe.Cognome.First
+        CodAlfanum = _Cognome.First
         ' An empty Nome makes First throw. The Try leaves CodAlfanum with only the surname
         ' initial, and the loop below pads it.
         Try
-            CodAlfanum &= C_Anagrafe.Nome.First
+            CodAlfanum &= _Nome.First
         Catch ex As Exception
         End Try
 
@@ -31,9 +28,9 @@ Module VbGestioneArchivi
             If CodAlfanum.Length > 2 Then
                 CodAlfanum = CodAlfanum.Substring(1)
             ElseIf CodAlfanum.Length < 2 Then
-                If C_Anagrafe.Cognome.Length > 2 Then
+                If _Cognome.Length > 2 Then
                     ContLetter += 1
-                    CodAlfanum &= C_Anagrafe.Cognome.Substring(ContLetter, 1)
+                    CodAlfanum &= _Cognome.Substring(ContLetter, 1)
                 End If
             End If
         End While
@@ -77,7 +74,7 @@ Module VbGestioneArchivi
     End Function
 
     ' metodo che elimina apostrofi, punti e spazio da nome passato, ritorna il nome senza errori
-    Private Function EliminaApostrofoDaNome(ByRef _DatoCorrente As String) As String
+    Private Function EliminaApostrofoDaNome(ByVal _DatoCorrente As String) As String
         Dim _Nome = _DatoCorrente
         Try
             _DatoCorrente = _DatoCorrente.Replace(" ", "")

@@ -712,6 +712,8 @@ Label1:
                 ' CodiceDipendePredefinito.
                 C_Anagrafe.CodiceDipende = CodiceDipendePredefinito
                 BdsAnagrafe.AddNew()
+                ' Mono's BindingSource.AddNew stays on the current row; Current must be the new one.
+                BdsAnagrafe.Position = BdsAnagrafe.Count - 1
                 BdsAnagrafe.Current("CodiceLavoratore") = CodiceDipendePredefinito
             End If
             ' The other classes are aligned to the current employee only in this branch.

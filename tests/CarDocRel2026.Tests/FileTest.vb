@@ -1,0 +1,144 @@
+Imports System.Reflection
+
+Public Class FileTest
+    Implements IDisposable
+
+    ''' <summary>The employees a test saved: removed afterwards, the archive is left empty.</summary>
+    Private ReadOnly Salvati As New List(Of String)
+
+    Private ReadOnly Property Principale As MdiInizio
+        Get
+            Return CarDocRel_2026.My.MyProject.Forms.MdiInizio
+        End Get
+    End Property
+
+    ''' <summary>
+    ''' Runs Azione answering every message box it shows with OK; gives back their texts.
+    ''' </summary>
+    Private Shared Function Messaggi(Azione As Action) As List(Of String)
+        Dim Testi As New List(Of String)
+        Using Orologio As New Timer With {.Interval = 100}
+            AddHandler Orologio.Tick,
+                Sub()
+                    For Each Finestra As Form In Application.OpenForms.Cast(Of Form).ToArray()
+                        If Finestra.GetType.Name <> "MessageBoxForm" Then Continue For
+                        Testi.Add(String.Join(" ", From Campo In Finestra.GetType.GetFields(BindingFlags.NonPublic Or BindingFlags.Instance)
+                                                   Where Campo.FieldType Is GetType(String)
+                                                   Select CStr(Campo.GetValue(Finestra))))
+                        Finestra.DialogResult = DialogResult.OK
+                    Next
+                End Sub
+            Orologio.Start()
+            Azione()
+        End Using
+        Return Testi
+    End Function
+
+    ''' <summary>
+    ''' File > Nuovo, the data typed into FrmAnagrafe and confirmed; gives back the confirmation.
+    ''' </summary>
+    Private Function Nuovo(Codice As String, Cognome As String, Nome As String) As Boolean
+        Principale.NuovoDipende()
+        Using Frm As New FrmAnagrafe
+            Frm.AggiornaControlli()
+            Frm.TxtCodice.Text = Codice
+            Frm.TxtCognome.Text = Cognome
+            Frm.TxtNome.Text = Nome
+            Frm.CmbMansione.SelectedValue = CShort(22)
+            Frm.MtxtDataNascita.Text = "15/03/1970"
+            Frm.MtxtDataImmissioneGiuridica.Text = "01/09/2016"
+            Frm.MtxtDataImmissioneEconomica.Text = "01/09/2017"
+            Return Frm.MemorizzaDati()
+        End Using
+    End Function
+
+    ''' <summary>File > Salva; the saved employee is noted for removal.</summary>
+    Private Function Salva() As Boolean
+        If Not Principale.SalvaDipende() Then Return False
+        Salvati.Add(C_Anagrafe.CodiceDipende)
+        Return True
+    End Function
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        BdsAnagrafe.CancelEdit()
+        For Each Codice In Salvati
+            CancellaDipende(Codice)
+        Next
+    End Sub
+
+    ''' <summary>Reads the archive again, as a new start does.</summary>
+    Private Sub Riavvia()
+        For Each Tabella In {"ServiziDetratti", "DateCarriera", "DatiUtili", "ServiziPreruolo", "Anagrafe"}
+            DsArchivi.Tables(Tabella).Clear()
+        Next
+        CaricaDsArchivi()
+    End Sub
+
+    <Fact>
+    Public Sub NuovoSalvatoERiletto()
+        AvviaDati()
+        Assert.True(Nuovo("T8A0001", "D'Amico", "Anna Maria"))
+        Assert.True(Salva())
+        ' Without a code, the save gives one from the initials; the employee saved before stays.
+        Assert.True(Nuovo("", "Bianchi", "Luca"))
+        Assert.True(Salva())
+        Dim CodiceBianchi As String = C_Anagrafe.CodiceDipende
+        Assert.StartsWith("BL", CodiceBianchi)
+        Assert.Equal(7, CodiceBianchi.Length)
+
+        Riavvia()
+        Assert.Null(DsArchivi.Anagrafe.FindByCodiceLavoratore(CodiceDipendePredefinito))
+        Assert.True(Principale.LeggeDipende("t8a0001"))
+        Assert.Equal({"T8A0001", "D'Amico", "Anna Maria"}, {C_Anagrafe.CodiceDipende, C_Anagrafe.Cognome, C_Anagrafe.Nome})
+        Assert.Equal(22, C_Anagrafe.CodiceMansioneRicostruzione)
+        Assert.Equal({#3/15/1970#, #9/1/2016#, #9/1/2017#}, {C_Anagrafe.DataNascita, C_Anagrafe.DataImmissioneGiuridica, C_Anagrafe.DataImmissioneEconomica})
+        Assert.True(Principale.LeggeDipende(CodiceBianchi))
+        Assert.Equal("Bianchi", C_Anagrafe.Cognome)
+    End Sub
+
+    <Fact>
+    Public Sub SalvaConNomeCopiaIlDipendente()
+        AvviaDati()
+        Assert.True(Nuovo("T8B0001", "Verdi", "Carla"))
+        Assert.True(Salva())
+        ' His elementary title date (DateCarriera 201) goes with him to the copy.
+        Dim Titolo As DataRow = DsArchivi.DateCarriera.NewRow()
+        Titolo("CodiceLavoratore") = "T8B0001"
+        Titolo("CodiceMotivazione") = 201
+        Titolo("DataCorrente") = #7/10/2005#
+        DsArchivi.DateCarriera.Rows.Add(Titolo)
+        DaDateCarriera.Update(DsArchivi, "DateCarriera")
+
+        Assert.True(Principale.SalvaDipendeConNome("t8b0002"))
+        Salvati.Add("T8B0002")
+        Assert.Equal("T8B0002", C_Anagrafe.CodiceDipende)
+        Riavvia()
+        For Each Codice In {"T8B0001", "T8B0002"}
+            Assert.True(Principale.LeggeDipende(Codice))
+            Assert.Equal("Verdi", C_Anagrafe.Cognome)
+            Assert.Equal(#7/10/2005#, C_Anagrafe.DataInizioPossessoTitoloElementare)
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub RifiutiDelMenuFile()
+        AvviaDati()
+        Assert.True(Nuovo("T8C0001", "Neri", "Ugo"))
+        Assert.True(Salva())
+
+        ' Nuovo: a code already in the archive is refused by the form.
+        Assert.Contains("già in archivio", Assert.Single(Messaggi(Sub() Assert.False(Nuovo("T8C0001", "Gialli", "Eva")))))
+        ' Salva: an empty surname is refused and nothing is saved.
+        Assert.True(Nuovo("T8C0002", "", "Eva"))
+        Assert.Contains("Manca il Cognome", Assert.Single(Messaggi(Sub() Assert.False(Salva()))))
+        Assert.Null(DsArchivi.Anagrafe.FindByCodiceLavoratore("T8C0002"))
+        ' Leggi: an unknown code is refused; the current employee stays.
+        Assert.True(Principale.LeggeDipende("T8C0001"))
+        Assert.Contains("non è in archivio", Assert.Single(Messaggi(Sub() Assert.False(Principale.LeggeDipende("T8C0009")))))
+        Assert.Equal("T8C0001", C_Anagrafe.CodiceDipende)
+        ' Salva con nome: a code not of 7 characters, or one already used, is refused.
+        Assert.Contains("errato", Assert.Single(Messaggi(Sub() Assert.False(Principale.SalvaDipendeConNome("T8C01")))))
+        Assert.Contains("presente", Assert.Single(Messaggi(Sub() Assert.False(Principale.SalvaDipendeConNome("T8C0001")))))
+        Assert.Equal(1, DsArchivi.Anagrafe.Select("CodiceLavoratore like 'T8C*'").Length)
+    End Sub
+End Class
