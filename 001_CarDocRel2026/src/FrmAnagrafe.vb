@@ -16,6 +16,7 @@ Public Class FrmAnagrafe
         If Me.Visible = False Then Exit Sub
         AggiornaControlli()
         AggiornaEtichette()
+        Me.ActiveControl = TxtCodice
     End Sub
 
     ''' <summary>Mostra nei controlli i dati del dipendente corrente.</summary>
