@@ -1,4 +1,5 @@
 Imports Mono.Data.Sqlite
+Imports System.Reflection
 
 ' The tests share the program's module state, so they run one at a time.
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
@@ -28,6 +29,28 @@ Friend Module Avvio
             End Using
         End Using
         Return FileArchivio
+    End Function
+
+    ''' <summary>
+    ''' Runs Azione answering every message box it shows with Risposta; gives back their texts.
+    ''' </summary>
+    Friend Function Messaggi(Azione As Action, Optional Risposta As DialogResult = DialogResult.OK) As List(Of String)
+        Dim Testi As New List(Of String)
+        Using Orologio As New Timer With {.Interval = 100}
+            AddHandler Orologio.Tick,
+                Sub()
+                    For Each Finestra As Form In Application.OpenForms.Cast(Of Form).ToArray()
+                        If Finestra.GetType.Name <> "MessageBoxForm" Then Continue For
+                        Testi.Add(String.Join(" ", From Campo In Finestra.GetType.GetFields(BindingFlags.NonPublic Or BindingFlags.Instance)
+                                                   Where Campo.FieldType Is GetType(String)
+                                                   Select CStr(Campo.GetValue(Finestra))))
+                        Finestra.DialogResult = Risposta
+                    Next
+                End Sub
+            Orologio.Start()
+            Azione()
+        End Using
+        Return Testi
     End Function
 
     Friend Sub AvviaDati()

@@ -59,27 +59,6 @@ Public Class DatiInputTest
         Return CarDocRel_2026.My.MyProject.Forms.MdiInizio
     End Function
 
-    ''' <summary>
-    ''' Runs Azione closing every message box it shows; gives back their texts.
-    ''' </summary>
-    Private Shared Function Messaggi(Azione As Action) As List(Of String)
-        Dim Testi As New List(Of String)
-        Using Orologio As New Timer With {.Interval = 100}
-            AddHandler Orologio.Tick,
-                Sub()
-                    For Each Finestra As Form In Application.OpenForms.Cast(Of Form).ToArray()
-                        If Finestra.GetType.Name <> "MessageBoxForm" Then Continue For
-                        Testi.Add(String.Join(" ", From Campo In Finestra.GetType.GetFields(BindingFlags.NonPublic Or BindingFlags.Instance)
-                                                   Where Campo.FieldType Is GetType(String)
-                                                   Select CStr(Campo.GetValue(Finestra))))
-                        Finestra.DialogResult = DialogResult.OK
-                    Next
-                End Sub
-            Orologio.Start()
-            Azione()
-        End Using
-        Return Testi
-    End Function
 
     ''' <summary>
     ''' The title date (row 201) and the reconstruction date with its role (row 203) are read

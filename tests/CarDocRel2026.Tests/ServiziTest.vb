@@ -27,27 +27,6 @@ Public Class ServiziTest
         Assert.True(LeggeBdsDipende(Codice))
     End Sub
 
-    ''' <summary>
-    ''' Runs Azione answering every message box it shows with Risposta; gives back their texts.
-    ''' </summary>
-    Private Shared Function Messaggi(Azione As Action, Optional Risposta As DialogResult = DialogResult.OK) As List(Of String)
-        Dim Testi As New List(Of String)
-        Using Orologio As New Timer With {.Interval = 100}
-            AddHandler Orologio.Tick,
-                Sub()
-                    For Each Finestra As Form In Application.OpenForms.Cast(Of Form).ToArray()
-                        If Finestra.GetType.Name <> "MessageBoxForm" Then Continue For
-                        Testi.Add(String.Join(" ", From Campo In Finestra.GetType.GetFields(BindingFlags.NonPublic Or BindingFlags.Instance)
-                                                   Where Campo.FieldType Is GetType(String)
-                                                   Select CStr(Campo.GetValue(Finestra))))
-                        Finestra.DialogResult = Risposta
-                    Next
-                End Sub
-            Orologio.Start()
-            Azione()
-        End Using
-        Return Testi
-    End Function
 
     <Fact>
     Public Sub DateErrateRifiutate()
