@@ -564,15 +564,10 @@ Partial Public Class FrmServiziPrestati
     ''' C_Servizi_Prestati.Calcola for every school year of the employee, as LeggeBdsDipende runs it:
     ''' fills the recalculated services and the useful days of each year.
     ''' </summary>
-    Friend Function Ricalcola() As Boolean
-        C_Servizi_Prestati.CodiceDipende = C_Anagrafe.CodiceDipende
-        C_Servizi_Prestati.DataPossessoTitoloElementare = _DataPossessoTitoloElementare
-        C_Servizi_Prestati.DataPossessoTitoloMedia = _DataPossessoTitoloMedia
-        Dim Calcolato As Boolean = C_Servizi_Prestati.Calcola(1900)
-        If Not Calcolato Then MsgBar(C_Servizi_Prestati.DatoErrore, 0)
+    Private Sub Ricalcola()
+        If Not C_Servizi_Prestati.Calcola(1900) Then MsgBar(C_Servizi_Prestati.DatoErrore, 0)
         MostraServizio()
-        Return Calcolato
-    End Function
+    End Sub
 
     Private Sub CmdStampa_Click(sender As Object, e As EventArgs) Handles CmdStampa.Click
         If ConfermaRiga() Then Stampa_ServiziPrestati()
