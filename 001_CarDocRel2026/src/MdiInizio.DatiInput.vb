@@ -242,14 +242,12 @@ Partial Class MdiInizio
         If Not TabellaCambiata(DsArchivi.ServiziDetratti) Then Exit Sub
         Dim Cella As Point = GrdDateDetratte.CurrentCellAddress
         Dim Codice As String = C_Anagrafe.CodiceDipende
-        For Each Riga As DataRow In DsArchivi.ServiziDetratti.Select("CodiceLavoratore = '" & Codice & "'")
-            If Riga.RowState = DataRowState.Added Or Riga.RowState = DataRowState.Modified Then
-                Dim CodiceAnno As Integer = ValoreErratoP
-                Dim AnnoScolastico As String = ""
-                TrovaAnnoPerData(CDate(Riga("DataInizio")), Nothing, Nothing, CodiceAnno, AnnoScolastico)
-                Riga("CodiceAnno") = CodiceAnno
-                Riga("AnnoScolastico") = AnnoScolastico
-            End If
+        For Each Riga As DataRow In DsArchivi.ServiziDetratti.Select("CodiceLavoratore = '" & Codice & "'", "", DataViewRowState.Added Or DataViewRowState.ModifiedCurrent)
+            Dim CodiceAnno As Integer = ValoreErratoP
+            Dim AnnoScolastico As String = ""
+            TrovaAnnoPerData(CDate(Riga("DataInizio")), Nothing, Nothing, CodiceAnno, AnnoScolastico)
+            Riga("CodiceAnno") = CodiceAnno
+            Riga("AnnoScolastico") = AnnoScolastico
         Next
         C_Servizi_Prestati.CodiceDipende = Codice
         C_Servizi_Prestati.Calcola(1900)

@@ -1,5 +1,3 @@
-Imports System.Reflection
-
 ''' <summary>
 ''' The Dati Input jobs of MdiInizio (issue 10), through the routines their handlers call, on a
 ''' primary religion teacher (role 26) with a service in each of the school years 2016-2018.
@@ -8,32 +6,30 @@ Public Class DatiInputTest
 
     Private Sub CaricaDipendente(Codice As String)
         AvviaDati()
-        If DsArchivi.Anagrafe.FindByCodiceLavoratore(Codice) Is Nothing Then
-            Dim Anagrafe As DataRow = DsArchivi.Anagrafe.NewRow()
-            Anagrafe("CodiceLavoratore") = Codice
-            Anagrafe("Cognome") = "Rossi"
-            Anagrafe("Nome") = "Maria"
-            Anagrafe("CodiceMansioneImmissione") = 26
-            DsArchivi.Anagrafe.Rows.Add(Anagrafe)
-            ' Saved first: accepting the employee row accepts his rows too.
-            DaAnagrafe.Update(DsArchivi, "Anagrafe")
-            For Anno As Integer = 2016 To 2018
-                Dim Servizio As DataRow = DsArchivi.ServiziPreruolo.NewRow
-                Servizio("CodiceLavoratore") = Codice
-                Servizio("Numero_Riga") = Anno - 2015
-                Servizio("NumeroRiga") = Anno - 2015
-                Servizio("CodiceTipoNomina") = "IncAn"
-                Servizio("CodiceMansione") = 26
-                Servizio("DataInizio") = New Date(Anno, 9, 1)
-                Servizio("DataFine") = New Date(Anno + 1, 6, 30)
-                Servizio("OrarioSvolto") = 24
-                Servizio("CodiceTipoScuola") = "ScSta"
-                Servizio("CodiceAnno") = Anno
-                Servizio("AnnoScolastico") = Anno & "/" & (Anno + 1)
-                DsArchivi.ServiziPreruolo.Rows.Add(Servizio)
-            Next
-            DaServiziPreRuolo.Update(DsArchivi, "ServiziPreruolo")
-        End If
+        Dim Anagrafe As DataRow = DsArchivi.Anagrafe.NewRow()
+        Anagrafe("CodiceLavoratore") = Codice
+        Anagrafe("Cognome") = "Rossi"
+        Anagrafe("Nome") = "Maria"
+        Anagrafe("CodiceMansioneImmissione") = 26
+        DsArchivi.Anagrafe.Rows.Add(Anagrafe)
+        ' Saved first: accepting the employee row accepts his rows too.
+        DaAnagrafe.Update(DsArchivi, "Anagrafe")
+        For Anno As Integer = 2016 To 2018
+            Dim Servizio As DataRow = DsArchivi.ServiziPreruolo.NewRow
+            Servizio("CodiceLavoratore") = Codice
+            Servizio("Numero_Riga") = Anno - 2015
+            Servizio("NumeroRiga") = Anno - 2015
+            Servizio("CodiceTipoNomina") = "IncAn"
+            Servizio("CodiceMansione") = 26
+            Servizio("DataInizio") = New Date(Anno, 9, 1)
+            Servizio("DataFine") = New Date(Anno + 1, 6, 30)
+            Servizio("OrarioSvolto") = 24
+            Servizio("CodiceTipoScuola") = "ScSta"
+            Servizio("CodiceAnno") = Anno
+            Servizio("AnnoScolastico") = Anno & "/" & (Anno + 1)
+            DsArchivi.ServiziPreruolo.Rows.Add(Servizio)
+        Next
+        DaServiziPreRuolo.Update(DsArchivi, "ServiziPreruolo")
         Assert.Empty(Messaggi(Sub() Assert.True(LeggeBdsDipende(Codice))))
     End Sub
 
