@@ -2,7 +2,6 @@
 ' to SQLite (Mono.Data.Sqlite) after the Jet-only forms are rewritten (JetSql.vb); the
 ' parameters are bound by position to the "?" marks. "SELECT * INTO [Excel 8.0;Database=f].[s]"
 ' and reads of "[Sheet$]" on a workbook connection go to the Excel stand-in (JetExcel.vb).
-Imports System.ComponentModel
 Imports System.Data.Common
 Imports Mono.Data.Sqlite
 
@@ -10,7 +9,6 @@ Namespace Global.System.Data.OleDb
 
     Public NotInheritable Class OleDbCommand
         Inherits DbCommand
-        Implements ICloneable
 
         Private _commandText As String = ""
         Private _commandTimeout As Integer = 30
@@ -21,19 +19,11 @@ Namespace Global.System.Data.OleDb
         Private _updatedRowSource As UpdateRowSource = UpdateRowSource.Both
         Private _designTimeVisible As Boolean = True
 
-        Public Sub New()
-        End Sub
-
-        Public Sub New(ByVal cmdText As String)
-            CommandText = cmdText
-        End Sub
-
         Public Sub New(ByVal cmdText As String, ByVal connection As OleDbConnection)
             CommandText = cmdText
             _connection = connection
         End Sub
 
-        <DefaultValue("")>
         Public Overrides Property CommandText As String
             Get
                 Return _commandText
@@ -58,15 +48,6 @@ Namespace Global.System.Data.OleDb
             End Get
             Set(ByVal value As CommandType)
                 _commandType = value
-            End Set
-        End Property
-
-        Public Shadows Property Connection As OleDbConnection
-            Get
-                Return _connection
-            End Get
-            Set(ByVal value As OleDbConnection)
-                _connection = value
             End Set
         End Property
 
@@ -124,12 +105,8 @@ Namespace Global.System.Data.OleDb
         Public Overrides Sub Prepare()
         End Sub
 
-        Public Shadows Function CreateParameter() As OleDbParameter
-            Return New OleDbParameter()
-        End Function
-
         Protected Overrides Function CreateDbParameter() As DbParameter
-            Return CreateParameter()
+            Return New OleDbParameter()
         End Function
 
         Public Overrides Function ExecuteNonQuery() As Integer
@@ -157,25 +134,19 @@ Namespace Global.System.Data.OleDb
         End Function
 
         Public Shadows Function ExecuteReader() As OleDbDataReader
-            Return ExecuteReader(CommandBehavior.Default)
-        End Function
-
-        Public Shadows Function ExecuteReader(ByVal behavior As CommandBehavior) As OleDbDataReader
-            Return DirectCast(ExecuteDbDataReader(behavior), OleDbDataReader)
+            Return DirectCast(ExecuteDbDataReader(CommandBehavior.Default), OleDbDataReader)
         End Function
 
         ' The behaviour (KeyInfo, SchemaOnly ...) reaches SQLite, which is how Fill with
         ' MissingSchemaAction.AddWithKey and the command builder get the key columns.
         Protected Overrides Function ExecuteDbDataReader(ByVal behavior As CommandBehavior) As DbDataReader
             Dim cn As OleDbConnection = OpenConnection()
-            Dim closeConnection As Boolean = (behavior And CommandBehavior.CloseConnection) = CommandBehavior.CloseConnection
-            behavior = behavior And Not CommandBehavior.CloseConnection
             If cn.IsExcel Then
                 Dim t As DataTable = cn.ExcelWorkbook.ReadSheet(JetSql.ExcelSheetOf(_commandText))
-                Return New OleDbDataReader(t.CreateDataReader(), If(closeConnection, cn, Nothing))
+                Return New OleDbDataReader(t.CreateDataReader())
             End If
             Dim cmd As SqliteCommand = BuildSqliteCommand(cn, JetSql.Translate(_commandText))
-            Return New OleDbDataReader(cmd.ExecuteReader(behavior), If(closeConnection, cn, Nothing))
+            Return New OleDbDataReader(cmd.ExecuteReader(behavior))
         End Function
 
         Private Function OpenConnection() As OleDbConnection
@@ -189,7 +160,6 @@ Namespace Global.System.Data.OleDb
         End Function
 
         Private Function BuildSqliteCommand(ByVal cn As OleDbConnection, ByVal sql As String) As SqliteCommand
-            If _commandType = CommandType.TableDirect Then sql = "SELECT * FROM [" & sql & "]"
             Dim cmd As SqliteCommand = cn.SqliteConnection.CreateCommand()
             cmd.CommandText = sql
             cmd.CommandTimeout = _commandTimeout
@@ -202,18 +172,6 @@ Namespace Global.System.Data.OleDb
                 cmd.Parameters.Add(sp)
             Next
             Return cmd
-        End Function
-
-        Public Function Clone() As Object Implements ICloneable.Clone
-            Dim c As New OleDbCommand(_commandText, _connection)
-            c.CommandTimeout = _commandTimeout
-            c.CommandType = _commandType
-            c.UpdatedRowSource = _updatedRowSource
-            c.DbTransaction = _transaction
-            For Each p As OleDbParameter In _parameters
-                c.Parameters.Add(DirectCast(p.Clone(), OleDbParameter))
-            Next
-            Return c
         End Function
 
     End Class

@@ -8,47 +8,22 @@ Namespace Global.System.Data.OleDb
     Public NotInheritable Class OleDbCommandBuilder
         Inherits DbCommandBuilder
 
-        Public Sub New()
+        Public Sub New(ByVal adapter As OleDbDataAdapter)
             QuotePrefix = "["
             QuoteSuffix = "]"
-        End Sub
-
-        Public Sub New(ByVal adapter As OleDbDataAdapter)
-            Me.New()
             DataAdapter = adapter
         End Sub
 
-        Public Shadows Property DataAdapter As OleDbDataAdapter
-            Get
-                Return DirectCast(MyBase.DataAdapter, OleDbDataAdapter)
-            End Get
-            Set(ByVal value As OleDbDataAdapter)
-                MyBase.DataAdapter = value
-            End Set
-        End Property
-
         Public Shadows Function GetInsertCommand() As OleDbCommand
             Return DirectCast(MyBase.GetInsertCommand(), OleDbCommand)
-        End Function
-
-        Public Shadows Function GetInsertCommand(ByVal useColumnsForParameterNames As Boolean) As OleDbCommand
-            Return DirectCast(MyBase.GetInsertCommand(useColumnsForParameterNames), OleDbCommand)
         End Function
 
         Public Shadows Function GetUpdateCommand() As OleDbCommand
             Return DirectCast(MyBase.GetUpdateCommand(), OleDbCommand)
         End Function
 
-        Public Shadows Function GetUpdateCommand(ByVal useColumnsForParameterNames As Boolean) As OleDbCommand
-            Return DirectCast(MyBase.GetUpdateCommand(useColumnsForParameterNames), OleDbCommand)
-        End Function
-
         Public Shadows Function GetDeleteCommand() As OleDbCommand
             Return DirectCast(MyBase.GetDeleteCommand(), OleDbCommand)
-        End Function
-
-        Public Shadows Function GetDeleteCommand(ByVal useColumnsForParameterNames As Boolean) As OleDbCommand
-            Return DirectCast(MyBase.GetDeleteCommand(useColumnsForParameterNames), OleDbCommand)
         End Function
 
         Protected Overrides Sub ApplyParameterInfo(ByVal parameter As DbParameter, ByVal datarow As DataRow, ByVal statementType As StatementType, ByVal whereClause As Boolean)
@@ -69,7 +44,7 @@ Namespace Global.System.Data.OleDb
 
         Protected Overrides Sub SetRowUpdatingHandler(ByVal adapter As DbDataAdapter)
             Dim a As OleDbDataAdapter = DirectCast(adapter, OleDbDataAdapter)
-            If a Is MyBase.DataAdapter Then
+            If a Is DataAdapter Then
                 RemoveHandler a.RowUpdating, AddressOf OnRowUpdatingHandler
             Else
                 AddHandler a.RowUpdating, AddressOf OnRowUpdatingHandler

@@ -2,7 +2,6 @@
 ' this connection opens the archive named by "Data Source" as a SQLite file through
 ' Mono.Data.Sqlite. The Jet password is read and dropped. An Excel workbook ("Extended
 ' Properties=Excel ...") is opened through the Excel stand-in in JetExcel.vb.
-Imports System.ComponentModel
 Imports System.Data.Common
 Imports System.IO
 Imports Mono.Data.Sqlite
@@ -11,7 +10,6 @@ Namespace Global.System.Data.OleDb
 
     Public NotInheritable Class OleDbConnection
         Inherits DbConnection
-        Implements ICloneable
 
         Private _connectionString As String = ""
         Private _dataSource As String = ""
@@ -26,7 +24,6 @@ Namespace Global.System.Data.OleDb
             Me.ConnectionString = connectionString
         End Sub
 
-        <DefaultValue("")>
         Public Overrides Property ConnectionString As String
             Get
                 Return _connectionString
@@ -61,14 +58,6 @@ Namespace Global.System.Data.OleDb
             End Get
         End Property
 
-        Public ReadOnly Property Provider As String
-            Get
-                Dim p As String = Nothing
-                TryParse(_connectionString, "provider", p)
-                Return If(p, "")
-            End Get
-        End Property
-
         Public Overrides ReadOnly Property State As ConnectionState
             Get
                 Return _state
@@ -96,9 +85,6 @@ Namespace Global.System.Data.OleDb
         Public Overrides Sub Open()
             If _state <> ConnectionState.Closed Then
                 Throw New InvalidOperationException("La connessione non è stata chiusa. Lo stato corrente della connessione è aperto.")
-            End If
-            If _connectionString.Trim() = "" Then
-                Throw New InvalidOperationException("La proprietà ConnectionString non è stata inizializzata.")
             End If
             Dim extended As String = Nothing
             TryParse(_connectionString, "extended properties", extended)
@@ -130,27 +116,14 @@ Namespace Global.System.Data.OleDb
                 _sqlite = cn
             End If
             _state = ConnectionState.Open
-            OnStateChange(New StateChangeEventArgs(ConnectionState.Closed, ConnectionState.Open))
         End Sub
 
         Public Overrides Sub Close()
             If _state = ConnectionState.Closed Then Return
-            Try
-                If _sqlite IsNot Nothing Then _sqlite.Dispose()
-            Catch
-            End Try
+            If _sqlite IsNot Nothing Then _sqlite.Dispose()
             _sqlite = Nothing
             _excel = Nothing
             _state = ConnectionState.Closed
-            OnStateChange(New StateChangeEventArgs(ConnectionState.Open, ConnectionState.Closed))
-        End Sub
-
-        Protected Overrides Sub Dispose(ByVal disposing As Boolean)
-            Try
-                If disposing Then Close()
-            Catch
-            End Try
-            MyBase.Dispose(disposing)
         End Sub
 
         Public Overrides Sub ChangeDatabase(ByVal databaseName As String)
@@ -158,7 +131,6 @@ Namespace Global.System.Data.OleDb
         End Sub
 
         Protected Overrides Function BeginDbTransaction(ByVal isolationLevel As IsolationLevel) As DbTransaction
-            RequireSqlite()
             Return _sqlite.BeginTransaction()
         End Function
 
@@ -170,59 +142,30 @@ Namespace Global.System.Data.OleDb
             Return CreateCommand()
         End Function
 
-        Public Overrides Function GetSchema() As DataTable
-            Return GetSchema("MetaDataCollections")
-        End Function
-
+        ' The program asks only for "Tables": the sheets of a workbook as Jet lists them ("Sheet$",
+        ' type TABLE), or the tables and views of a SQLite archive.
         Public Overrides Function GetSchema(ByVal collectionName As String) As DataTable
-            Return GetSchema(collectionName, Nothing)
-        End Function
-
-        ' "Tables" lists the sheets of a workbook as Jet does ("Sheet$", type TABLE), or the
-        ' tables and views of a SQLite archive.
-        Public Overrides Function GetSchema(ByVal collectionName As String, ByVal restrictionValues() As String) As DataTable
-            If _state <> ConnectionState.Open Then
-                Throw New InvalidOperationException("La connessione non è aperta.")
-            End If
-            If String.Equals(collectionName, "Tables", StringComparison.OrdinalIgnoreCase) Then
-                Dim t As New DataTable("Tables")
-                t.Columns.Add("TABLE_CATALOG", GetType(String))
-                t.Columns.Add("TABLE_SCHEMA", GetType(String))
-                t.Columns.Add("TABLE_NAME", GetType(String))
-                t.Columns.Add("TABLE_TYPE", GetType(String))
-                If _excel IsNot Nothing Then
-                    For Each s As String In _excel.SheetNames()
-                        t.Rows.Add(DBNull.Value, DBNull.Value, s & "$", "TABLE")
-                    Next
-                Else
-                    Using cmd As SqliteCommand = _sqlite.CreateCommand()
-                        cmd.CommandText = "SELECT name, type FROM sqlite_master WHERE type IN ('table','view') AND name NOT LIKE 'sqlite_%' ORDER BY name"
-                        Using r As SqliteDataReader = cmd.ExecuteReader()
-                            While r.Read()
-                                t.Rows.Add(DBNull.Value, DBNull.Value, r.GetString(0), If(r.GetString(1) = "view", "VIEW", "TABLE"))
-                            End While
-                        End Using
+            Dim t As New DataTable("Tables")
+            t.Columns.Add("TABLE_CATALOG", GetType(String))
+            t.Columns.Add("TABLE_SCHEMA", GetType(String))
+            t.Columns.Add("TABLE_NAME", GetType(String))
+            t.Columns.Add("TABLE_TYPE", GetType(String))
+            If _excel IsNot Nothing Then
+                For Each s As String In _excel.SheetNames()
+                    t.Rows.Add(DBNull.Value, DBNull.Value, s & "$", "TABLE")
+                Next
+            Else
+                Using cmd As SqliteCommand = _sqlite.CreateCommand()
+                    cmd.CommandText = "SELECT name, type FROM sqlite_master WHERE type IN ('table','view') AND name NOT LIKE 'sqlite_%' ORDER BY name"
+                    Using r As SqliteDataReader = cmd.ExecuteReader()
+                        While r.Read()
+                            t.Rows.Add(DBNull.Value, DBNull.Value, r.GetString(0), If(r.GetString(1) = "view", "VIEW", "TABLE"))
+                        End While
                     End Using
-                End If
-                Return t
+                End Using
             End If
-            RequireSqlite()
-            If restrictionValues Is Nothing Then Return _sqlite.GetSchema(collectionName)
-            Return _sqlite.GetSchema(collectionName, restrictionValues)
+            Return t
         End Function
-
-        Public Function Clone() As Object Implements ICloneable.Clone
-            Return New OleDbConnection(_connectionString)
-        End Function
-
-        Friend Sub RequireSqlite()
-            If _state <> ConnectionState.Open Then
-                Throw New InvalidOperationException("La connessione non è aperta.")
-            End If
-            If _sqlite Is Nothing Then
-                Throw New NotSupportedException("Operazione non gestita su una cartella di lavoro Excel.")
-            End If
-        End Sub
 
         ' Jet paths use "\"; the native SQLite open does not go through MONO_IOMAP, so the
         ' separators are turned here. A relative name is taken from the current directory.

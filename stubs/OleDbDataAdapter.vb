@@ -1,5 +1,5 @@
 ' Stand-in for the Jet OLE DB provider (System.Data.OleDb) over SQLite: the data adapter, with
-' its four OleDbCommand properties and the RowUpdating/RowUpdated events. Fill and Update are
+' its four OleDbCommand properties and the RowUpdating event. Fill and Update are
 ' the ones of System.Data.Common.DbDataAdapter.
 Imports System.Data.Common
 
@@ -7,110 +7,55 @@ Namespace Global.System.Data.OleDb
 
     Public NotInheritable Class OleDbDataAdapter
         Inherits DbDataAdapter
-        Implements IDbDataAdapter, ICloneable
-
-        Private _selectCommand As OleDbCommand
-        Private _insertCommand As OleDbCommand
-        Private _updateCommand As OleDbCommand
-        Private _deleteCommand As OleDbCommand
 
         Public Event RowUpdating As OleDbRowUpdatingEventHandler
-        Public Event RowUpdated As OleDbRowUpdatedEventHandler
 
         Public Sub New()
         End Sub
 
         Public Sub New(ByVal selectCommand As OleDbCommand)
-            _selectCommand = selectCommand
+            Me.SelectCommand = selectCommand
         End Sub
 
         Public Sub New(ByVal selectCommandText As String, ByVal selectConnection As OleDbConnection)
-            _selectCommand = New OleDbCommand(selectCommandText, selectConnection)
-        End Sub
-
-        Public Sub New(ByVal selectCommandText As String, ByVal selectConnectionString As String)
-            _selectCommand = New OleDbCommand(selectCommandText, New OleDbConnection(selectConnectionString))
-        End Sub
-
-        Private Sub New(ByVal from As OleDbDataAdapter)
-            MyBase.New(from)
+            SelectCommand = New OleDbCommand(selectCommandText, selectConnection)
         End Sub
 
         Public Shadows Property SelectCommand As OleDbCommand
             Get
-                Return _selectCommand
+                Return DirectCast(MyBase.SelectCommand, OleDbCommand)
             End Get
             Set(ByVal value As OleDbCommand)
-                _selectCommand = value
+                MyBase.SelectCommand = value
             End Set
         End Property
 
         Public Shadows Property InsertCommand As OleDbCommand
             Get
-                Return _insertCommand
+                Return DirectCast(MyBase.InsertCommand, OleDbCommand)
             End Get
             Set(ByVal value As OleDbCommand)
-                _insertCommand = value
+                MyBase.InsertCommand = value
             End Set
         End Property
 
         Public Shadows Property UpdateCommand As OleDbCommand
             Get
-                Return _updateCommand
+                Return DirectCast(MyBase.UpdateCommand, OleDbCommand)
             End Get
             Set(ByVal value As OleDbCommand)
-                _updateCommand = value
+                MyBase.UpdateCommand = value
             End Set
         End Property
 
         Public Shadows Property DeleteCommand As OleDbCommand
             Get
-                Return _deleteCommand
+                Return DirectCast(MyBase.DeleteCommand, OleDbCommand)
             End Get
             Set(ByVal value As OleDbCommand)
-                _deleteCommand = value
+                MyBase.DeleteCommand = value
             End Set
         End Property
-
-        Private Property IDbSelectCommand As IDbCommand Implements IDbDataAdapter.SelectCommand
-            Get
-                Return _selectCommand
-            End Get
-            Set(ByVal value As IDbCommand)
-                _selectCommand = DirectCast(value, OleDbCommand)
-            End Set
-        End Property
-
-        Private Property IDbInsertCommand As IDbCommand Implements IDbDataAdapter.InsertCommand
-            Get
-                Return _insertCommand
-            End Get
-            Set(ByVal value As IDbCommand)
-                _insertCommand = DirectCast(value, OleDbCommand)
-            End Set
-        End Property
-
-        Private Property IDbUpdateCommand As IDbCommand Implements IDbDataAdapter.UpdateCommand
-            Get
-                Return _updateCommand
-            End Get
-            Set(ByVal value As IDbCommand)
-                _updateCommand = DirectCast(value, OleDbCommand)
-            End Set
-        End Property
-
-        Private Property IDbDeleteCommand As IDbCommand Implements IDbDataAdapter.DeleteCommand
-            Get
-                Return _deleteCommand
-            End Get
-            Set(ByVal value As IDbCommand)
-                _deleteCommand = DirectCast(value, OleDbCommand)
-            End Set
-        End Property
-
-        Protected Overrides Function CreateRowUpdatedEvent(ByVal dataRow As DataRow, ByVal command As IDbCommand, ByVal statementType As StatementType, ByVal tableMapping As DataTableMapping) As RowUpdatedEventArgs
-            Return New OleDbRowUpdatedEventArgs(dataRow, command, statementType, tableMapping)
-        End Function
 
         Protected Overrides Function CreateRowUpdatingEvent(ByVal dataRow As DataRow, ByVal command As IDbCommand, ByVal statementType As StatementType, ByVal tableMapping As DataTableMapping) As RowUpdatingEventArgs
             Return New OleDbRowUpdatingEventArgs(dataRow, command, statementType, tableMapping)
@@ -120,23 +65,9 @@ Namespace Global.System.Data.OleDb
             RaiseEvent RowUpdating(Me, DirectCast(value, OleDbRowUpdatingEventArgs))
         End Sub
 
-        Protected Overrides Sub OnRowUpdated(ByVal value As RowUpdatedEventArgs)
-            RaiseEvent RowUpdated(Me, DirectCast(value, OleDbRowUpdatedEventArgs))
-        End Sub
-
-        Public Function Clone() As Object Implements ICloneable.Clone
-            Dim a As New OleDbDataAdapter(Me)
-            If _selectCommand IsNot Nothing Then a._selectCommand = DirectCast(_selectCommand.Clone(), OleDbCommand)
-            If _insertCommand IsNot Nothing Then a._insertCommand = DirectCast(_insertCommand.Clone(), OleDbCommand)
-            If _updateCommand IsNot Nothing Then a._updateCommand = DirectCast(_updateCommand.Clone(), OleDbCommand)
-            If _deleteCommand IsNot Nothing Then a._deleteCommand = DirectCast(_deleteCommand.Clone(), OleDbCommand)
-            Return a
-        End Function
-
     End Class
 
     Public Delegate Sub OleDbRowUpdatingEventHandler(ByVal sender As Object, ByVal e As OleDbRowUpdatingEventArgs)
-    Public Delegate Sub OleDbRowUpdatedEventHandler(ByVal sender As Object, ByVal e As OleDbRowUpdatedEventArgs)
 
     Public NotInheritable Class OleDbRowUpdatingEventArgs
         Inherits RowUpdatingEventArgs
@@ -144,15 +75,6 @@ Namespace Global.System.Data.OleDb
         Public Sub New(ByVal dataRow As DataRow, ByVal command As IDbCommand, ByVal statementType As StatementType, ByVal tableMapping As DataTableMapping)
             MyBase.New(dataRow, command, statementType, tableMapping)
         End Sub
-
-        Public Shadows Property Command As OleDbCommand
-            Get
-                Return TryCast(MyBase.Command, OleDbCommand)
-            End Get
-            Set(ByVal value As OleDbCommand)
-                MyBase.Command = value
-            End Set
-        End Property
 
     End Class
 
@@ -162,12 +84,6 @@ Namespace Global.System.Data.OleDb
         Public Sub New(ByVal dataRow As DataRow, ByVal command As IDbCommand, ByVal statementType As StatementType, ByVal tableMapping As DataTableMapping)
             MyBase.New(dataRow, command, statementType, tableMapping)
         End Sub
-
-        Public Shadows ReadOnly Property Command As OleDbCommand
-            Get
-                Return TryCast(MyBase.Command, OleDbCommand)
-            End Get
-        End Property
 
     End Class
 

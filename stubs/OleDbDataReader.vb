@@ -8,24 +8,13 @@ Namespace Global.System.Data.OleDb
         Inherits DbDataReader
 
         Private ReadOnly _inner As DbDataReader
-        Private _closeConnection As OleDbConnection
 
-        Friend Sub New(ByVal inner As DbDataReader, ByVal closeConnection As OleDbConnection)
+        Friend Sub New(ByVal inner As DbDataReader)
             _inner = inner
-            _closeConnection = closeConnection
         End Sub
 
         Public Overrides Sub Close()
             _inner.Close()
-            If _closeConnection IsNot Nothing Then
-                _closeConnection.Close()
-                _closeConnection = Nothing
-            End If
-        End Sub
-
-        Protected Overrides Sub Dispose(ByVal disposing As Boolean)
-            If disposing Then Close()
-            MyBase.Dispose(disposing)
         End Sub
 
         Public Overrides Function GetSchemaTable() As DataTable
