@@ -177,7 +177,7 @@ Public Class ClsInquadamentoInizialeReligione
         If Mansione <= 0 Then Mansione = CodiceMansioneIngresso
         If Mansione <= 0 Then Mansione = CodiceMansionePrecedentePosseduta
 
-        If DataCalcolo <= DataNonImpostata OrElse DataCalcolo.Year <= 1950 Then Return False
+        If DataCalcolo.Year <= 1950 Then Return False
         If Mansione < 25 OrElse Mansione > 29 Then Return False
         If GiorniTotMaturati < GiorniMinimiPreruolo Then Return False
 
@@ -227,9 +227,6 @@ Public Class ClsInquadamentoInizialeReligione
                 CalcolaPosizStipGiorni(DataCalcolo, Totali, Econ, Mansione, Classe, NomeClasse, Scatti, MesiTot, MesiGiur, DataProssima, 0)
                 If NomeClasse = "" Then Return False
 
-                Dim AnniGiur As Integer, MesiRes As Integer, GiorniRes As Integer
-                DividiPositivi(Giuridici, AnniGiur, MesiRes, GiorniRes)
-
                 _ClasseAssegnataRicostruzione = Classe
                 _NomeClasseAssegnataRicostruzione = NomeClasse
                 _MesiMancTot = MesiTot
@@ -240,7 +237,7 @@ Public Class ClsInquadamentoInizialeReligione
                 Else
                     _MesiMancanti = Math.Max(MesiTot, MesiGiur)
                 End If
-                _AnniNellaClasse = Math.Max(AnniGiur - Classe, 0)
+                _AnniNellaClasse = Math.Max(Giuridici \ 360 - Classe, 0)
                 _DataProssimoCambioClasse = DataProssima
                 _NumeroScatti = Scatti
             End If
@@ -263,12 +260,10 @@ Public Class ClsInquadamentoInizialeReligione
             _GiorniEconomiciConfermaRuolo = Economici
 
             DividiPositivi(Giuridici, _AnniGiuridiciConfermaRuolo, _MesiGiuridiciConfermaRuolo, _GiorniGiuridiciConfermaRuolo)
-            Dim GiorniResto As Integer
-            DividiPositivi(Economici, _AnniEconomiciConfermaRuolo, _MesiEconomiciConfermaRuolo, GiorniResto)
-
-            DividiPositivi(PreruoloGiuridico, _AnniMaturatiGiur, _MesiMaturatiGiur, _GiorniMaturatiGiur)
             DividiPositivi(Economici, _AnniMaturatiEcon, _MesiMaturatiEcon, _GiorniMaturatiEcon)
-            DividiPositivi(Giuridici, _AnniTotaleConfermaRuolo, _MesiTotaleConfermaRuolo, _GiorniTotaleConfermaRuolo)
+            DividiPositivi(PreruoloGiuridico, _AnniMaturatiGiur, _MesiMaturatiGiur, _GiorniMaturatiGiur)
+            _AnniEconomiciConfermaRuolo = _AnniMaturatiEcon : _MesiEconomiciConfermaRuolo = _MesiMaturatiEcon
+            _AnniTotaleConfermaRuolo = _AnniGiuridiciConfermaRuolo : _MesiTotaleConfermaRuolo = _MesiGiuridiciConfermaRuolo : _GiorniTotaleConfermaRuolo = _GiorniGiuridiciConfermaRuolo
 
             If _CodiceMansione <= 0 Then _CodiceMansione = Mansione
             If CodiceMansioneIngresso <= 0 Then CodiceMansioneIngresso = Mansione

@@ -13,7 +13,6 @@ Public Class ClsRegistrazione
     ''' </summary>
     Friend DataScaProva As Date = Date.MinValue
     Friend UtenteRegistrato As Boolean = False
-    Private ContenutoLicenza As String = ""
 
     ''' <summary>
     ''' Reads the trial end from the settings: DataErrataP means it is not set yet.
@@ -32,14 +31,12 @@ Public Class ClsRegistrazione
     ''' </summary>
     Friend Function LeggeFileLic() As Boolean
         Dim FileLic As String = Path.Combine(Application.StartupPath, FileLicenza)
-        ContenutoLicenza = ""
         If Not File.Exists(FileLic) Then Return False
         Try
-            ContenutoLicenza = File.ReadAllText(FileLic)
+            Return File.ReadAllText(FileLic) <> ""
         Catch ex As Exception
             Return False
         End Try
-        Return ContenutoLicenza <> ""
     End Function
 
     ''' <summary>
