@@ -20,7 +20,6 @@ Public Class FormAvvio
     End Sub
 
     Private Sub CmdAvanti_Click(sender As Object, e As EventArgs) Handles CmdAvanti.Click
-        Me.DialogResult = DialogResult.OK
         Me.Close()
     End Sub
 

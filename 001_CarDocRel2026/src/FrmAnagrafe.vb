@@ -94,7 +94,6 @@ Public Class FrmAnagrafe
             .DataImmissioneGiuridicaP = MtxtDataImmissioneGiuridica.Text
             .DataImmissioneEconomicaP = MtxtDataImmissioneEconomica.Text
         End With
-        AggiornaEtichette()
         Return True
     End Function
 

@@ -15,7 +15,6 @@ Public Class FrmArchivi_Ripristina_Salva
             _DsRipristina = value
             LstTabelle.Items.Clear()
             GrdTabella.DataSource = Nothing
-            If value Is Nothing Then Exit Property
             For Each Tabella As DataTable In value.Tables
                 LstTabelle.Items.Add(Tabella.TableName, True)
             Next

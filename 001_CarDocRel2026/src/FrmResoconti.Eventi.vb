@@ -6,8 +6,7 @@ Partial Public Class FrmResoconti
     Friend TabellaCarriera As DataTable
 
     ''' <summary>
-    ''' Binds the form to the current employee (LeggeBdsDipende replaces C_Anagrafe after the
-    ''' constructor has bound its career table), selects the first school year and fills the totals.
+    ''' Binds the Carriera tab to TabellaCarriera, selects the first school year and fills the totals.
     ''' </summary>
     Private Sub FrmResoconti_Load(sender As Object, e As EventArgs) Handles Me.Load
         If TabellaCarriera Is Nothing Then TabellaCarriera = VbAvvioCarriera.C_Anagrafe.Carriera.TabCarrieraCompleta

@@ -17,10 +17,7 @@ Partial Class MdiInizio
     Private Sub MnuAzzeraArchivi_Click(sender As Object, e As EventArgs) Handles MnuAzzeraArchivi.Click
         If Not VbGestioneArchivi.AzzeraArchivi(sender, e) Then Exit Sub
         ' The employee in memory is gone with the archives.
-        VbAvvioCarriera.C_Anagrafe = New ClsAnagrafe
-        VbAvvioCarriera.DsServizi.Clear()
-        VbAvvioCarriera.DsCalcoliRuolo.Clear()
-        VbAvvioCarriera.C_Servizi_Prestati.AzzeraTabelleInterne()
+        AzzeraDipendeInMemoria()
         BarraStato.Panels(2).Text = ""
     End Sub
 

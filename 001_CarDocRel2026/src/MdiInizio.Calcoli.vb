@@ -46,10 +46,10 @@ Partial Class MdiInizio
     End Function
 
     ''' <summary>
-    ''' Career, pay summary and the month's pay (CalcolaStipendiCarriera).
+    ''' Career, pay summary and the month's pay (CalcolaStipendiCarriera, which checks the dati utili).
     ''' </summary>
     Friend Function EseguiCalcolaStipendi(Scheda As String) As Boolean
-        If Not ControllaDipendeCalcoli() Then Return False
+        If Not ControllaPresenzaCognome_Codice() Then Return False
         CalcolaStipendiCarriera()
         ' The progress bar is full only when the calculation went through to the month's pay.
         If ProgressCalcola.Value <> ProgressCalcola.Maximum Then Return False

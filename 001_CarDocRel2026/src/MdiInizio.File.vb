@@ -18,10 +18,7 @@ Partial Class MdiInizio
     Friend Sub NuovoDipende()
         ' Una riga nuova lasciata in sospeso e mai salvata non serve più.
         BdsAnagrafe.CancelEdit()
-        DsServizi.Clear()
-        DsCalcoliRuolo.Clear()
-        C_Servizi_Prestati.AzzeraTabelleInterne()
-        C_Anagrafe = New ClsAnagrafe
+        AzzeraDipendeInMemoria()
         CancellaDatoInAnagrafe(CodiceDipendePredefinito, 1)
         If BdsAnagrafe.Find("CodiceLavoratore", CodiceDipendePredefinito) = -1 Then
             C_Anagrafe.CodiceDipende = CodiceDipendePredefinito
@@ -35,6 +32,14 @@ Partial Class MdiInizio
         C_Servizi_Prestati.DataPossessoTitoloElementare = C_Anagrafe.DataInizioPossessoTitoloElementare
         AggiornaFiltri(C_Anagrafe.CodiceDipende)
         BarraStato.Panels(2).Text = C_Anagrafe.CodiceDipende
+    End Sub
+
+    ''' <summary>Toglie dalla memoria il dipendente corrente e i suoi calcoli, come LeggeBdsDipende.</summary>
+    Private Sub AzzeraDipendeInMemoria()
+        C_Anagrafe = New ClsAnagrafe
+        DsServizi.Clear()
+        DsCalcoliRuolo.Clear()
+        C_Servizi_Prestati.AzzeraTabelleInterne()
     End Sub
 
     Private Sub mnuScegliDipende_Click(sender As Object, e As EventArgs) Handles mnuScegliDipende.Click
