@@ -9,39 +9,32 @@ Public Class ArchiviTest
     ' service, a deducted period and a career date checked and saved by the program's routines.
     Private Sub SalvaDipendenti(Prefisso As String)
         Using R As New Risposte()
-            SalvaDipendentiTredici(Prefisso)
+            For Each Codice As String In {Prefisso & "001", Prefisso & "002"}
+                C_Anagrafe = New ClsAnagrafe
+                C_Anagrafe.Cognome = "Prova" & Codice
+                C_Anagrafe.Nome = "Tredici"
+                Assert.True(SalvaAnagrafe(Codice, "", True))
+                Dim Servizio As DataRow = DsArchivi.ServiziPreruolo.NewRow
+                Servizio("CodiceLavoratore") = Codice : Servizio("Numero_Riga") = 1 : Servizio("NumeroRiga") = 1
+                Servizio("CodiceTipoNomina") = "SupTe" : Servizio("CodiceMansione") = 101 : Servizio("CodiceTipoScuola") = "ScSta"
+                Servizio("DataInizio") = #10/1/2015# : Servizio("DataFine") = #6/30/2016# : Servizio("OrarioSvolto") = 18
+                DsArchivi.ServiziPreruolo.Rows.Add(Servizio)
+                Dim Detratto As DataRow = DsArchivi.ServiziDetratti.NewRow
+                Detratto("CodiceLavoratore") = Codice : Detratto("Numero_Riga") = 1 : Detratto("NumeroRiga") = 1
+                Detratto("DataInizio") = #1/10/2016# : Detratto("DataFine") = #1/20/2016#
+                Dim CodiceAnno As Integer
+                TrovaAnnoPerData(#1/10/2016#, , , CodiceAnno)
+                Detratto("CodiceAnno") = CodiceAnno
+                DsArchivi.ServiziDetratti.Rows.Add(Detratto)
+                AggiungiDataCarriera(Codice, 203, #9/1/2020#, 101)
+                ControllaCongruenzaServizi(Codice)
+                CnArcDip.Open()
+                DaDateCarriera.Update(DsArchivi.DateCarriera)
+                CnArcDip.Close()
+                DsArchivi.AcceptChanges()
+            Next
             R.NessunaInattesa()
         End Using
-    End Sub
-
-    Private Sub SalvaDipendentiTredici(Prefisso As String)
-        For Each Codice As String In {Prefisso & "001", Prefisso & "002"}
-            C_Anagrafe = New ClsAnagrafe
-            C_Anagrafe.Cognome = "Prova" & Codice
-            C_Anagrafe.Nome = "Tredici"
-            Assert.True(SalvaAnagrafe(Codice, "", True))
-            Dim Servizio As DataRow = DsArchivi.ServiziPreruolo.NewRow
-            Servizio("CodiceLavoratore") = Codice : Servizio("Numero_Riga") = 1 : Servizio("NumeroRiga") = 1
-            Servizio("CodiceTipoNomina") = "SupTe" : Servizio("CodiceMansione") = 101 : Servizio("CodiceTipoScuola") = "ScSta"
-            Servizio("DataInizio") = #10/1/2015# : Servizio("DataFine") = #6/30/2016# : Servizio("OrarioSvolto") = 18
-            DsArchivi.ServiziPreruolo.Rows.Add(Servizio)
-            Dim Detratto As DataRow = DsArchivi.ServiziDetratti.NewRow
-            Detratto("CodiceLavoratore") = Codice : Detratto("Numero_Riga") = 1 : Detratto("NumeroRiga") = 1
-            Detratto("DataInizio") = #1/10/2016# : Detratto("DataFine") = #1/20/2016#
-            Dim CodiceAnno As Integer
-            TrovaAnnoPerData(#1/10/2016#, , , CodiceAnno)
-            Detratto("CodiceAnno") = CodiceAnno
-            DsArchivi.ServiziDetratti.Rows.Add(Detratto)
-            Dim DataCarriera As DataRow = DsArchivi.DateCarriera.NewRow
-            DataCarriera("CodiceLavoratore") = Codice : DataCarriera("CodiceMotivazione") = 203
-            DataCarriera("DataCorrente") = #9/1/2020# : DataCarriera("CodiceMansione") = 101
-            DsArchivi.DateCarriera.Rows.Add(DataCarriera)
-            ControllaCongruenzaServizi(Codice)
-            CnArcDip.Open()
-            DaDateCarriera.Update(DsArchivi.DateCarriera)
-            CnArcDip.Close()
-            DsArchivi.AcceptChanges()
-        Next
     End Sub
 
     Private Function ContaNellArchivio(Tabella As String, Prefisso As String) As Long
@@ -160,7 +153,6 @@ Friend Class Risposte
     Private ReadOnly Elenco As New Queue(Of Action(Of Form))
     Private ReadOnly Visti As New HashSet(Of Form)
     Private ReadOnly Inattese As New List(Of String)
-    Friend ReadOnly Testi As New List(Of String)
 
     Friend Sub New(ParamArray Azioni() As Action(Of Form))
         For Each Azione In Azioni
@@ -207,7 +199,6 @@ Friend Class Risposte
         For Each F As Form In Application.OpenForms.Cast(Of Form).ToList()
             If Not F.Visible OrElse Not F.Modal OrElse Visti.Contains(F) Then Continue For
             Visti.Add(F)
-            Testi.Add(F.Text & ": " & Testo(F))
             Dim Azione As Action(Of Form)
             If Elenco.Count > 0 Then
                 Azione = Elenco.Dequeue()

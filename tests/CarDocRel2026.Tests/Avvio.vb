@@ -41,9 +41,7 @@ Friend Module Avvio
                 Sub()
                     For Each Finestra As Form In Application.OpenForms.Cast(Of Form).ToArray()
                         If Finestra.GetType.Name <> "MessageBoxForm" Then Continue For
-                        Testi.Add(String.Join(" ", From Campo In Finestra.GetType.GetFields(BindingFlags.NonPublic Or BindingFlags.Instance)
-                                                   Where Campo.FieldType Is GetType(String)
-                                                   Select CStr(Campo.GetValue(Finestra))))
+                        Testi.Add(CStr(Finestra.GetType.GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(Finestra)))
                         Finestra.DialogResult = Risposta
                     Next
                 End Sub
@@ -52,6 +50,62 @@ Friend Module Avvio
         End Using
         Return Testi
     End Function
+
+    ''' <summary>The main window: its default instance, which the program's modules write to.</summary>
+    Friend Function Principale() As MdiInizio
+        Return CarDocRel_2026.My.MyProject.Forms.MdiInizio
+    End Function
+
+    ''' <summary>
+    ''' Adds a service in a state school, with the title, to the school year its start falls in.
+    ''' </summary>
+    Friend Function AggiungiServizio(Codice As String, Nr As Integer, Nomina As String, Mansione As Integer, Inizio As Date, Fine As Date, Ore As Integer) As DataRow
+        Dim Anno As Integer = If(Inizio.Month >= 9, Inizio.Year, Inizio.Year - 1)
+        Dim Servizio As DataRow = DsArchivi.ServiziPreruolo.NewRow
+        Servizio("CodiceLavoratore") = Codice : Servizio("Numero_Riga") = Nr : Servizio("NumeroRiga") = Nr
+        Servizio("CodiceTipoNomina") = Nomina : Servizio("CodiceMansione") = Mansione
+        Servizio("DataInizio") = Inizio : Servizio("DataFine") = Fine
+        Servizio("OrarioSvolto") = Ore : Servizio("OrarioMansione") = Ore : Servizio("CodiceTipoScuola") = "ScSta"
+        Servizio("PossessoTitolo") = True : Servizio("RagioniStrutturali") = False
+        Servizio("CodiceAnno") = Anno : Servizio("AnnoScolastico") = Anno & "/" & (Anno + 1)
+        DsArchivi.ServiziPreruolo.Rows.Add(Servizio)
+        Return Servizio
+    End Function
+
+    ''' <summary>Adds the dati utili of a school year in a state school, with the title.</summary>
+    Friend Sub AggiungiDatoUtile(Codice As String, Nr As Integer, Anno As Integer, Mansione As Integer, Giorni As Integer, Ore As Integer)
+        Dim Dato As DataRow = DsArchivi.DatiUtili.NewRow
+        Dato("CodiceLavoratore") = Codice : Dato("Numero_Riga") = Nr : Dato("NumeroRiga") = Nr
+        Dato("CodiceAnno") = Anno : Dato("CodiceMansione") = Mansione : Dato("CodiceMotivazione") = 100
+        Dato("GiorniComplessivi") = Giorni : Dato("GiorniTotIncarichi") = Giorni : Dato("OrarioSvolto") = Ore
+        Dato("ScuolaStatale") = True : Dato("PossessoTitolo") = True : Dato("CodiceTipoScuola") = "ScSta"
+        DsArchivi.DatiUtili.Rows.Add(Dato)
+    End Sub
+
+    Friend Sub AggiungiDataCarriera(Codice As String, Motivazione As Integer, Data As Date, Mansione As Integer)
+        Dim Riga As DataRow = DsArchivi.DateCarriera.NewRow
+        Riga("CodiceLavoratore") = Codice : Riga("CodiceMotivazione") = Motivazione
+        Riga("DataCorrente") = Data : Riga("CodiceMansione") = Mansione
+        DsArchivi.DateCarriera.Rows.Add(Riga)
+    End Sub
+
+    ''' <summary>
+    ''' Saves the employees' rows through the program's adapters. The employees are saved before
+    ''' their services are added: accepting an employee's row accepts his services (AcceptRejectRule).
+    ''' </summary>
+    Friend Sub SalvaRigheDipendenti()
+        DaServiziPreRuolo.Update(DsArchivi.ServiziPreruolo)
+        DaServiziDetratti.Update(DsArchivi.ServiziDetratti)
+        DaDatiUtili.Update(DsArchivi, "DatiUtili")
+        DaDateCarriera.Update(DsArchivi.DateCarriera)
+    End Sub
+
+    ''' <summary>Takes an employee and his rows (the relations cascade) out of memory and of the archive.</summary>
+    Friend Sub TogliDipendente(Codice As String)
+        DsArchivi.Anagrafe.FindByCodiceLavoratore(Codice).Delete()
+        SalvaRigheDipendenti()
+        DaAnagrafe.Update(DsArchivi.Anagrafe)
+    End Sub
 
     Friend Sub AvviaDati()
         If Avviato Then Return

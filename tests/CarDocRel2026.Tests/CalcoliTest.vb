@@ -1,5 +1,3 @@
-Imports System.Reflection
-
 ''' <summary>
 ''' The Calcoli and Quadri jobs of MdiInizio (issue 11), run through the routines their handlers
 ''' call, on religion teachers made in memory. The figures come from the seeded tables: livello 7
@@ -15,21 +13,8 @@ Public Class CalcoliTest
     ''' The employees a test made leave the archive with it (their rows go with them).
     ''' </summary>
     Public Sub Dispose() Implements IDisposable.Dispose
-        CnArcDip.Open()
         For Each Codice As String In Dipendenti
-            DsArchivi.Anagrafe.FindByCodiceLavoratore(Codice).Delete()
-            For Each Tabella As String In {"DateCarriera", "DatiUtiliPreruolo", "ServiziPreruolo", "Anagrafe"}
-                Dim Comando = CnArcDip.CreateCommand()
-                Comando.CommandText = "DELETE FROM " & Tabella & " WHERE CodiceLavoratore = ?"
-                Comando.Parameters.AddWithValue("?", Codice)
-                Comando.ExecuteNonQuery()
-            Next
-        Next
-        CnArcDip.Close()
-        For Each Tabella As DataTable In {DsArchivi.DateCarriera, DsArchivi.DatiUtili, DsArchivi.ServiziPreruolo, DsArchivi.Anagrafe}
-            For Each Riga As DataRow In Tabella.Select("", "", DataViewRowState.Deleted)
-                If Dipendenti.Contains(CStr(Riga("CodiceLavoratore", DataRowVersion.Original))) Then Riga.AcceptChanges()
-            Next
+            TogliDipendente(Codice)
         Next
     End Sub
 
@@ -50,76 +35,28 @@ Public Class CalcoliTest
             Dip("DataNascita") = #5/10/1980# : Dip("Sesso") = "F" : Dip("CodiceMansioneImmissione") = Mansione
             Dip("MeseCalcolo") = 3 : Dip("AnnoCalcolo") = 2026
             DsArchivi.Anagrafe.Rows.Add(Dip)
+            ' Saved through the program's adapters, as the archive holds them.
+            DaAnagrafe.Update(DsArchivi.Anagrafe)
             For Anno As Integer = AnnoInizio To AnnoInizio + NumeroAnni - 1
                 Dim Nr As Integer = Anno - AnnoInizio + 1
                 Dim Giorni As Integer = If(Nr <= AnniBrevi, 100, 360)
-                Dim Servizio As DataRow = DsArchivi.ServiziPreruolo.NewRow
-                Servizio("CodiceLavoratore") = Codice : Servizio("Numero_Riga") = Nr : Servizio("NumeroRiga") = Nr
-                Servizio("CodiceTipoNomina") = "IncAn" : Servizio("CodiceMansione") = Mansione
-                Servizio("DataInizio") = New Date(Anno, 9, 1)
-                Servizio("DataFine") = If(Giorni = 100, New Date(Anno, 12, 10), New Date(Anno + 1, 8, 31))
-                Servizio("OrarioSvolto") = Ore : Servizio("OrarioMansione") = Ore : Servizio("CodiceTipoScuola") = "ScSta"
-                Servizio("PossessoTitolo") = True : Servizio("RagioniStrutturali") = False
-                Servizio("CodiceAnno") = Anno : Servizio("AnnoScolastico") = Anno & "/" & (Anno + 1)
+                Dim Servizio As DataRow = AggiungiServizio(Codice, Nr, "IncAn", Mansione, New Date(Anno, 9, 1),
+                                                           If(Giorni = 100, New Date(Anno, 12, 10), New Date(Anno + 1, 8, 31)), Ore)
                 Servizio("Anni") = Giorni \ 360 : Servizio("Mesi") = (Giorni Mod 360) \ 30 : Servizio("Giorni") = Giorni Mod 30
-                DsArchivi.ServiziPreruolo.Rows.Add(Servizio)
-                If ConDatiUtili Then
-                    Dim Dato As DataRow = DsArchivi.DatiUtili.NewRow
-                    Dato("CodiceLavoratore") = Codice : Dato("Numero_Riga") = Nr : Dato("NumeroRiga") = Nr
-                    Dato("CodiceAnno") = Anno : Dato("CodiceMansione") = Mansione : Dato("CodiceMotivazione") = 100
-                    Dato("GiorniComplessivi") = Giorni : Dato("GiorniTotIncarichi") = Giorni : Dato("OrarioSvolto") = Ore
-                    Dato("ScuolaStatale") = True : Dato("PossessoTitolo") = True : Dato("CodiceTipoScuola") = "ScSta"
-                    DsArchivi.DatiUtili.Rows.Add(Dato)
-                End If
+                If ConDatiUtili Then AggiungiDatoUtile(Codice, Nr, Anno, Mansione, Giorni, Ore)
             Next
             AggiungiDataCarriera(Codice, If(Mansione <= 26, 201, 202), #7/1/2010#, Mansione)
             AggiungiDataCarriera(Codice, 203, #9/1/2023#, Mansione)
-            ' Saved through the program's adapters, as the archive holds them.
-            CnArcDip.Open()
-            DaAnagrafe.Update(DsArchivi.Anagrafe)
-            DaServiziPreRuolo.Update(DsArchivi.ServiziPreruolo)
-            DaDatiUtili.Update(DsArchivi, "DatiUtili")
-            DaDateCarriera.Update(DsArchivi.DateCarriera)
-            CnArcDip.Close()
+            SalvaRigheDipendenti()
         End If
         Assert.Empty(Messaggi(Sub() Assert.True(LeggeBdsDipende(Codice))))
     End Sub
-
-    Private Sub AggiungiDataCarriera(Codice As String, Motivazione As Integer, Data As Date, Mansione As Integer)
-        Dim Riga As DataRow = DsArchivi.DateCarriera.NewRow
-        Riga("CodiceLavoratore") = Codice : Riga("CodiceMotivazione") = Motivazione
-        Riga("DataCorrente") = Data : Riga("CodiceMansione") = Mansione
-        DsArchivi.DateCarriera.Rows.Add(Riga)
-    End Sub
-
-    ''' <summary>
-    ''' Runs a job, closing the message boxes it shows; returns their texts.
-    ''' </summary>
-    Private Function Messaggi(Lavoro As Action) As List(Of String)
-        Dim Testi As New List(Of String)
-        Using Orologio As New Timer With {.Interval = 50}
-            AddHandler Orologio.Tick,
-                Sub()
-                    For Each Finestra As Form In Application.OpenForms.Cast(Of Form).ToList
-                        If Finestra.GetType.Name = "MessageBoxForm" Then
-                            Dim Campo As FieldInfo = Finestra.GetType.GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
-                            Testi.Add(If(Campo Is Nothing, Finestra.Text, CStr(Campo.GetValue(Finestra))))
-                            Finestra.Close()
-                        End If
-                    Next
-                End Sub
-            Orologio.Start()
-            Lavoro()
-        End Using
-        Return Testi
-    End Function
 
     ''' <summary>
     ''' Runs a job of the main window (its default instance, which MsgBar writes to); it must
     ''' succeed without messages and leave FrmResoconti open on the tab given.
     ''' </summary>
     Private Function Esegui(Lavoro As Func(Of MdiInizio, Boolean), Scheda As String) As FrmResoconti
-        Dim Principale As MdiInizio = CarDocRel_2026.My.MyProject.Forms.MdiInizio
         ' Its MDI children load only once it is on screen, as when the program runs.
         If Not Principale.Visible Then Principale.Show()
         Dim Esito As Boolean
@@ -167,7 +104,6 @@ Public Class CalcoliTest
         For Each Norma As String In {"Vecchia", "2023"}
             Dim Nuova As Boolean = Norma = "2023"
             CreaDipende("T11RIC1", 28, 2018, 5)
-            Dim Principale As MdiInizio = CarDocRel_2026.My.MyProject.Forms.MdiInizio
             Principale.CkCalcoloNuovaNorma.Checked = Nuova
             Principale.CkCalcoloVecchiaNorma.Checked = Not Nuova
             Dim Resoconti As FrmResoconti = Esegui(Function(M) M.EseguiRicostruzioneCarriera(), "SchedaCarriera")
@@ -187,7 +123,7 @@ Public Class CalcoliTest
         Next
         ' Without the grading there is no pay to compute.
         Dim Esito As Boolean = True
-        Assert.Equal({"La Carriera non è stata aggiornata, nessun calcolo effettuato"}, Messaggi(Sub() Esito = CarDocRel_2026.My.MyProject.Forms.MdiInizio.EseguiCalcolaStipendi("SchedaStipendio")))
+        Assert.Equal({"La Carriera non è stata aggiornata, nessun calcolo effettuato"}, Messaggi(Sub() Esito = Principale.EseguiCalcolaStipendi("SchedaStipendio")))
         Assert.False(Esito)
     End Sub
 
@@ -267,7 +203,6 @@ Public Class CalcoliTest
     <Fact>
     Public Sub SenzaCodiceODatiUtiliNessunCalcolo()
         CreaDipende("T11NODU", 27, 2015, 5, 0, False)
-        Dim Principale As MdiInizio = CarDocRel_2026.My.MyProject.Forms.MdiInizio
         Dim Esito As Boolean = True
         Assert.Equal({"ERRORE: Dati Utili non presenti, impossibile continuare il calcolo"}, Messaggi(Sub() Esito = Principale.EseguiRicostruzioneCarriera()))
         Assert.False(Esito)

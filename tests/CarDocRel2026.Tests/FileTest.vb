@@ -1,16 +1,8 @@
-Imports System.Reflection
-
 Public Class FileTest
     Implements IDisposable
 
     ''' <summary>The employees a test saved: removed afterwards, the archive is left empty.</summary>
     Private ReadOnly Salvati As New List(Of String)
-
-    Private ReadOnly Property Principale As MdiInizio
-        Get
-            Return CarDocRel_2026.My.MyProject.Forms.MdiInizio
-        End Get
-    End Property
 
 
     ''' <summary>

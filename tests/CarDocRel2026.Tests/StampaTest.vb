@@ -1,6 +1,5 @@
 Imports System.Drawing
 Imports System.Drawing.Printing
-Imports System.Reflection
 
 ''' <summary>
 ''' The Stampa menus of MdiInizio (issue 12), clicked as the user clicks them: each print opens
@@ -23,32 +22,16 @@ Public Class StampaTest
             Dip("DataNascita") = #3/15/1980# : Dip("Sesso") = "M" : Dip("CodiceMansioneImmissione") = 27
             DsArchivi.Anagrafe.Rows.Add(Dip)
             ' Saved first: accepting the employee's row accepts his rows too (AcceptRejectRule).
-            CnArcDip.Open()
             DaAnagrafe.Update(DsArchivi.Anagrafe)
             For I As Integer = 0 To Servizi.Length - 1 Step 2
-                Dim Anno As Integer = If(Servizi(I).Month >= 9, Servizi(I).Year, Servizi(I).Year - 1)
-                Dim Servizio As DataRow = DsArchivi.ServiziPreruolo.NewRow
-                Servizio("CodiceLavoratore") = Codice : Servizio("Numero_Riga") = I \ 2 + 1 : Servizio("NumeroRiga") = I \ 2 + 1
-                Servizio("CodiceTipoNomina") = "SupTe" : Servizio("CodiceMansione") = 27
-                Servizio("DataInizio") = Servizi(I) : Servizio("DataFine") = Servizi(I + 1)
-                Servizio("OrarioSvolto") = 18 : Servizio("OrarioMansione") = 18 : Servizio("CodiceTipoScuola") = "ScSta"
-                Servizio("PossessoTitolo") = True : Servizio("RagioniStrutturali") = False
-                Servizio("CodiceAnno") = Anno : Servizio("AnnoScolastico") = Anno & "/" & (Anno + 1)
+                Dim Servizio As DataRow = AggiungiServizio(Codice, I \ 2 + 1, "SupTe", 27, Servizi(I), Servizi(I + 1), 18)
                 Servizio("Anni") = 0 : Servizio("Mesi") = 0 : Servizio("Giorni") = 0 : Servizio("GiorniComplessiviTraleDueDate") = 0
-                DsArchivi.ServiziPreruolo.Rows.Add(Servizio)
+                Dim Anno As Integer = CInt(Servizio("CodiceAnno"))
                 If DsArchivi.DatiUtili.Select("CodiceLavoratore = '" & Codice & "' AND CodiceAnno = " & Anno).Length = 0 Then
-                    Dim Dato As DataRow = DsArchivi.DatiUtili.NewRow
-                    Dato("CodiceLavoratore") = Codice : Dato("Numero_Riga") = I \ 2 + 1 : Dato("NumeroRiga") = I \ 2 + 1
-                    Dato("CodiceAnno") = Anno : Dato("CodiceMansione") = 27 : Dato("CodiceMotivazione") = 100
-                    Dato("GiorniComplessivi") = 180 : Dato("GiorniTotIncarichi") = 180 : Dato("OrarioSvolto") = 18
-                    Dato("ScuolaStatale") = True : Dato("PossessoTitolo") = True : Dato("CodiceTipoScuola") = "ScSta"
-                    DsArchivi.DatiUtili.Rows.Add(Dato)
+                    AggiungiDatoUtile(Codice, I \ 2 + 1, Anno, 27, 180, 18)
                 End If
             Next
-            Dim Titolo As DataRow = DsArchivi.DateCarriera.NewRow
-            Titolo("CodiceLavoratore") = Codice : Titolo("CodiceMotivazione") = 202
-            Titolo("DataCorrente") = #7/1/2010# : Titolo("CodiceMansione") = 27
-            DsArchivi.DateCarriera.Rows.Add(Titolo)
+            AggiungiDataCarriera(Codice, 202, #7/1/2010#, 27)
             For I As Integer = 0 To Detratti.Length - 1 Step 2
                 Dim Anno As Integer = If(Detratti(I).Month >= 9, Detratti(I).Year, Detratti(I).Year - 1)
                 Dim Detratto As DataRow = DsArchivi.ServiziDetratti.NewRow
@@ -58,24 +41,19 @@ Public Class StampaTest
                 Detratto("Anni") = 0 : Detratto("Mesi") = 0 : Detratto("Giorni") = 0 : Detratto("GiorniComplessiviTraleDueDate") = 0
                 DsArchivi.ServiziDetratti.Rows.Add(Detratto)
             Next
-            DaServiziPreRuolo.Update(DsArchivi.ServiziPreruolo)
-            DaServiziDetratti.Update(DsArchivi.ServiziDetratti)
-            DaDatiUtili.Update(DsArchivi, "DatiUtili")
-            DaDateCarriera.Update(DsArchivi.DateCarriera)
-            CnArcDip.Close()
+            SalvaRigheDipendenti()
         End If
         Dim Letto As Boolean
-        Dim Messaggi As New List(Of String)
-        Anteprime(Sub() Letto = LeggeBdsDipende(Codice), Messaggi)
+        Dim Messaggi As List(Of String) = Avvio.Messaggi(Sub() Letto = LeggeBdsDipende(Codice))
         Assert.True(Letto)
         Assert.Equal("", String.Join("|", Messaggi))
     End Sub
 
     ''' <summary>
     ''' Runs a job; each preview it opens is rendered with a PreviewPrintController (with the
-    ''' preview's own page settings) and closed, and each message box is closed and its text kept.
+    ''' preview's own page settings) and closed.
     ''' </summary>
-    Private Function Anteprime(Lavoro As Action, Optional Messaggi As List(Of String) = Nothing) As List(Of PreviewPageInfo())
+    Private Function Anteprime(Lavoro As Action) As List(Of PreviewPageInfo())
         Dim Pagine As New List(Of PreviewPageInfo())
         Using Orologio As New Timer With {.Interval = 50}
             AddHandler Orologio.Tick,
@@ -90,10 +68,6 @@ Public Class StampaTest
                             Documento.PrintController = Precedente
                             Pagine.Add(Controllore.GetPreviewPageInfo)
                             Finestra.Close()
-                        ElseIf Finestra.GetType.Name = "MessageBoxForm" Then
-                            Dim Campo As FieldInfo = Finestra.GetType.GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
-                            Messaggi?.Add(If(Campo Is Nothing, Finestra.Text, CStr(Campo.GetValue(Finestra))))
-                            Finestra.Close()
                         End If
                     Next
                 End Sub
@@ -105,8 +79,8 @@ Public Class StampaTest
 
     ''' <summary>The one page of the one preview a menu item opens.</summary>
     Private Function Pagina(Voce As ToolStripMenuItem) As PreviewPageInfo
-        Dim Messaggi As New List(Of String)
-        Dim Pagine As List(Of PreviewPageInfo()) = Anteprime(Sub() Voce.PerformClick(), Messaggi)
+        Dim Pagine As List(Of PreviewPageInfo()) = Nothing
+        Dim Messaggi As List(Of String) = Avvio.Messaggi(Sub() Pagine = Anteprime(Sub() Voce.PerformClick()))
         Assert.Empty(Messaggi)
         Return Assert.Single(Assert.Single(Pagine))
     End Function
@@ -129,10 +103,6 @@ Public Class StampaTest
             Precedente = Linea
         Next
         Return Linee
-    End Function
-
-    Private Function Principale() As MdiInizio
-        Return CarDocRel_2026.My.MyProject.Forms.MdiInizio
     End Function
 
     ''' <summary>
