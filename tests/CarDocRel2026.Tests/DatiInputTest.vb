@@ -33,27 +33,6 @@ Public Class DatiInputTest
         Assert.Empty(Messaggi(Sub() Assert.True(LeggeBdsDipende(Codice))))
     End Sub
 
-    ''' <summary>
-    ''' Takes the employee and his rows out of memory and of the archive, for the other tests.
-    ''' </summary>
-    Private Sub CancellaDipendente(Codice As String)
-        Dim Tabelle() As DataTable = {DsArchivi.ServiziDetratti, DsArchivi.DateCarriera, DsArchivi.DatiUtili, DsArchivi.ServiziPreruolo}
-        For Each Tabella As DataTable In Tabelle
-            For Each Riga As DataRow In Tabella.Select("CodiceLavoratore = '" & Codice & "'")
-                Riga.Delete()
-            Next
-        Next
-        DsArchivi.Anagrafe.FindByCodiceLavoratore(Codice).Delete()
-        DaServiziDetratti.Update(DsArchivi, "ServiziDetratti")
-        DaDateCarriera.Update(DsArchivi, "DateCarriera")
-        DaDatiUtili.Update(DsArchivi, "DatiUtili")
-        DaServiziPreRuolo.Update(DsArchivi, "ServiziPreruolo")
-        DaAnagrafe.Update(DsArchivi, "Anagrafe")
-    End Sub
-
-    Private Function Principale() As MdiInizio
-        Return CarDocRel_2026.My.MyProject.Forms.MdiInizio
-    End Function
 
 
     ''' <summary>
@@ -67,7 +46,7 @@ Public Class DatiInputTest
         Try
             Assert.Empty(Messaggi(AddressOf DateCarriera))
         Finally
-            CancellaDipendente("T10A")
+            TogliDipendente("T10A")
         End Try
     End Sub
 
@@ -116,7 +95,7 @@ Public Class DatiInputTest
         Try
             Interruzioni()
         Finally
-            CancellaDipendente("T10B")
+            TogliDipendente("T10B")
         End Try
     End Sub
 
