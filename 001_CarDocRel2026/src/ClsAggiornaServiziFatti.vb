@@ -297,7 +297,7 @@ Public Class ClsAggiornaServiziFatti
         Next
 
     End Sub
-    Private Function DefinisciCodiceMansione(_CodCor As Integer)
+    Friend Shared Function DefinisciCodiceMansione(_CodCor As Integer)
         Select Case _CodCor
             Case 25, 26
                 Return 26

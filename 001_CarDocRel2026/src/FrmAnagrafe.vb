@@ -25,7 +25,7 @@ Public Class FrmAnagrafe
             ' Il codice provvisorio di un dipendente nuovo non si mostra: si scrive quello voluto
             ' o lo propone il salvataggio. Il codice di un dipendente in archivio non si cambia qui.
             If .CodiceDipende.ToUpper = CodiceDipendePredefinito Then
-                TxtCodice.Text = ""
+                TxtCodice.Text = MdiInizio.CodiceNuovoDipende
                 TxtCodice.ReadOnly = False
             Else
                 TxtCodice.Text = .CodiceDipende
@@ -85,7 +85,8 @@ Public Class FrmAnagrafe
             Return False
         End If
         With C_Anagrafe
-            If Codice > "" Then .CodiceDipende = Codice
+            ' Il dipendente nuovo resta sotto CodiceDipendePredefinito fino a File > Salva.
+            If .CodiceDipende.ToUpper = CodiceDipendePredefinito Then MdiInizio.CodiceNuovoDipende = Codice
             .Cognome = TxtCognome.Text.Trim
             .Nome = TxtNome.Text.Trim
             If CmbSesso.Text > "" Then .Sesso = CmbSesso.Text

@@ -240,7 +240,7 @@ Partial Public Class FrmServiziPrestati
         AggiornaComplessiviAnno(Riga)
     End Sub
 
-    ''' <summary>Panel "Complessivi Anno": the useful days Calcola found for the row's year and role.</summary>
+    ''' <summary>Panel "Complessivi Anno": the useful days Calcola found for the row's year and role, grouped as the calculation stores it.</summary>
     Private Sub AggiornaComplessiviAnno(Riga As DataRowView)
         EtiAnnoScolastico_Anno.Text = ""
         EtiMesi_Anno.Text = ""
@@ -249,7 +249,7 @@ Partial Public Class FrmServiziPrestati
         EtiValidoCarriera_calcolato.Text = ""
         If DvDatiUtiliPreruoloCalcolati Is Nothing OrElse IsDBNull(Riga("CodiceAnno")) OrElse IsDBNull(Riga("CodiceMansione")) Then Exit Sub
         Try
-            DvDatiUtiliPreruoloCalcolati.RowFilter = "CodiceAnno = " & CInt(Riga("CodiceAnno")) & " AND CodiceMansione = " & CInt(Riga("CodiceMansione"))
+            DvDatiUtiliPreruoloCalcolati.RowFilter = "CodiceAnno = " & CInt(Riga("CodiceAnno")) & " AND CodiceMansione = " & ClsAggiornaServiziFatti.DefinisciCodiceMansione(CInt(Riga("CodiceMansione")))
             If DvDatiUtiliPreruoloCalcolati.Count = 0 Then Exit Sub
             With DvDatiUtiliPreruoloCalcolati(0)
                 EtiAnnoScolastico_Anno.Text = .Item("C_AnnoScolastico").ToString

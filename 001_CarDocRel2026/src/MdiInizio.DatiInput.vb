@@ -233,7 +233,7 @@ Partial Class MdiInizio
     End Sub
 
     ''' <summary>
-    ''' Gives the employee's new or changed interruptions their school year, then has them
+    ''' Gives the employee's interruptions their school year and length (AggiornaAnniMesiPreruolo), then has them
     ''' checked: the services calculation refuses a wrong one with its message, and
     ''' ControllaDateDetratte_Servizi deletes it and saves the rest.
     ''' </summary>
@@ -242,13 +242,7 @@ Partial Class MdiInizio
         If Not TabellaCambiata(DsArchivi.ServiziDetratti) Then Exit Sub
         Dim Cella As Point = GrdDateDetratte.CurrentCellAddress
         Dim Codice As String = C_Anagrafe.CodiceDipende
-        For Each Riga As DataRow In DsArchivi.ServiziDetratti.Select("CodiceLavoratore = '" & Codice & "'", "", DataViewRowState.Added Or DataViewRowState.ModifiedCurrent)
-            Dim CodiceAnno As Integer = ValoreErratoP
-            Dim AnnoScolastico As String = ""
-            TrovaAnnoPerData(CDate(Riga("DataInizio")), Nothing, Nothing, CodiceAnno, AnnoScolastico)
-            Riga("CodiceAnno") = CodiceAnno
-            Riga("AnnoScolastico") = AnnoScolastico
-        Next
+        AggiornaAnniMesiPreruolo(Codice)
         C_Servizi_Prestati.CodiceDipende = Codice
         C_Servizi_Prestati.Calcola(1900)
         ControllaDateDetratte_Servizi(Codice)

@@ -11,21 +11,24 @@ Partial Class MdiInizio
     End Sub
 
     ''' <summary>
+    ''' Il codice scritto in anagrafe per il dipendente nuovo, che File > Salva gli dà; vuoto: lo
+    ''' propone DefinisciCodiceSalvataggio.
+    ''' </summary>
+    Friend CodiceNuovoDipende As String = ""
+
+    ''' <summary>
     ''' Dipendente nuovo sotto CodiceDipendePredefinito: azzera i dati in memoria come
     ''' LeggeBdsDipende, poi come CaricaDipendeIniziale (dati di backup NESSUNO da cancellare o
-    ''' riprendere, altrimenti una nuova riga anagrafe).
+    ''' riprendere, altrimenti una nuova riga anagrafe, salvata come backup: le righe collegate la
+    ''' richiedono).
     ''' </summary>
     Friend Sub NuovoDipende()
         ' Una riga nuova lasciata in sospeso e mai salvata non serve più.
         BdsAnagrafe.CancelEdit()
         AzzeraDipendeInMemoria()
+        CodiceNuovoDipende = ""
         CancellaDatoInAnagrafe(CodiceDipendePredefinito, 1)
-        If BdsAnagrafe.Find("CodiceLavoratore", CodiceDipendePredefinito) = -1 Then
-            C_Anagrafe.CodiceDipende = CodiceDipendePredefinito
-            BdsAnagrafe.AddNew()
-            BdsAnagrafe.Position = BdsAnagrafe.Count - 1
-            BdsAnagrafe.Current("CodiceLavoratore") = CodiceDipendePredefinito
-        End If
+        If BdsAnagrafe.Find("CodiceLavoratore", CodiceDipendePredefinito) = -1 Then SalvaAnagrafe(CodiceDipendePredefinito)
         C_DatiUtili.CodiceDipende = C_Anagrafe.CodiceDipende
         C_Servizi_Prestati.CodiceDipende = C_Anagrafe.CodiceDipende
         C_Servizi_Prestati.DataPossessoTitoloMedia = C_Anagrafe.DataInizioPossessoTitoloSuperiore
@@ -72,14 +75,16 @@ Partial Class MdiInizio
     ''' <summary>
     ''' Salva il dipendente corrente: prima le sue tabelle (servizi, dati utili, date,
     ''' interruzioni), poi l'anagrafe con SalvaAnagrafe. Un dipendente nuovo prende il posto della
-    ''' riga NESSUNO, con il codice fornito in anagrafe o con quello di DefinisciCodiceSalvataggio.
+    ''' riga NESSUNO, con il codice fornito in anagrafe o con quello di DefinisciCodiceSalvataggio;
+    ''' le sue righe lo seguono (Cascade, in DsArchivi e nell'archivio).
     ''' </summary>
     Friend Function SalvaDipende() As Boolean
         If ControllaPresenzaCognome_Codice() = False Then Return False
         Dim CodiceDaSalvare As String = C_Anagrafe.CodiceDipende
         Dim CodicePrecedente As String = CodiceDaSalvare
         If CodiceDaSalvare.ToUpper = CodiceDipendePredefinito Then
-            If DefinisciCodiceSalvataggio(CodiceDaSalvare) = False Then
+            CodiceDaSalvare = CodiceNuovoDipende
+            If CodiceDaSalvare = "" AndAlso DefinisciCodiceSalvataggio(CodiceDaSalvare) = False Then
                 MsgBox("Impossibile definire un codice per il salvataggio", MsgBoxStyle.Critical, "Attenzione")
                 Return False
             End If

@@ -511,6 +511,7 @@ F2:     If Risp > "" And (Len(Risp) > 6 Or Len(Risp) < 11) Then
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "General Error")
             Cn.Close()
+            Exit Sub
         End Try
         ' visualizza le tabelle disponibili
         ArchiviPresenti.Sort = "Table_Name"

@@ -94,6 +94,14 @@ Public Class ArchiviTest
             R.NessunaInattesa()
         End Using
         Assert.Equal(0L, ContaNellArchivio("Anagrafe", "T13R"))
+        ' A file that is not a workbook: the program's message, then nothing more.
+        Dim Finto As String = Path.Combine(Cartella, "Finto.xls")
+        File.WriteAllText(Finto, "non un foglio")
+        Using R As New Risposte(Risposte.ApreFile(Finto), Risposte.Premi(DialogResult.OK))
+            LeggeBackupArchivi("")
+            R.NessunaInattesa()
+        End Using
+        Assert.Equal(0L, ContaNellArchivio("Anagrafe", "T13R"))
 
         Dim Tabelle As New List(Of String)
         Using R As New Risposte(Risposte.ApreFile(Backup),

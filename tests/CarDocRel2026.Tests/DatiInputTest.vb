@@ -112,6 +112,7 @@ Public Class DatiInputTest
         Dim Rimasta As DataRow = Assert.Single(DsArchivi.ServiziDetratti.Select("CodiceLavoratore = 'T10B'"))
         Assert.Equal(#2/1/2018#, Rimasta("DataInizio"))
         Assert.Equal(2017, CInt(Rimasta("CodiceAnno")))
+        Assert.Equal({0, 0, 15}, {CInt(Rimasta("Anni")), CInt(Rimasta("Mesi")), CInt(Rimasta("Giorni"))})
     End Sub
 
 End Class

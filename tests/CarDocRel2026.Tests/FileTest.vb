@@ -31,8 +31,8 @@ Public Class FileTest
     End Function
 
     Public Sub Dispose() Implements IDisposable.Dispose
-        BdsAnagrafe.CancelEdit()
-        For Each Codice In Salvati
+        ' The new employee left unsaved stays in the archive as backup data (NESSUNO).
+        For Each Codice In Salvati.Append(CodiceDipendePredefinito)
             CancellaDipende(Codice)
         Next
     End Sub
@@ -49,9 +49,12 @@ Public Class FileTest
     Public Sub NuovoSalvatoERiletto()
         AvviaDati()
         Assert.True(Nuovo("T8A0001", "D'Amico", "Anna Maria"))
+        ' A title date before the save: it goes with the new employee under his code.
+        Assert.Empty(Messaggi(Sub() Principale.SalvaDateTitoloStudio(C_Anagrafe.CodiceDipende, #7/15/1998#, Date.MaxValue)))
         Assert.True(Salva())
         ' Without a code, the save gives one from the initials; the employee saved before stays.
         Assert.True(Nuovo("", "Bianchi", "Luca"))
+        Assert.Empty(Messaggi(Sub() Principale.SalvaDateTitoloStudio(C_Anagrafe.CodiceDipende, #7/1/2001#, Date.MaxValue)))
         Assert.True(Salva())
         Dim CodiceBianchi As String = C_Anagrafe.CodiceDipende
         Assert.StartsWith("BL", CodiceBianchi)
@@ -63,8 +66,11 @@ Public Class FileTest
         Assert.Equal({"T8A0001", "D'Amico", "Anna Maria"}, {C_Anagrafe.CodiceDipende, C_Anagrafe.Cognome, C_Anagrafe.Nome})
         Assert.Equal(22, C_Anagrafe.CodiceMansioneRicostruzione)
         Assert.Equal({#3/15/1970#, #9/1/2016#, #9/1/2017#}, {C_Anagrafe.DataNascita, C_Anagrafe.DataImmissioneGiuridica, C_Anagrafe.DataImmissioneEconomica})
+        Assert.Equal(#7/15/1998#, C_Anagrafe.DataInizioPossessoTitoloElementare)
         Assert.True(Principale.LeggeDipende(CodiceBianchi))
         Assert.Equal("Bianchi", C_Anagrafe.Cognome)
+        Assert.Equal(#7/1/2001#, C_Anagrafe.DataInizioPossessoTitoloElementare)
+        Assert.Empty(DsArchivi.DateCarriera.Select("CodiceLavoratore = '" & CodiceDipendePredefinito & "'"))
     End Sub
 
     <Fact>
@@ -99,8 +105,9 @@ Public Class FileTest
 
         ' Nuovo: a code already in the archive is refused by the form.
         Assert.Contains("già in archivio", Assert.Single(Messaggi(Sub() Assert.False(Nuovo("T8C0001", "Gialli", "Eva")))))
+        ' Nuovo again: the new employee left unsaved is offered as backup data, here deleted.
+        Assert.Contains("Backup", Assert.Single(Messaggi(Sub() Assert.True(Nuovo("T8C0002", "", "Eva")), DialogResult.Yes)))
         ' Salva: an empty surname is refused and nothing is saved.
-        Assert.True(Nuovo("T8C0002", "", "Eva"))
         Assert.Contains("Manca il Cognome", Assert.Single(Messaggi(Sub() Assert.False(Salva()))))
         Assert.Null(DsArchivi.Anagrafe.FindByCodiceLavoratore("T8C0002"))
         ' Leggi: an unknown code is refused; the current employee stays.

@@ -2,21 +2,22 @@ Public Class ServiziTest
 
     ''' <summary>
     ''' An employee, a primary religion teacher (role 26) with the elementary title since
-    ''' 10/07/2015 (DateCarriera 201), saved and loaded as the program loads him.
+    ''' 10/07/2015 (DateCarriera 201), or one of another role with the secondary title (202),
+    ''' saved and loaded as the program loads him.
     ''' </summary>
-    Private Sub CaricaDipendente(Codice As String)
+    Private Sub CaricaDipendente(Codice As String, Optional Mansione As Integer = 26)
         AvviaDati()
         If DsArchivi.Anagrafe.FindByCodiceLavoratore(Codice) Is Nothing Then
             Dim Anagrafe As DataRow = DsArchivi.Anagrafe.NewRow()
             Anagrafe("CodiceLavoratore") = Codice
             Anagrafe("Cognome") = "Rossi"
             Anagrafe("Nome") = "Maria"
-            Anagrafe("CodiceMansioneImmissione") = 26
+            Anagrafe("CodiceMansioneImmissione") = Mansione
             DsArchivi.Anagrafe.Rows.Add(Anagrafe)
             DaAnagrafe.Update(DsArchivi, "Anagrafe")
             Dim Titolo As DataRow = DsArchivi.DateCarriera.NewRow()
             Titolo("CodiceLavoratore") = Codice
-            Titolo("CodiceMotivazione") = 201
+            Titolo("CodiceMotivazione") = If(Mansione <= 26, 201, 202)
             Titolo("DataCorrente") = #7/10/2015#
             Titolo("CodiceMansione") = 26
             DsArchivi.DateCarriera.Rows.Add(Titolo)
@@ -51,12 +52,13 @@ Public Class ServiziTest
     End Sub
     ''' <summary>
     ''' As the user enters them: a service with Nuovo and its dates, then July-December 2021 with
-    ''' Pluri Anni (one row per school year), Salva. The archive holds the three services with
+    ''' Pluri Anni (one row per school year), Salva, for a role-28 teacher, whose years the
+    ''' calculation stores under role 27. The archive holds the three services with
     ''' their school years, months and days; Calcola has both years. Elimina renumbers and saves.
     ''' </summary>
     <Fact>
     Public Sub ServiziInseritiCalcolatiESalvati()
-        CaricaDipendente("T9A")
+        CaricaDipendente("T9A", 28)
         Using Frm As New FrmServiziPrestati
             Frm.Show()
             Frm.NuovoServizio()
