@@ -35,6 +35,7 @@ Partial Class MdiInizio
         C_Servizi_Prestati.DataPossessoTitoloElementare = C_Anagrafe.DataInizioPossessoTitoloElementare
         AggiornaFiltri(C_Anagrafe.CodiceDipende)
         BarraStato.Panels(2).Text = C_Anagrafe.CodiceDipende
+        If TabControl1.Visible Then CollegaGriglie()
     End Sub
 
     ''' <summary>Toglie dalla memoria il dipendente corrente e i suoi calcoli, come LeggeBdsDipende.</summary>
@@ -55,7 +56,7 @@ Partial Class MdiInizio
         LeggeDipende(Codice)
     End Sub
 
-    ''' <summary>Legge il dipendente con LeggeBdsDipende; un codice non in archivio è rifiutato.</summary>
+    ''' <summary>Legge il dipendente con LeggeBdsDipende e lo mostra, anche nelle pagine aperte; un codice non in archivio è rifiutato.</summary>
     Friend Function LeggeDipende(ByVal Codice As String) As Boolean
         Codice = Codice.Trim.ToUpper
         If ControllaMemorizzazioneCodice(Codice) = False Then
@@ -65,6 +66,7 @@ Partial Class MdiInizio
         BdsAnagrafe.CancelEdit()
         If LeggeBdsDipende(Codice) = False Then Return False
         BarraStato.Panels(2).Text = C_Anagrafe.CodiceDipende
+        If TabControl1.Visible Then CollegaGriglie()
         Return True
     End Function
 
@@ -109,7 +111,7 @@ Partial Class MdiInizio
         End Try
 
         If SalvaAnagrafe(CodiceDaSalvare, CodicePrecedente, True) = False Then Return False
-        Return LeggeBdsDipende(CodiceDaSalvare)
+        Return LeggeDipende(CodiceDaSalvare)
     End Function
 
     Private Sub MnuSalvaConNome_Click(sender As Object, e As EventArgs) Handles MnuSalvaConNome.Click
