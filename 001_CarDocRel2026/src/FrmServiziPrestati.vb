@@ -105,7 +105,6 @@ Partial Public Class FrmServiziPrestati
     Private Sub FrmServiziPrestati_Load(sender As Object, e As EventArgs) Handles Me.Load
         Try
             FiltroLavoratore = "CodiceLavoratore like '" & C_Anagrafe.CodiceDipende & "'"
-            AggiornaFiltri(C_Anagrafe.CodiceDipende)
             TTSCodice.Text = C_Anagrafe.CodiceDipende
 
             ' Title dates used by ControlloPossessoTitolo and by Calcola, as LeggeBdsDipende sets them.
@@ -128,6 +127,8 @@ Partial Public Class FrmServiziPrestati
             Cmb_Mansione.DataSource = _Dvmansione
 
             _BdsServiziPrestati.DataSource = BdsServiziPreruolo.List
+            ' Binding resets the view's RowFilter under Mono: the employee filter comes after it.
+            AggiornaFiltri(C_Anagrafe.CodiceDipende)
             GrdServiziPrestati.AutoGenerateColumns = False
             GrdServiziPrestati.DataSource = _BdsServiziPrestati
             ' The navigator's own Add and Delete would skip the row numbering: its Add runs CmdNuovo

@@ -23,8 +23,8 @@ Partial Class MdiInizio
     ''' richiedono).
     ''' </summary>
     Friend Sub NuovoDipende()
-        ' Una riga nuova lasciata in sospeso e mai salvata non serve più.
-        BdsAnagrafe.CancelEdit()
+        ' Una riga nuova lasciata in sospeso e mai salvata non serve più (una salvata resta).
+        If BdsAnagrafe.Current IsNot Nothing AndAlso BdsAnagrafe.Current.IsNew Then BdsAnagrafe.CancelEdit()
         AzzeraDipendeInMemoria()
         CodiceNuovoDipende = ""
         CancellaDatoInAnagrafe(CodiceDipendePredefinito, 1)
@@ -63,7 +63,7 @@ Partial Class MdiInizio
             MsgBox("Il codice " & Codice & " non è in archivio", MsgBoxStyle.Exclamation, "Leggi")
             Return False
         End If
-        BdsAnagrafe.CancelEdit()
+        If BdsAnagrafe.Current IsNot Nothing AndAlso BdsAnagrafe.Current.IsNew Then BdsAnagrafe.CancelEdit()
         If LeggeBdsDipende(Codice) = False Then Return False
         BarraStato.Panels(2).Text = C_Anagrafe.CodiceDipende
         If TabControl1.Visible Then CollegaGriglie()

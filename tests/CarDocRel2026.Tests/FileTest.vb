@@ -73,6 +73,28 @@ Public Class FileTest
         Assert.Empty(DsArchivi.DateCarriera.Select("CodiceLavoratore = '" & CodiceDipendePredefinito & "'"))
     End Sub
 
+    ''' <summary>
+    ''' The start with employees in the archive and no backup data leaves a pending new anagrafe
+    ''' row (CaricaDipendeIniziale); the employee saved after it stays through the next Nuovo.
+    ''' </summary>
+    <Fact>
+    Public Sub NuovoDopoLAvvioRestaInArchivio()
+        AvviaDati()
+        For Each Codice In {"T8D0001", "T8D0002"}
+            Assert.True(Nuovo(Codice, "Gallo", "Rita"))
+            Assert.True(Salva())
+        Next
+        CodiceDipendeSalvatoInUscita = ""
+        GetType(MdiInizio).Assembly.GetType("CarDocRel_2026.VbAvvioCarriera").GetMethod("CaricaDipendeIniziale", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).Invoke(Nothing, Nothing)
+        Assert.True(Nuovo("T8D0003", "Rosa", "Ida"))
+        Assert.True(Salva())
+        Assert.True(Nuovo("T8D0004", "Neri", "Eva"))
+        Riavvia()
+        Assert.NotNull(DsArchivi.Anagrafe.FindByCodiceLavoratore("T8D0003"))
+        Assert.True(Principale.LeggeDipende("T8D0003"))
+        Assert.Equal("Rosa", C_Anagrafe.Cognome)
+    End Sub
+
     <Fact>
     Public Sub SalvaConNomeCopiaIlDipendente()
         AvviaDati()

@@ -55,9 +55,13 @@ Public Class ServiziTest
     ''' Pluri Anni (one row per school year), Salva, for a role-28 teacher, whose years the
     ''' calculation stores under role 27. The archive holds the three services with
     ''' their school years, months and days; Calcola has both years. Elimina renumbers and saves.
+    ''' Another employee's service in the archive is not on the page.
     ''' </summary>
     <Fact>
     Public Sub ServiziInseritiCalcolatiESalvati()
+        CaricaDipendente("T9C", 28)
+        AggiungiServizio("T9C", 1, "SupTe", 28, #9/1/2019#, #6/30/2020#, 18)
+        SalvaRigheDipendenti()
         CaricaDipendente("T9A", 28)
         Using Frm As New FrmServiziPrestati
             Frm.Show()
@@ -79,11 +83,13 @@ Public Class ServiziTest
 
         Using Frm As New FrmServiziPrestati
             Frm.Show()
+            Assert.Equal(3, Frm._BdsServiziPrestati.Count)
             Frm._BdsServiziPrestati.Position = 1
             Frm.EliminaServizio()
         End Using
         Assert.Equal({"1 15/09/2020 30/06/2021 2020 9 16", "2 01/09/2021 31/12/2021 2021 4 0"}, Archivio())
         CancellaDipende("T9A")
+        CancellaDipende("T9C")
     End Sub
 
     ''' <summary>The employee's services as ArcDip holds them, by start date.</summary>
