@@ -111,6 +111,7 @@ Public Class ClsAggiornaServiziFatti
 
                     RigaServizio_Ricalcolati.Scuola_Valida = RigaCor_Mansione("C_ScuolaValida")
                     RigaServizio_Ricalcolati.PossessoTitolo = RigaCor_Mansione("Possessotitolo")
+                    RigaServizio_Ricalcolati.RagioniStrutturali = RigaCor_Mansione("Ragionistrutturali")
                     RigaServizio_Ricalcolati.CodiceTipoNomina = RigaCor_Mansione("CodiceTipoNomina")
 
                     ' Only "IncAn" services count toward pay steps and report their hours as
