@@ -322,10 +322,9 @@ Public Class ClsAnagrafe
                 _DataInizioPossessoTitoloElementare = DataErrataTitolo
 
             End Try
-            ' This last parse decides the result. Any text Date.TryParse accepts is kept, even if
-            ' it is not 10 characters long. Only unparsable text ends at DataErrataTitolo, and no
-            ' range check is applied.
-            If Date.TryParse(value, _DataInizioPossessoTitoloElementare) = False Then _DataInizioPossessoTitoloElementare = DataErrataTitolo
+            ' This last parse keeps the same rule: only parsable text of exactly 10 characters is
+            ' kept. Anything else ends at DataErrataTitolo, and no range check is applied.
+            If Len(value) <> 10 OrElse Date.TryParse(value, _DataInizioPossessoTitoloElementare) = False Then _DataInizioPossessoTitoloElementare = DataErrataTitolo
             Carriera.DataInizioPossessoTitoloElementare = _DataInizioPossessoTitoloElementare
             ' The shared useful data is recalculated every time a title date is set.
             C_DatiUtili.CalcolaDatiUtili(1900)
