@@ -286,7 +286,8 @@ Public Class ClsAnnoScolastico_DatoUtile
                             'Qui siamo a 160-160 e Previdenza: nella versione 2012 elimino questo criterio di idoneità
                             '                                                                      30 + nuova previdenza
                             If GiorniComplessiviEffettivi < 180 Then
-                                If IsDBNull(RigaDatoUtile.Item("CodiceMotivazione_Derivato")) = 221 Then
+                                If Not IsDBNull(RigaDatoUtile.Item("CodiceMotivazione_Derivato")) AndAlso CInt(RigaDatoUtile.Item("CodiceMotivazione_Derivato")) = 221 Then
+                                    CodiceMotivazione = 221
                                     RigaDatoUtile.Item("CodiceMOtivazione") = RigaDatoUtile.Item("CodiceMOtivazione_Derivato")
                                     Return _ValidoRicavato
                                 Else
