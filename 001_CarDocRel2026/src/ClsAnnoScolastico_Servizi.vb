@@ -233,6 +233,7 @@ Public Class ClsAnnoScolastico_Servizi
             '
             ' Resetta Variabile
             AzzeraValori()
+            TrovaDateAnnoScolastico(_CodiceAnno, DataInizioAnno, DataFineAnno, AnnoScolastico)
             '
             If Me.TabServiziFatti.Rows.Count = 0 Then
                 ' The check covers the whole table, so a year with no services of its own still
@@ -419,7 +420,7 @@ Public Class ClsAnnoScolastico_Servizi
     End Sub
 
     ''' <summary>
-    ''' Before 1974 the year runs 1 October to 30 September, from 1975 to 1984 it runs 10 September
+    ''' Up to 1974 the year runs 1 October to 30 September, from 1975 to 1984 it runs 10 September
     ''' to 9 September, and from 1985 it runs 1 September to 31 August. Example: 2020 gives
     ''' 01/09/2020 to 31/08/2021 and "2020/2021".
     ''' </summary>
@@ -429,7 +430,7 @@ Public Class ClsAnnoScolastico_Servizi
         'drAnno: inizio e fine anno scolastico
 
         Select Case _CodiceAnnoCorrente
-            Case Is < 1974
+            Case Is <= 1974
                 _Datainizio = DateSerial(_CodiceAnnoCorrente, 10, 1)
                 _DataFine = DateSerial(_CodiceAnnoCorrente + 1, 9, 30)
             Case 1975 To 1984
