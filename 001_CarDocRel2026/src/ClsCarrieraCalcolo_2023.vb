@@ -236,7 +236,7 @@ Public Class ClsCarrieraCalcolo_2023
 
             C_Inquadramento.GiorniTotMilitare = Me.DatiPreruolo.GiorniTotMilitare()
 
-            C_Inquadramento.ScattiPrecedentiPosseduti = 0
+            If TabellaScatti.Rows.Count = 0 Then C_Inquadramento.ScattiPrecedentiPosseduti = 0
 
             ' 1440 days are 4 years of 360 days. The message shows whole years, for example
             ' 1300 days shows 3.
@@ -256,7 +256,7 @@ Public Class ClsCarrieraCalcolo_2023
             C_Inquadramento.CalcolaInquadramentoIniziale()
 
             If Not C_Inquadramento.InquadramentoInizialeEffettuato Then
-                _DatoErrore = "Ricostruzionecarriera Non effettuata"
+                DatoErrore = Me._DatoErrore & "Ricostruzionecarriera Non effettuata"
                 Return False
             End If
 
@@ -322,6 +322,7 @@ Public Class ClsCarrieraCalcolo_2023
                 'l'area del passato non prevede nessun giorno aggiuntivo
 
                 CodiceMIur = 4
+                GG = GiorniTotGiuridici + GiorniInizioClasse
                 ' Calculation dates before 1981 start from 1/1/1981, and the time in between
                 ' is added on the 360/30 basis. For example, a date of 1/1/1979 adds 720 days.
                 If DataCorrenteInterna < DateValue("01/01/1981") Then ' qui è pericoloso farlo
@@ -410,7 +411,7 @@ Public Class ClsCarrieraCalcolo_2023
             Return True
         Catch ex As Exception
             MostraErrore(ex, "Errore nella riscostruzione carriera", "")
-            Return True
+            Return False
         End Try
 
     End Function
@@ -492,7 +493,7 @@ Public Class ClsCarrieraCalcolo_2023
             End If
             ' False means a recovery date was found and still counts. The loop uses it to
             ' decide whether a recovery row may follow.
-            DataSuccessivaVuota = False
+            DataSuccessivaVuota = (DataConfluenza = DataErrata)
         End If
 
         Dim mesi1 As Integer = 12
@@ -535,7 +536,7 @@ Public Class ClsCarrieraCalcolo_2023
                     ' correggo la data di confluenza
                     Dim Mesi As Integer = DateDiff(DateInterval.Month, DateSerial(2013, 1, 1), DataConfluenza)
                     If Mesi > 12 Then Mesi = 12
-                    DataConfluenza.AddMonths(Mesi)
+                    DataConfluenza = DataConfluenza.AddMonths(Mesi)
                 End If
                 DataCalcolo = DataConfluenza
                 ' After recovery, the total restarts from the recovery days for the role plus
@@ -622,6 +623,7 @@ Public Class ClsCarrieraCalcolo_2023
 
         Catch ex As Exception
             MostraErrore(ex, "Calcola Carriera Preruolo", "")
+            Return False
         End Try
 
         Return True
@@ -780,7 +782,7 @@ Public Class ClsCarrieraCalcolo_2023
         End If
         ' qui mi prendo data di calcolo e gli anni di mancanti dalla data di calcolo
         If Not C_Inquadramento.InquadramentoInizialeEffettuato Then
-            _DatoErrore = "Ricostruzionecarriera Non effettuata"
+            DatoErrore = Me._DatoErrore & "Ricostruzionecarriera Non effettuata"
             Return False
         Else
 
@@ -860,7 +862,7 @@ Public Class ClsCarrieraCalcolo_2023
             Me.C_Inquadramento.CalcolaInquadramentoIniziale()
 
             If Not Me.C_Inquadramento.InquadramentoInizialeEffettuato Then
-                _DatoErrore = "Ricostruzionecarriera Non effettuata"
+                DatoErrore = Me._DatoErrore & "Ricostruzionecarriera Non effettuata"
                 Return False
             End If
 
@@ -1002,7 +1004,7 @@ Public Class ClsCarrieraCalcolo_2023
             Return True
         Catch ex As Exception
             MostraErrore(ex, "Errore nella riscostruzione carriera", "")
-            ' Unlike CalcolaRicostruzioneCarrieraIncaricato, an error here returns False.
+            ' As in CalcolaRicostruzioneCarrieraIncaricato, an error here returns False.
             Return False
         End Try
 
@@ -1075,7 +1077,7 @@ Public Class ClsCarrieraCalcolo_2023
             C_Inquadramento.GiorniTotMilitare = DatiPreruolo.GiorniTotMilitare()
 
             If C_Inquadramento.CalcolaInquadramentoIniziale = False Then
-                _DatoErrore = "Manca l'inquadramento iniziale"
+                DatoErrore = Me._DatoErrore & "Manca l'inquadramento iniziale"
                 Return False
             End If
             Try
@@ -1109,6 +1111,7 @@ Public Class ClsCarrieraCalcolo_2023
 
         Catch ex As Exception
             MostraErrore(ex, "Calcolo Carriera SEnza Ruolo", "Carriera")
+            Return False
         End Try
 
         Return True
