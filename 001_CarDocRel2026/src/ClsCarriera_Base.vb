@@ -50,9 +50,11 @@ Public Class ClsCarriera_Base
         Vistacarriera.Sort = "CodiceMotivazione ASC"
         Dim NumRiga As Integer = Vistacarriera.Find(105)
         If NumRiga < 0 Then Return False
+        Me.C_Inquadramento = C_Inquadramento
+        CodiceMansione_Ricostruzione = Vistacarriera(NumRiga)("CodiceMansioneStipendio")
         ' calcolo l'anno con decorrenza della prossima classe
         If Not C_Inquadramento.InquadramentoInizialeEffettuato Then
-            _DatoErrore = "Ricostruzionecarriera Non effettuata"
+            DatoErrore = _DatoErrore & "Ricostruzionecarriera Non effettuata"
             Return False
         End If
         DataCalcolo = C_Inquadramento.DataCalcoloRicostruzioneCarriera
@@ -66,7 +68,7 @@ Public Class ClsCarriera_Base
         EconomiciEcoClasse = GiorniEcoClasse
         AumentiPrima2000 = 0
         ' When the calculation date is before 1996, CalcolaCarrieraPrima96 is called and its
-        ' result is not checked, so the post-1995 steps still run.
+        ' result is not checked; CalcolaCarrieraDopo96 then refuses the date and False is returned.
         If DataCalcolo > #12/31/1995# Then
             ' The legal total carried into the later steps includes the economic days.
             GiorniTotaliGiuridici_Old = GiorniProssimaClasse + EconomiciEcoClasse
@@ -74,11 +76,11 @@ Public Class ClsCarriera_Base
         Else
             CalcolaCarrieraPrima96(_TabellaCarriera, C_Inquadramento)
         End If
-        CalcolaCarrieraDopo96(_TabellaCarriera,
+        If Not CalcolaCarrieraDopo96(_TabellaCarriera,
                               DataCalcolo_Old,
                               DataProssimoCambio,
                               GiorniTotaliGiuridici_Old,
-                              EconomiciEcoClasse)
+                              EconomiciEcoClasse) Then Return False
         Return True
     End Function
     ''' <summary>
@@ -132,7 +134,7 @@ Public Class ClsCarriera_Base
             C_Inquadramento.CodiceMansione(False) = _CodiceMansione
             C_Inquadramento.CalcolaInquadramentoIniziale()
             If Not C_Inquadramento.InquadramentoInizialeEffettuato Then
-                _DatoErrore = "Ricostruzionecarriera Non effettuata"
+                DatoErrore = _DatoErrore & "Ricostruzionecarriera Non effettuata"
                 Return False
             End If
             ' ho fatto l'inquadramento e lo salvo
@@ -207,6 +209,7 @@ Public Class ClsCarriera_Base
                 DataCalcoloMotivazione = DataCalcoloOld
             Else
                 ' riscostruisco carriera
+                GiorniTotaliGiuridici_Old = GiorniGiuridici + AumentiGiorniEconomici
                 CodiceMotivazione = 4
                 ' Calculation cannot start before 1/1/1981. The gap up to that date is added to
                 ' the legal days using 360-day years and 30-day months.
@@ -260,7 +263,7 @@ Public Class ClsCarriera_Base
                     GiorniTotaliGiuridici_Old += GiorniAumentoScatto
                     DataCalcoloMotivazione = DataComplessivoAumento
                     Dim Esito As Integer = 0
-                    CalcolaPosizStipGiorni(DataCalcoloMotivazione, GiorniTotaliGiuridici_Old, AumentiGiorniEconomici, _CodiceMansione, ClasseCalcolata, NomeCarrieraOld, NumeroScatti, MesiMancantiTotali, MesiMancantiEconomici, DataComplessivoAumento, 0)
+                    CalcolaPosizStipGiorni(DataCalcoloMotivazione, GiorniTotaliGiuridici_Old, AumentiGiorniEconomici, _CodiceMansione, ClasseCalcolata, NomeCarrieraOld, NumeroScatti, MesiMancantiTotali, MesiMancantiEconomici, DataComplessivoAumento, Esito)
                     If Esito = -1 Then NomeCarrieraOld = "calcolo non fatto"
                     ' The legal part is the running total minus the economic days, because the
                     ' running total includes both.
@@ -499,7 +502,7 @@ Public Class ClsCarriera_Base
                 If DataCalcolo <= DateSerial(2013, 1, 1) And DataAumentoClasse >= DateSerial(2013, 1, 1) Then
                     Dim Mesiweb As Integer = DateDiff(DateInterval.Month, DateSerial(2013, 1, 1), DataAumentoClasse)
                     If Mesiweb > 12 Then Mesiweb = 12
-                    DataAumentoClasse.AddMonths(Mesiweb)
+                    DataAumentoClasse = DataAumentoClasse.AddMonths(Mesiweb)
                 End If
                 DataCalcolo = DataAumentoClasse
                 ' After the recovery step, the legal total restarts from the recovery days of the
