@@ -176,7 +176,7 @@ Public Class ClsCarriera_Calcolo
 
             C_Inquadramento.GiorniTotMaturati = DatiPreruolo.GiorniTotMaturati
             C_Inquadramento.GiorniTotMilitare = DatiPreruolo.GiorniTotMilitare
-            C_Inquadramento.ScattiPrecedentiPosseduti = 0
+            If TabDatiRicostruzione.Rows.Count = 0 Then C_Inquadramento.ScattiPrecedentiPosseduti = 0
             ' 1440 days = 4 years of 360 days. With less than that no row is written and the
             ' reason goes to Messaggio.
             If C_Inquadramento.GiorniTotMaturati < 1440 Then ' minori a 4 anni
@@ -189,7 +189,7 @@ Public Class ClsCarriera_Calcolo
             C_Inquadramento.CodiceMansioneIngresso = CodiceMansione_Ricostruzione
             C_Inquadramento.CalcolaInquadramentoIniziale()
             If Not C_Inquadramento.InquadramentoInizialeEffettuato Then
-                _DatoErrore = "Ricostruzionecarriera Non effettuata"
+                DatoErrore = _DatoErrore & "Ricostruzionecarriera Non effettuata"
                 Return False ' non riesce a calcolare l'ingresso
             End If
             DataCalcolo = C_Inquadramento.DataCalcoloRicostruzioneCarriera
@@ -237,10 +237,10 @@ Public Class ClsCarriera_Calcolo
                 GiorniTotali_Carriera = GiornitotGiuridici + GiorniTotEconomici
                 DataProssimoAumentoDopo96 = DataCalcoloCor
             Else ' la data di calcolo e` antecedente al 1996
-                ' In this branch GiorniTotali_Carriera starts at 0 (Integer default), not at legal
-                ' plus economic days. Dates before 1981 are moved to 1 Jan 1981, and the days in
-                ' between are added with 360/30 arithmetic.
+                ' Dates before 1981 are moved to 1 Jan 1981, and the days in between are added
+                ' with 360/30 arithmetic.
                 Fase = 4 ' fase 1 con possesso titolo maturato
+                GiorniTotali_Carriera = GiornitotGiuridici + GiorniTotEconomici
                 If DataProssimoAumentoDopo96 < DateValue("01/01/1981") Then
                     MsgBar("La data di calcolo iniziale è il 1981", 0)
                     DataProssimoAumentoDopo96 = DateValue("01/01/1981")
@@ -293,7 +293,7 @@ Public Class ClsCarriera_Calcolo
                             DataProssimoAumentoDopo96 = DataProssimoAumento
                             'calcola la progressione per classi giuridico finanziarie
                             Dim EsitoPosizione As Integer = 0
-                            CalcolaPosizStipGiorni(DataProssimoAumentoDopo96, GiorniTotali_Carriera, GiorniEconomiciConfermaRuolo, CodiceMansioneIngresso, AnnoClasse105, NomeClasse105, ScattiReali, MesiMancanentiTot, MesiMancanentiEcon, DataProssimoAumento, 0)
+                            CalcolaPosizStipGiorni(DataProssimoAumentoDopo96, GiorniTotali_Carriera, GiorniEconomiciConfermaRuolo, CodiceMansioneIngresso, AnnoClasse105, NomeClasse105, ScattiReali, MesiMancanentiTot, MesiMancanentiEcon, DataProssimoAumento, EsitoPosizione)
                             If EsitoPosizione = -1 Then NomeClasse105 = "calcolo non fatto"
                             'divido i giorni in anni mesi e giorni
                             DividiGiorni(GiorniTotali_Carriera - GiorniEconomiciConfermaRuolo, Anni, Mesi, Giorni, 0)
@@ -316,7 +316,7 @@ Public Class ClsCarriera_Calcolo
         Catch Ex As Exception
             MostraErrore(Ex, "Errore nella riscostruzione carriera", "")
         End Try
-        Return True
+        Return False
     End Function
 
     ''' <summary>
@@ -386,7 +386,7 @@ Public Class ClsCarriera_Calcolo
                     DataRecuperoAnzianita = DataErrata
                     DataProssima = DataErrata
                 End If
-                RecuperoAnzianitaEseguito = False
+                RecuperoAnzianitaEseguito = (DataRecuperoAnzianita = DataErrata)
             End If
             MesiBlocco = 12
             OreMansione = C_Inquadramento.OrarioSvolto
@@ -423,7 +423,7 @@ Public Class ClsCarriera_Calcolo
                     If DataCalcolo <= DateSerial(2013, 1, 1) And DataRecuperoAnzianita >= DateSerial(2013, 1, 1) Then
                         Dim mesiMancanti As Integer = DateDiff(DateInterval.Month, DateSerial(2013, 1, 1), DataRecuperoAnzianita)
                         If mesiMancanti > 12 Then mesiMancanti = 12
-                        DataRecuperoAnzianita.AddMonths(mesiMancanti)
+                        DataRecuperoAnzianita = DataRecuperoAnzianita.AddMonths(mesiMancanti)
                     End If
                     DataCalcolo = DataRecuperoAnzianita
                     GiorniTotali = VbInquadramenti.GiorniRecuperoAnzianitaGiuridica(Codicemansione) + Giornieconomici
@@ -473,7 +473,7 @@ Public Class ClsCarriera_Calcolo
     End Function
     ''' <summary>
     ''' Validates mansione and date, then writes the yearly rows up to the school year containing
-    ''' _DataDomandaRicostruzione. An exception is reported and still returns True.
+    ''' _DataDomandaRicostruzione. An exception is reported and returns False.
     ''' </summary>
     Friend Function CalcolaCarrieraPerScatti(ByRef _TabellaDati As DataTable, ByVal _DataDomandaRicostruzione As Date, Optional ByRef _NumeroScattiFatti As Integer = 0) As Boolean
         '  Cosi funziona anche per gli incaricati
@@ -503,6 +503,7 @@ Public Class ClsCarriera_Calcolo
             If Not CalcolaCarriera_PrecedenteDomanda(GiorniTotaliPrecedente, CodiceAnno, _TabellaDati, CodiceAnno_Domanda, _NumeroScattiFatti) Then Return False
         Catch Ex As Exception
             MostraErrore(Ex, "Calcola Carriera Preruolo", "")
+            Return False
         End Try
         Return True
     End Function
@@ -643,7 +644,7 @@ Public Class ClsCarriera_Calcolo
         Dim Ind105 As Integer = DvCarriera.Find(105) ' trova la carriera a data di calcolo
         If Ind105 < 0 Then Return False
         If Not C_Inquadramento.InquadramentoInizialeEffettuato Then
-            _DatoErrore = "Ricostruzionecarriera Non effettuata"
+            DatoErrore = _DatoErrore & "Ricostruzionecarriera Non effettuata"
             Return False
         End If
         Dim DataCarrieraFinale As Date = C_Inquadramento.DataCalcoloRicostruzioneCarriera
@@ -668,7 +669,7 @@ Public Class ClsCarriera_Calcolo
     End Function
     ''' <summary>
     ''' Same placement as CalcolaRicostruzioneCarrieraIncaricato, but with the steps from
-    ''' _DatiPreruolo and the ad personam amount. Unlike that routine, an exception here returns
+    ''' _DatiPreruolo and the ad personam amount. As in that routine, an exception here returns
     ''' False.
     ''' </summary>
     Friend Function Calcola_RicostruzioneCarriera_Base(ByRef _TabellaCarriera As DataTable, _DataCalcolo As Date, ByVal _CodiceMansione As Integer, ByVal _DatiPreruolo As ClsDatiPreruolo) As Boolean
@@ -705,7 +706,7 @@ Public Class ClsCarriera_Calcolo
             C_Inquadramento.CodiceMansioneIngresso = _CodiceMansione
             C_Inquadramento.CalcolaInquadramentoIniziale()
             If C_Inquadramento.InquadramentoInizialeEffettuato = False Then
-                _DatoErrore = "Ricostruzionecarriera Non effettuata"
+                DatoErrore = _DatoErrore & "Ricostruzionecarriera Non effettuata"
                 Return False ' non riesce a calcolare l'ingresso
             End If
 
@@ -810,7 +811,7 @@ Public Class ClsCarriera_Calcolo
                             DataProssimoAumentoDopo96 = DataProssimoAumento
                             'calcola la progressione per classi giuridico finanziarie
                             EsitoPosizione = 0
-                            CalcolaPosizStipGiorni(DataProssimoAumentoDopo96, GiorniTotali_Carriera, GiorniEconomiciConfermaRuolo, _CodiceMansione, AnnoClasse105, NomeClasse105, ScattiReali, MesiMancanentiTot, MesiMancanentiEcon, DataProssimoAumento, 0)
+                            CalcolaPosizStipGiorni(DataProssimoAumentoDopo96, GiorniTotali_Carriera, GiorniEconomiciConfermaRuolo, _CodiceMansione, AnnoClasse105, NomeClasse105, ScattiReali, MesiMancanentiTot, MesiMancanentiEcon, DataProssimoAumento, EsitoPosizione)
                             If EsitoPosizione = -1 Then NomeClasse105 = "calcolo non fatto"
                             'divido i giorni in anni mesi e giorni
                             DividiGiorni(GiorniTotali_Carriera - GiorniEconomiciConfermaRuolo, Anni, Mesi, Giorni, 0)
@@ -880,7 +881,7 @@ Public Class ClsCarriera_Calcolo
             C_Inquadramento.GiorniTotMilitare = DatiPreruolo.GiorniTotMilitare
             C_Inquadramento.FlagUsaGiorniComplessivi = DatiPreruolo.FlagUsatoGiorniComplessivi
             If Not C_Inquadramento.CalcolaInquadramentoIniziale() Then
-                _DatoErrore = "Manca l'inquadramento iniziale"
+                DatoErrore = _DatoErrore & "Manca l'inquadramento iniziale"
                 Return False
             End If
 
@@ -904,10 +905,11 @@ Public Class ClsCarriera_Calcolo
             If Not CarrieraBaseDopoInquadramento(TabellaDati, C_Inquadramento) Then
                 Return False
             End If
+            Return True
         Catch ex As Exception
             MostraErrore(ex, "Calcolo Carriera SEnza Ruolo", "Carriera")
         End Try
-        Return True
+        Return False
     End Function
     Public Function SalvaCarriera(ByRef TabellaDati As DataTable, ByVal CodiceAnno As Integer, ByVal DataCalcolo As Date, ByVal CodiceMansione As Integer, ByVal AnnoClasse As Integer, ByVal NomeClasse As String, ByVal AnniGiuridici As Integer, ByVal MesiGiuridici As Integer, ByVal GiorniGiuridici As Integer, ByVal AnniEconomici As Integer, ByVal MesiEconomici As Integer, ByVal OrarioSvolto As Integer, ByVal Scatti As Integer, ByVal Adpersonam As Decimal, ByVal CodiceMotivazione As Integer, Optional ByVal Stato As Integer = 0) As Boolean
         ' A row is refused (False, nothing added) when the same employee, date and motivation
