@@ -176,10 +176,10 @@ Public Class ClsDati_PeriodiTra_DataIn_e_DataFin
         'Trova Anno effettivo
         While True
             Select Case _CodiceAnno
-                Case Is < 1974
+                Case Is <= 1974
                     _Datainizio = DateSerial(_CodiceAnno, 10, 1)
                     _DataFine = DateSerial(_CodiceAnno + 1, 9, 30)
-                ' Before 1974 a year runs 1/10 to 30/9, from 1975 to 1984 it runs 10/9 to 9/9, and
+                ' Up to 1974 a year runs 1/10 to 30/9, from 1975 to 1984 it runs 10/9 to 9/9, and
                 ' from 1985 it runs 1/9 to 31/8.
                 Case 1975 To 1984
                     _Datainizio = DateSerial(_CodiceAnno, 9, 10)
