@@ -105,8 +105,9 @@ Public Class ClsServiziDate_Complessivi
             If oRows(Periodo).Item("CodiceMansione") > 0 Then
               CodiceMansione = oRows(Periodo).Item("CodiceMansione")
             End If
-            If oRows(Periodo).Item("Ragionistrutturali") > 0 Then
+            If oRows(Periodo).Item("Ragionistrutturali") = True Then
               bRagionistrutturali = oRows(Periodo).Item("Ragionistrutturali")
+              uRigaRicalcolata.Item("RagioniStrutturali") = bRagionistrutturali
             End If
             If oRows(Periodo).Item("CodiceTipoNomina") = "IncAn" Then
               uRigaRicalcolata.Item("IncaricoAnnuale") = True
@@ -126,7 +127,7 @@ Public Class ClsServiziDate_Complessivi
           TabServiziRicalcolati.Rows.Add(uRigaRicalcolata)
         Catch ex As Exception
           '   gestisco
-          MostraErrore(ex, "Completa Servizi Anno: " & _CodiceAnno.ToString, "")
+          MostraErrore(ex, "Completa Servizi Anno: " & ORiga.Item("CodiceAnno").ToString, "")
         End Try
       Next
       '
