@@ -111,7 +111,7 @@ Public Class ClsServiziDate_Ricalcola
                     Dim MioFine As Date = TabellaCopiaSuFunzione.DefaultView(0)("DataFine")
 
                     'Per riparare i periodi con date uguali prima
-                    Dim CodAnnoCorrente As Integer = Tabella.Rows(0)("CodiceAnno")
+                    Dim CodAnnoCorrente As Integer = TabellaCopiaSuFunzione.DefaultView(0)("CodiceAnno")
 
                     ' A # literal in a DataTable filter is read month first, hence the MM/dd/yyyy
                     ' format.
@@ -180,6 +180,7 @@ Public Class ClsServiziDate_Ricalcola
 
         End If
 
+        Return True
     End Function
 
     Private Sub AggiungeRiga_ServiziRicalcolati(_CodAnnoCor As Integer, Datain As Date, DataFin As Date)
