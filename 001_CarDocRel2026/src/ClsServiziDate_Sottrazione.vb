@@ -39,8 +39,8 @@ Public Class ClsServiziDate_Sottrazione
 
                 ' DataTable.Select reads date literals between # in month/day/year order, so the
                 ' format must stay M/dd/yyyy whatever the current culture is.
-                Dim SelectWhere As String = "DataInizio <= #" & DataInizio.ToString("M/dd/yyyy") & "#"
-                SelectWhere &= " And DataFine >= #" & DataFine.ToString("M/dd/yyyy") & "#"
+                Dim SelectWhere As String = "DataInizio <= #" & DataInizio.ToString("M/dd/yyyy", CultureInfo.InvariantCulture) & "#"
+                SelectWhere &= " And DataFine >= #" & DataFine.ToString("M/dd/yyyy", CultureInfo.InvariantCulture) & "#"
                 ' Select returns a fixed array, so rows deleted or added while looping over it do
                 ' not change which rows get visited.
                 Dim Righe() As Data.DataRow = TabellaRicalcolata.Select(SelectWhere)
@@ -55,8 +55,8 @@ Public Class ClsServiziDate_Sottrazione
                     SelectWhere = ""
                     ' The second case is a base period that lies wholly inside the subtracted one,
                     ' so it is removed.
-                    SelectWhere = "DataInizio >= #" & DataInizio.ToString("M/dd/yyyy") & "#"
-                    SelectWhere &= " And DataFine <= #" & DataFine.ToString("M/dd/yyyy") & "#"
+                    SelectWhere = "DataInizio >= #" & DataInizio.ToString("M/dd/yyyy", CultureInfo.InvariantCulture) & "#"
+                    SelectWhere &= " And DataFine <= #" & DataFine.ToString("M/dd/yyyy", CultureInfo.InvariantCulture) & "#"
                     Dim Righe2() As Data.DataRow = TabellaRicalcolata.Select(SelectWhere)
                     If Righe2.Length > 0 Then
                         For i2 = 0 To Righe2.Length - 1
@@ -65,45 +65,45 @@ Public Class ClsServiziDate_Sottrazione
 
                     Else
                         SelectWhere = ""
-                        SelectWhere = "DataInizio < #" & DataInizio.ToString("M/dd/yyyy") & "#"
-                        SelectWhere &= " And DataFine < #" & DataFine.ToString("M/dd/yyyy") & "#"
+                        SelectWhere = "DataInizio < #" & DataInizio.ToString("M/dd/yyyy", CultureInfo.InvariantCulture) & "#"
+                        SelectWhere &= " And DataFine > #" & DataInizio.ToString("M/dd/yyyy", CultureInfo.InvariantCulture) & "#"
+                        SelectWhere &= " And DataFine < #" & DataFine.ToString("M/dd/yyyy", CultureInfo.InvariantCulture) & "#"
                         Dim Righe3() As Data.DataRow = TabellaRicalcolata.Select(SelectWhere)
                         If Righe3.Length > 0 Then
                             For i2 = 0 To Righe3.Length - 1
-                                Righe3(i2)("DataFine") = DataFine
+                                Righe3(i2)("DataFine") = DataInizio
                             Next
 
                         Else
                             SelectWhere = ""
-                            SelectWhere = "DataInizio < #" & DataInizio.ToString("M/dd/yyyy") & "#"
-                            SelectWhere &= " And DataFine > #" & DataFine.ToString("M/dd/yyyy") & "#"
+                            SelectWhere = "DataInizio > #" & DataInizio.ToString("M/dd/yyyy", CultureInfo.InvariantCulture) & "#"
+                            SelectWhere &= " And DataInizio < #" & DataFine.ToString("M/dd/yyyy", CultureInfo.InvariantCulture) & "#"
+                            SelectWhere &= " And DataFine > #" & DataFine.ToString("M/dd/yyyy", CultureInfo.InvariantCulture) & "#"
                             Dim Righe4() As Data.DataRow = TabellaRicalcolata.Select(SelectWhere)
                             If Righe4.Length > 0 Then
                                 For i2 = 0 To Righe4.Length - 1
-                                    Righe4(i2)("DataInizio") = DataInizio
+                                    Righe4(i2)("DataInizio") = DataFine
                                 Next
 
                             Else
 
 
                                 SelectWhere = ""
-                                SelectWhere = "(DataInizio < #" & DataInizio.ToString("M/dd/yyyy") & "#"
-                                SelectWhere &= " And DataInizio > #" & DataFine.ToString("M/dd/yyyy") & "#)"
-                                SelectWhere &= " XOR (DataFine < #" & DataInizio.ToString("M/dd/yyyy") & "#"
-                                SelectWhere &= " And DataFine > #" & DataFine.ToString("M/dd/yyyy") & "#)"
+                                SelectWhere = "(DataInizio < #" & DataInizio.ToString("M/dd/yyyy", CultureInfo.InvariantCulture) & "#"
+                                SelectWhere &= " And DataInizio > #" & DataFine.ToString("M/dd/yyyy", CultureInfo.InvariantCulture) & "#)"
+                                SelectWhere &= " OR (DataFine < #" & DataInizio.ToString("M/dd/yyyy", CultureInfo.InvariantCulture) & "#"
+                                SelectWhere &= " And DataFine > #" & DataFine.ToString("M/dd/yyyy", CultureInfo.InvariantCulture) & "#)"
                                 Dim Righe5() As Data.DataRow = TabellaRicalcolata.Select(SelectWhere)
                                 If Righe5.Length > 0 Then
                                     For i2 = 0 To Righe5.Length - 1
-                                        If "(DataInizio < #" & DataInizio.ToString("M/dd/yyyy") & "# And DataInizio > #" & DataFine.ToString("M/dd/yyyy") & "#)" Then
+                                        If CDate(Righe5(i2)("DataInizio")) < DataInizio And CDate(Righe5(i2)("DataInizio")) > DataFine Then
                                             Righe5(i2)("DataFine") = DataInizio
 
                                         Else
-                                            If "(DataFine < #" & DataInizio.ToString("M/dd/yyyy") & "# And DataFine > #" & DataFine.ToString("M/dd/yyyy") & "#)" Then
-                                                Righe5(i2)("DataIn") = DataFine
+                                            If CDate(Righe5(i2)("DataFine")) < DataInizio And CDate(Righe5(i2)("DataFine")) > DataFine Then
+                                                Righe5(i2)("DataInizio") = DataFine
                                             End If
                                         End If
-
-                                        Righe5(0)("DataInizio") = DataInizio
 
                                     Next
                                 Else
@@ -171,19 +171,19 @@ Public Class ClsServiziDate_Sottrazione
 
                 Exit Sub
             End If
-            ' Only DataInizio, DataFine and CodiceAnno are carried into the two new rows. Any
+            ' Only DataInizio, DataFine and CodiceAnno are carried into the new rows. Any
             ' other column starts at its default value.
             RiGaRicalcolata.Delete()
             Dim Riga2 As DataRow = TabellaRicalcolata.NewRow
             Riga2("DataInizio") = DataIniN
             Riga2("DataFine") = DataIniA
             Riga2("CodiceAnno") = CodiceAnno
-            TabellaRicalcolata.Rows.Add(Riga2)
+            If DataIniA > DataIniN Then TabellaRicalcolata.Rows.Add(Riga2)
             Dim Riga3 As DataRow = TabellaRicalcolata.NewRow
             Riga3("DataInizio") = DataFinA
             Riga3("DataFine") = DataFinN
             Riga3("CodiceAnno") = CodiceAnno
-            TabellaRicalcolata.Rows.Add(Riga3)
+            If DataFinN > DataFinA Then TabellaRicalcolata.Rows.Add(Riga3)
         Catch ex As Exception
             MostraErrore(ex, "Sottrare periodo da detrarre tutto interno", "")
         End Try
