@@ -20,9 +20,9 @@ Public Class CLsClasseStipendio
         Dim GiorniCorrenti As Integer = AnniStipendio * 360
 
         If DataCalcolo > #12/31/1995# Then
-            TrovaClasseDopo95(DataCalcolo, AnniStipendio)
+            Return CBool(TrovaClasseDopo95(DataCalcolo, AnniStipendio))
         Else
-            TrovaClassePrima95(DataCalcolo, Mansione, GiorniCorrenti)
+            Return CBool(TrovaClassePrima95(DataCalcolo, Mansione, GiorniCorrenti))
         End If
 
     End Function
