@@ -147,7 +147,7 @@ Public Class ClsServizi_Prestati
     ''' <summary>
     ''' Year 1900 (the default) recalculates every year found for the dipende. Any later year
     ''' recalculates only that one, keeping the other years' rows. Calcola returns True even after
-    ''' an exception has been caught and shown, so True does not prove every year was computed.
+    ''' a single year's exception has been caught and shown, so True does not prove every year was computed.
     ''' </summary>
     Friend Function Calcola(Optional _AnnoCorrente As Integer = 1900) As Boolean
         Try
@@ -238,6 +238,7 @@ Public Class ClsServizi_Prestati
 
         Catch ex As Exception
             MostraErrore(ex, "", "Calcola Servizi")
+            Return False
         End Try
         Return True
     End Function
@@ -705,7 +706,7 @@ Public Class ClsServizi_Prestati
 
     ''' <summary>
     ''' Each period must start no later than it ends and must lie within its school year as returned
-    ''' by TrovaAnnoPerCodice. An exception is shown, and the check then passes.
+    ''' by TrovaAnnoPerCodice. An exception is shown, and the check then fails.
     ''' </summary>
     Private Function Controlla_DateInserite(ByRef CodiceLavoratore As String, ByRef Tabella As DataTable, Optional ByRef Messaggio As String = "") As Boolean
         Dim Filtro As String = "CodiceLavoratore like '" & CodiceLavoratore & "'"
@@ -737,7 +738,7 @@ Public Class ClsServizi_Prestati
         Catch ex As Exception
             MostraErrore(ex, "Controllo Date Inserite", "")
         End Try
-        Return True
+        Return False
     End Function
 
     ''' <summary>
