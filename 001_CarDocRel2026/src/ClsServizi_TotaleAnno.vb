@@ -122,14 +122,14 @@ Public Class ClsServizi_TotaleAnno
                 _RigaCor.Mansione = _TabServizi.Rows(0)("C_Mansione")
                 _RigaCor.Scuola_Valida = _TabServizi.Rows(0)("Scuola_Valida")
                 _RigaCor.Possessotitolo = _TabServizi.Rows(0)("PossessoTitolo")
-                ' With one row, the day total is assigned, replacing any total from an earlier
-                ' pass. With several rows it is added.
-                _RigaCor.GiorniTotaliCarriera = _TabServizi.Rows(0)("GiorniTotali")
+                ' With one row, as with several rows, the day total is added to any total from
+                ' an earlier pass.
+                _RigaCor.GiorniTotaliCarriera += _TabServizi.Rows(0)("GiorniTotali")
 
 
                 'per gli incarichi
                 If _TabServizi.Rows(0)("Incarico") = True Then
-                    _RigaCor.GiorniTotaliIncarico = _TabServizi.Rows(0)("GiorniTotali")
+                    _RigaCor.GiorniTotaliIncarico += _TabServizi.Rows(0)("GiorniTotali")
                     _RigaCor.OrarioIncarico = _TabServizi.Rows(0)("OrarioSvolto_Incarico")
                     _RigaCor.Incarico = True
                 End If
@@ -168,7 +168,7 @@ Public Class ClsServizi_TotaleAnno
 
 
                     '3 PERDO POSSESSO TITOLO
-                    _RigaCor.Possessotitolo = _TabServizi.Rows(0)("PossessoTitolo")
+                    If i = 0 Then _RigaCor.Possessotitolo = _TabServizi.Rows(0)("PossessoTitolo")
                     If _TabServizi.Rows(i)("PossessoTitolo") = True Then
                         _RigaCor.Possessotitolo = True
                     End If
@@ -306,7 +306,7 @@ Public Class ClsServizi_TotaleAnno
         Dim _DataFineAss As Date = Nothing
         Dim _InizioFeb As Date = DateSerial(_AnnoFebb, 2, 1)
         ' This scans every row of the table, not only rows of _CodiceAnno. The first non-"SuTe"
-        ' row starting on or before 1 Feb returns True, whatever its end date.
+        ' row starting on or before 1 Feb and ending after 6 June returns True.
         For Each rig As DataRow In Me.TabServizi_NettiRicalcolati.Rows
 
             'ESCLUDO LA SUPPLENZA BREVE
@@ -314,8 +314,9 @@ Public Class ClsServizi_TotaleAnno
             If _TipoNomina = "SuTe" Then Continue For
 
             Dim _DataInizio As Date = rig("DataInizio")
+            Dim _DataFine As Date = rig("DataFine")
 
-            If _DataInizio <= _InizioFeb Then Return True
+            If _DataInizio <= _InizioFeb AndAlso _DataFine > DateSerial(_AnnoFebb, 6, 6) Then Return True
 
         Next
 
@@ -336,19 +337,22 @@ Public Class ClsServizi_TotaleAnno
         'It's all ok
 
         'VEDE SE QUELLA RIGA NON FOSSE L'ULTIMA DA CUI PARTIRE PER VEDERE SE IL SERVIZIO CONTINUA
-        For Each rig As DataRow In Me.TabServizi_NettiRicalcolati.Rows
+        Dim _Prosegue As Boolean = True
+        Do While _Prosegue
+            _Prosegue = False
+            For Each rig As DataRow In Me.TabServizi_NettiRicalcolati.Rows
 
-            Dim _DataInizio As Date = rig("DataInizio")
-            Dim _DataFine As Date = rig("DataFine")
-            If _DataInizio = _DataFineAss.AddDays(1) Then
-                _DataFineAss = _DataFine
-            Else
-                Return False
-            End If
+                Dim _DataInizio As Date = rig("DataInizio")
+                Dim _DataFine As Date = rig("DataFine")
+                If _DataInizio = _DataFineAss.AddDays(1) AndAlso _DataFine > _DataFineAss Then
+                    _DataFineAss = _DataFine
+                    _Prosegue = True
+                End If
 
-        Next
+            Next
+        Loop
 
-        Return True
+        Return _DataFineAss > DateSerial(_AnnoFebb, 6, 6)
     End Function
 
 
