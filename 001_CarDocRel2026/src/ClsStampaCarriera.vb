@@ -68,6 +68,7 @@ Public Class ClsStampaCarriera
             frmAnteprima.Document = StampaTabella
             frmAnteprima.ShowDialog()
         Catch ex As Exception
+            DatoErrore = ex.Message
             Return False
         End Try
         Return True
@@ -113,7 +114,7 @@ Public Class ClsStampaCarriera
 
                     ' A False result exits before HasMorePages is set. HasMorePages keeps its
                     ' default of False, so the job ends on this page.
-                    If StampaCorpoCarrieraPreruoloReligione(DatiTabella, IndiceCor, YIN, YFIN, e) = False Then Exit Sub
+                    If StampaCorpoCarrieraPreruoloReligione(DatiTabella, IndiceCor, YIN, YFIN, e) = False Then Pagina = 1 : IndiceCor = 0 : Exit Sub
 
                     StampaNotaBene(Campi, e)
                 Catch ex As Exception
@@ -124,7 +125,7 @@ Public Class ClsStampaCarriera
                     StampaInizioReportPaginaSucc(Testo, "", e)
                     Try
 
-                        If StampaCorpoCarrieraPreruoloReligione(DatiTabella, IndiceCor, YIN, YFIN, e) = False Then Exit Sub
+                        If StampaCorpoCarrieraPreruoloReligione(DatiTabella, IndiceCor, YIN, YFIN, e) = False Then Pagina = 1 : IndiceCor = 0 : Exit Sub
                         StampaNotaBene(Campi, e)
                     Catch ex As Exception
                         ShowError()
@@ -189,7 +190,7 @@ Public Class ClsStampaCarriera
                 Dim TYIN As Int32 = YIN + 5
                 Try
 
-                    If StampaCorpoCarriera_IncaricatiReligione(DatiTabella, IndiceCor, YIN, YFIN, e) = False Then Exit Sub
+                    If StampaCorpoCarriera_IncaricatiReligione(DatiTabella, IndiceCor, YIN, YFIN, e) = False Then Pagina = 1 : IndiceCor = 0 : Exit Sub
 
                     StampaNotaBene(Campi, e)
                 Catch ex As Exception
@@ -200,7 +201,7 @@ Public Class ClsStampaCarriera
                     StampaInizioReportPaginaSucc(Testo, "", e)
                     Try
 
-                        If StampaCorpoCarriera_IncaricatiReligione(DatiTabella, IndiceCor, YIN, YFIN, e) = False Then Exit Sub
+                        If StampaCorpoCarriera_IncaricatiReligione(DatiTabella, IndiceCor, YIN, YFIN, e) = False Then Pagina = 1 : IndiceCor = 0 : Exit Sub
                         StampaNotaBene(Campi, e)
                     Catch ex As Exception
                         ShowError()
@@ -259,7 +260,7 @@ Public Class ClsStampaCarriera
                 Dim TYIN As Int32 = YIN + 5
                 Try
 
-                    If StampaCorpoRiepilogoImportiStipendi_Religione(DatiTabella, IndiceCor, YIN, YFIN, e) = False Then Exit Sub
+                    If StampaCorpoRiepilogoImportiStipendi_Religione(DatiTabella, IndiceCor, YIN, YFIN, e) = False Then Pagina = 1 : IndiceCor = 0 : Exit Sub
 
                     StampaNotaBene_Diretta(e)
                 Catch ex As Exception
@@ -270,7 +271,7 @@ Public Class ClsStampaCarriera
                     StampaInizioReportPaginaSucc(Testo, "", e)
                     Try
 
-                        If StampaCorpoRiepilogoImportiStipendi_Religione(DatiTabella, IndiceCor, YIN, YFIN, e) = False Then Exit Sub
+                        If StampaCorpoRiepilogoImportiStipendi_Religione(DatiTabella, IndiceCor, YIN, YFIN, e) = False Then Pagina = 1 : IndiceCor = 0 : Exit Sub
                         StampaNotaBene_Diretta(e)
                     Catch ex As Exception
                         ShowError()
@@ -370,10 +371,9 @@ Public Class ClsStampaCarriera
 
             While IndiceCor < DatiPreRuolo.Rows.Count
                 Dim rigaDati As DataRow = DatiPreRuolo.Rows(IndiceCor)
-                Dim m = rigaDati.Item("C_Motivazione")
-                ' C_Motivazione is read late-bound. Motivations longer than 35 characters get a
-                ' row height ratio of 4 instead of 2. A null value has no length, so it fails here
-                ' and ends the body with False.
+                Dim m = rigaDati.Item("C_Motivazione").ToString
+                ' C_Motivazione is read as text. Motivations longer than 35 characters get a
+                ' row height ratio of 4 instead of 2. A null value reads as empty text and gets 2.
                 If m.length > 35 Then
                     RapportoAlt = 4
                 Else
@@ -488,7 +488,7 @@ Public Class ClsStampaCarriera
 
             While IndiceCor < DatiPreRuolo.Rows.Count
                 Dim rigaDati As DataRow = DatiPreRuolo.Rows(IndiceCor)
-                Dim m = rigaDati.Item("C_Motivazione")
+                Dim m = rigaDati.Item("C_Motivazione").ToString
                 If m.length > 35 Then
                     RapportoAlt = 4
                 Else
@@ -602,7 +602,7 @@ Public Class ClsStampaCarriera
 
             While IndiceCor < DatiPreRuolo.Rows.Count
                 Dim rigaDati As DataRow = DatiPreRuolo.Rows(IndiceCor)
-                Dim m = rigaDati.Item("C_Motivazione")
+                Dim m = rigaDati.Item("C_Motivazione").ToString
                 ' The note column here is 42 units wide; motivations of 61 characters or more get
                 ' the taller row (ratio 3).
                 If m.length > 60 Then
@@ -620,12 +620,12 @@ Public Class ClsStampaCarriera
                                 campoC.Testo = dd.ToShortDateString
                             Case 3 To 10
                                 Dim ddd As Decimal = rigaDati.Item(CampiDb(J))
-                                ' Positive amounts print with two decimals and zero or negative
-                                ' amounts with none. Under an English culture 1234.5 prints as
-                                ' 1,234.50, 0 as 0 and -12.40 as -12. A null value fails the
-                                ' Decimal conversion and leaves the cell undrawn.
-                                Dim isZero As Boolean = ddd > 0
-                                If isZero Then
+                                ' Non-zero amounts print with two decimals and zero amounts with
+                                ' none. Under an English culture 1234.5 prints as 1,234.50, 0 as
+                                ' 0 and -12.40 as -12.40. A null value fails the Decimal
+                                ' conversion and leaves the cell undrawn.
+                                Dim isZero As Boolean = ddd = 0
+                                If Not isZero Then
                                     campoC.Testo = ddd.ToString("N2")
                                 Else
 
@@ -802,7 +802,7 @@ Public Class ClsStampaCarriera
                     Try
                         ' Page 4 is always the last page, so only the amount rows that fit above
                         ' RigaIN are printed.
-                        If StampaCorpoRicostruzione_RiepilogoImportiStipendi_Religione(TabellaImporti, NRiga, Riga1, RigaIN, e) = False Then Exit Sub
+                        If StampaCorpoRicostruzione_RiepilogoImportiStipendi_Religione(TabellaImporti, NRiga, Riga1, RigaIN, e) = False Then Pagina = 1 : Exit Sub
 
                         StampaNotaBene_Diretta(e)
                     Catch ex As Exception
@@ -850,12 +850,14 @@ Public Class ClsStampaCarriera
 
         Try
             ' Splits the total days into 30-day months: 400 days give 13 months and 10 days, and
-            ' 29 days give 0 months and 29 days. An error stops the loop at that row without a
-            ' message, and the remaining rows keep their previous values.
+            ' 29 days give 0 months and 29 days. An error skips that row without a message, and
+            ' that row keeps its previous values.
             For Each RigaDato As DataRow In TabellaDati.Rows
-
-                RigaDato("C_Mesi") = RigaDato("GiorniComplessivi") \ 30
-                RigaDato("C_giorni") = RigaDato("GiorniComplessivi") Mod 30
+                Try
+                    RigaDato("C_Mesi") = RigaDato("GiorniComplessivi") \ 30
+                    RigaDato("C_giorni") = RigaDato("GiorniComplessivi") Mod 30
+                Catch ex As Exception
+                End Try
             Next
         Catch ex As Exception
 
@@ -874,7 +876,7 @@ Public Class ClsStampaCarriera
         Dim YFinFoglio As Integer = FoglioStampa.PosiYFin
         Dim Larghezzatabella As Integer = 0
 
-        For c As Integer = 1 To Larghezze.Count - 1
+        For c As Integer = 0 To Larghezze.Count - 1
             Larghezzatabella += Larghezze(c)
         Next
 
@@ -1135,7 +1137,7 @@ Public Class ClsStampaCarriera
             Dim PosizioneX(6) As Integer
             Dim QuantiCampi = NomiCampi.Count()
             Dim TA As Integer = 0
-            For tx As Integer = 1 To Larghezze.Count - 1
+            For tx As Integer = 0 To Larghezze.Count - 1
                 TA = TA + Larghezze(tx)
             Next
 
@@ -1669,7 +1671,7 @@ Public Class ClsStampaCarriera
 
             While IndiceCor < TabStipendi.Rows.Count
                 Dim rigaDati As DataRow = TabStipendi.Rows(IndiceCor)
-                Dim m = rigaDati.Item("C_Motivazione")
+                Dim m = rigaDati.Item("C_Motivazione").ToString
                 ' Motivations over 60 characters make the row taller (ratio 3) in the 75-unit
                 ' column.
                 If m.length > 60 Then
@@ -1688,8 +1690,8 @@ Public Class ClsStampaCarriera
                             Case 3 To 10
                                 Dim ddd As Decimal = rigaDati.Item(CampiDb(J))
 
-                                Dim isZero As Boolean = ddd > 0
-                                If isZero Then
+                                Dim isZero As Boolean = ddd = 0
+                                If Not isZero Then
                                     campoC.Testo = ddd.ToString("N2")
                                 Else
                                     campoC.Testo = ddd.ToString("N0")
