@@ -14,8 +14,7 @@ Public Class ClsStampaDataGrid
     Private Function StampaTab() As Boolean
 
         Try
-            Dim StampantePerStampa As New ClsPrintPreviewDialogSelectPrinter
-            Dim PrintPreviewStampa As New PrintPreviewDialog
+            Using StampantePerStampa As New ClsPrintPreviewDialogSelectPrinter, PrintPreviewStampa As New PrintPreviewDialog
 
             With Stampa_Documento
                 .PrinterSettings = DocumentoCampione.PrinterSettings
@@ -39,8 +38,10 @@ Public Class ClsStampaDataGrid
 
             StampantePerStampa.Document = Stampa_Documento
             StampantePerStampa.ShowDialog()
+            End Using
 
         Catch ex As Exception
+            DatoErrore = ex.Message
             Return False
         End Try
         ' True means the dialog was shown, not that anything was printed.
@@ -164,7 +165,7 @@ Public Class ClsStampaDataGrid
 
         Dim XIni As Integer = Punto.X
         Dim NC As Integer = DatiGriglia.Columns.Count
-        ' The array has NC + 1 slots (0 to NC), and the width total below sums all of them.
+        ' The array has NC + 1 slots (0 to NC), and the width total below skips slot 0, which is never printed.
         Dim TestDatiSt(NC) As TipoDatiStampa
 
         DatiColonneGriglia(TestDatiSt, DatiGriglia)
@@ -173,7 +174,7 @@ Public Class ClsStampaDataGrid
         For I = 0 To TestDatiSt.Count - 1
 
             TestDatiSt(I).IndiceColonna = 0
-            LARGTOT = LARGTOT + TestDatiSt(I).Larghezza
+            If I > 0 Then LARGTOT = LARGTOT + TestDatiSt(I).Larghezza
         Next
         Dim Rapporto As Single
         ' The ratio only ever shrinks columns. For example, a 1000-wide area with a 1250 total
