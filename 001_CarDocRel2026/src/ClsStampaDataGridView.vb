@@ -301,7 +301,7 @@ Public Class ClsStampaDataGridView
 
   End Sub
   ''' <summary>
-  ''' Worked example: OrigineY 100, RowHeadersWidth 41, page height 1100, rows 22 high. PuntoMaxY is
+  ''' Worked example: OrigineY 100, ColumnHeadersHeight 41, page height 1100, rows 22 high. PuntoMaxY is
   ''' 1000 and CurrentY starts at 141. The 40th row pushes it to 1021, so Riga steps back and
   ''' Numerorighe is 38. StampaPagina turns that into 39 rows (141 + 39 × 22 = 999).
   ''' </summary>
@@ -315,7 +315,7 @@ Public Class ClsStampaDataGridView
     Dim Totrigapag As Integer = 0
     Dim Riga As Integer = RigaIniziale
     '
-    CurrentY = CurrentY + DataGridView.RowHeadersWidth
+    CurrentY = CurrentY + DataGridView.ColumnHeadersHeight
 
     ' The walk stops before index Rows.Count - 1, so when all remaining rows fit, Numerorighe is
     ' Rows.Count - 1 - RigaIniziale.
@@ -366,8 +366,10 @@ Public Class ClsStampaDataGridView
           BGColor = dgvc.Style.BackColor
         End If
 
-        gr.Graphics.FillRectangle(New SolidBrush(BGColor), rect)
-        gr.Graphics.DrawRectangle(New Pen(DataGridView.GridColor), rect)
+        Using br As New SolidBrush(BGColor), pn As New Pen(DataGridView.GridColor)
+          gr.Graphics.FillRectangle(br, rect)
+          gr.Graphics.DrawRectangle(pn, rect)
+        End Using
         Dim font As Font = DataGridView.DefaultCellStyle.Font
 
         If Colonna.DefaultCellStyle.Font IsNot Nothing Then
