@@ -16,8 +16,7 @@ Public Class ClsStampaServizi
     End Property
     Private Function StampaTab() As Boolean
         Try
-            Dim DoPrint As New ClsPrintPreviewDialogSelectPrinter
-            Dim printPreview As New PrintPreviewDialog
+            Using DoPrint As New ClsPrintPreviewDialogSelectPrinter, printPreview As New PrintPreviewDialog
             With Stampa_Documento
                 .PrinterSettings = DocumentoCampione.PrinterSettings
                 .DefaultPageSettings = DocumentoCampione.DefaultPageSettings
@@ -92,7 +91,10 @@ Public Class ClsStampaServizi
             Else
                 Stampa_Documento.Print()
             End If
+            End Using
         Catch ex As Exception
+            DatoErrore = ex.Message
+            MostraErrore(ex, "Stampa Servizi", "")
             Return False
         End Try
         Return True
