@@ -351,7 +351,7 @@ Public Class ClsStampa_DatiGenerali
     ''' </summary>
     Friend Function StampaInizioReportPaginaSucc(ByRef Testo01 As String, Testo02 As String, ByRef e As Printing.PrintPageEventArgs) As Boolean
         Try
-            Dim PennaCor As New Pen(Color.Black, 0.05)
+            Using PennaCor As New Pen(Color.Black, 0.05)
             Dim Centro As StringAlignment = StringAlignment.Center
             Dim Sinistra As StringAlignment = StringAlignment.Near
             Dim LarghezzaFoglio As Integer = FoglioStampa.BaseAreaStampa
@@ -474,6 +474,7 @@ Public Class ClsStampa_DatiGenerali
             StampaTipo.LarghezzaF = TrasformainCentPollici(86)
             StampaTipo.Larghezza = TrasformainCentPollici(86)
             StampaTestoCor(StampaTipo, e)
+            End Using
         Catch ex As Exception
             MostraErrore(ex, "", "Stampa Inizio Report Pagina2")
         End Try
@@ -486,9 +487,9 @@ Public Class ClsStampa_DatiGenerali
     ''' higher. Fonts and pen are local, so the class fields do not affect it.
     ''' </summary>
     Public Function Stampa_NotaBene(ByRef e As Printing.PrintPageEventArgs) As Boolean
-        Dim Font9 As New Font("Arial", 9, FontStyle.Regular)
-        Dim Font9semi As New Font("Arial", 9, FontStyle.Italic)
-        Dim PennaCor As New Pen(Color.Black, 0.02)
+        Using Font9 As New Font("Arial", 9, FontStyle.Regular), _
+            Font9semi As New Font("Arial", 9, FontStyle.Italic), _
+            PennaCor As New Pen(Color.Black, 0.02)
         Dim MargineSinistro As Integer = 0
         ' Stampato in centesimi di pollici
         MargineSinistro = VbStampaFunzioni.FoglioStampa.MargineSinistro
@@ -602,6 +603,7 @@ Public Class ClsStampa_DatiGenerali
         StampaTesto001.RapportoAltezzaRiga = 1
         StampaTestoCor(StampaTesto001, e)
 
+        End Using
         Return True
     End Function
 
