@@ -38,7 +38,7 @@ Public Class ClsStampa_GrigleDati
                         .DefaultPageSettings.Landscape = True
                     Case "DatiUtili_Calcolati"
                         .DocumentName = C_Anagrafe.Cognome & " " & C_Anagrafe.Nome & "   " & _
-                           Chr(13) & Chr(10) & "Stampa Servizi Complessivi"
+                           Chr(13) & Chr(10) & "Stampa Dati Utili Calcolati"
                         .DefaultPageSettings = DocumentoCampione.DefaultPageSettings
                         .DefaultPageSettings.Landscape = False
 
@@ -51,8 +51,11 @@ Public Class ClsStampa_GrigleDati
             End With
             PrintPreviewDialogSelectPrinter.Document = Stampa_Documento
             PrintPreviewDialogSelectPrinter.ShowDialog()
+            PrintPreviewDialogSelectPrinter.Dispose()
+            myPrintPreviewDialog.Dispose()
         Catch ex As Exception
-            ' Any exception returns False and leaves DatoErrore unchanged.
+            ' Any exception sets DatoErrore to the exception message and returns False.
+            DatoErrore = ex.Message
             Return False
         End Try
         ' True only means the preview dialog opened and closed. It does not tell whether the user
