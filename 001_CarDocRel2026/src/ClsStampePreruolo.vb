@@ -64,6 +64,7 @@ Public Class ClsStampePreruolo
             frmAnteprima.Document = StampaTabella
             frmAnteprima.ShowDialog()
         Catch ex As Exception
+            DatoErrore = ex.Message
             Return False
         End Try
         Return True
@@ -115,7 +116,11 @@ Public Class ClsStampePreruolo
                         ' The body routine draws rows from IndiceRigaStampata onward and moves the
                         ' index past the last row it drew. On False the handler leaves at once,
                         ' skipping the page number and the paging step below.
-                        If Not StampaCorpoDatiUtiliPreRuoloForniti(TabellaRep, IndiceRigaStampata, YINCor, YFINCor, e) Then Exit Sub
+                        If Not StampaCorpoDatiUtiliPreRuoloForniti(TabellaRep, IndiceRigaStampata, YINCor, YFINCor, e) Then
+                            ContaPagine = 1
+                            IndiceRigaStampata = 0
+                            Exit Sub
+                        End If
                         StampaNotaBene(Dati02, e)
                     Catch ex As Exception
                         ShowError()
@@ -129,7 +134,11 @@ Public Class ClsStampePreruolo
                             Dim XCorE As Integer
                             StampaInizioReportPagina2("  Dati Utili Peruolo Forniti", "", e)
                             Try
-                                If Not StampaCorpoDatiUtiliPreRuoloForniti(TabellaRep, IndiceRigaStampata, YINCor, YFINCor, e) Then Exit Sub
+                                If Not StampaCorpoDatiUtiliPreRuoloForniti(TabellaRep, IndiceRigaStampata, YINCor, YFINCor, e) Then
+                                    ContaPagine = 1
+                                    IndiceRigaStampata = 0
+                                    Exit Sub
+                                End If
                                 StampaNotaBene(Dati02, e)
                             Catch exc As Exception
                                 ShowError()
@@ -1217,6 +1226,8 @@ Public Class ClsStampePreruolo
             MostraErrore(ex)
             Return False
         End Try
+        _PosiX0 = X0Colonna(0)
+        _PosiYCor = YCor0
         Return True
     End Function
     ''' <summary>
@@ -1715,6 +1726,7 @@ Public Class ClsStampePreruolo
 
             End With
             StampaTestoCor(Dati01, e)
+            _Penna.Dispose()
         Catch ex As Exception
             MostraErrore(ex, , "Stampa Inizio Report Pagina2")
         End Try
