@@ -94,17 +94,17 @@ Partial Public Class MdiInizio
         MsgBar("", 0)
         Exit Sub
 
-' Error 424 shows the message and retries the same statement. Any other error shows it and resumes
-' at the next statement, so later steps still run.
+' Error 424 shows the message and leaves the routine. Any other error shows it and leaves the routine,
+' so later steps do not run.
 localerror:
         Select Case Err.Number
             Case 424
                 ShowError()
-                Resume
+                Exit Sub
         End Select
 
         ShowError()
-        Resume Next
+        Exit Sub
 
 
     End Sub
