@@ -33,10 +33,10 @@ Module VBCaricaArchivi
         Dim ES As String
         Dim RigaServ As DataRow
         Dim inizio As Date = DateSerial(1970, 10, 1)
-        Dim Fine As Date = DateSerial(1971, 9, 30)
+        Dim Fine As Date = DateSerial(1971, 10, 1)
         Dim TestDate As DateTime
 
-        ' The first school year runs from 01/10/1970 to 29/09/1971, because the end is moved back
+        ' The first school year runs from 01/10/1970 to 30/09/1971, because the end is moved back
         ' one day. Later rows move both dates on by one year.
         Fine = Fine.AddDays(-1)
         ' Years are generated until the start date passes today plus 40 years. Dates after that
@@ -78,7 +78,7 @@ Module VBCaricaArchivi
             RigaTipoNomina.Item("Nomina") = Tiponomina(I)
             DsArchivi.Tables("TipoNomina").Rows.Add(RigaTipoNomina)
         Next
-        Dim Denominazione() As String = {"Statale", "Paritaria", "NON Paritaria", "Privata", "Comunale", "Regionale", "Popolare", "Sussidiata", "Parificata", "Legalmente Ronosciuta"}
+        Dim Denominazione() As String = {"Statale", "Paritaria", "NON Paritaria", "Privata", "Sussidiata", "Parificata", "Legalmente Ronosciuta", "Comunale", "Regionale", "Popolare"}
         Dim CodiceScuola() As String = {"ScSta", "ScPar", "ScNPa", "ScPri", "ScSus", "ScPaf", "ScLRi"}
         Dim Validocarriera() As Boolean = {True, True, False, False, False, False, False}
         Dim RigaScuola As DataRow
@@ -144,7 +144,6 @@ Module VBCaricaArchivi
                         "Cambio classe Giuridico",
                         "Cambio classe Funzione",
                         "Inizio compenso aggiuntivo",
-                        "Inizio calcolo contributivo",
                         "Inizio calcolo contributivo",
                         "Inizio Pagamento assegno ad personam",
                         "Fine pagamento assegno ad personam",
@@ -538,11 +537,11 @@ Module VBCaricaArchivi
                 Dim GiorniDaAggiornare As Integer = 0
                 VbGestioneArchivi.TrovaAnnoPerData(DatainizioCalcolo.AddDays(1), Nothing, Nothing, CodiceAnnoMese, annoScolas)
                 CalcDiffDate(DatainizioCalcolo, Datafinecalcolo.AddDays(1), NumeroAnniServ, NumeroMesiServ, NumeroGiorniServ)
-                ' A deducted period that comes out as one year is stored as 0 years and 12 months,
+                ' A deducted period that comes out as one year is stored as 0 years with 12 more months,
                 ' and its days are dropped. For example, 1 year 0 months 10 days is stored as
                 ' 0/12/0. Periods of two years or more keep their split as computed.
                 If NumeroAnniServ = 1 Then
-                    NumeroMesiServ = 12
+                    NumeroMesiServ = NumeroMesiServ + 12
                     NumeroGiorniServ = 0
                     NumeroAnniServ = 0
                 End If
@@ -621,6 +620,7 @@ Module VBCaricaArchivi
                     RigaCor("CodiceMotivazione") = 221
                 End If
             End If
+            Return True
 
         Catch ex As Exception
             MostraErrore(ex, "Aggiorna Motivazioni Riga dati Utili", "")
@@ -969,13 +969,15 @@ Module VBCaricaArchivi
                         VbAvvioCarriera.DaDatiUtili.Update(VbAvvioCarriera.DsArchivi, "DatiUtili")
                     Catch ex2 As DuplicateNameException
                         MostraErrore(ex2, "", "")
+                        Return False
                     Catch ex As Exception
                         MostraErrore(ex, "", "")
+                        Return False
                     End Try
                 Finally
                     VbAvvioCarriera.CnArcDip.Close()
                 End Try
-                ' This also runs after a failed Update, so the deletions stop being pending and
+                ' This runs only after a successful Update, so the deletions stop being pending and
                 ' are not sent again.
                 VbAvvioCarriera.DsArchivi.Tables("DatiUtili").AcceptChanges()
             End If
@@ -992,12 +994,13 @@ Module VBCaricaArchivi
                     Dim filtro As String = "Possessotitolo ='True' and Scuola_Valida ='True'"
                     Dim Righeper As DataRow() = VbAvvioCarriera.C_Servizi_Prestati.TabDatiUtili_Calcolati.Select(filtro)
                     For Each RigaPer As DataRow In Righeper
+                        Dim RigaAggiungere As DataRow = Nothing
                         Try
                             ' The counter grows before the Try, so a row that fails still uses up
                             ' a NumeroRiga.
                             Contanno = Contanno + 1
                             ' in giorni tot devo aggiungere da giorni incarico
-                            Dim RigaAggiungere As DataRow = DsArchivi.Tables("DatiUtili").NewRow
+                            RigaAggiungere = DsArchivi.Tables("DatiUtili").NewRow
                             RigaAggiungere("CodiceLavoratore") = RigaPer("CodiceDipende")
                             RigaAggiungere("NumeroRiga") = Contanno
                             RigaAggiungere("CodiceAnno") = RigaPer("CodiceAnno")
@@ -1023,14 +1026,16 @@ Module VBCaricaArchivi
                         Catch ex2 As DuplicateNameException
 
                             MostraErrore(ex2, "", "")
+                            If RigaAggiungere IsNot Nothing AndAlso RigaAggiungere.RowState = DataRowState.Added Then RigaAggiungere.RejectChanges()
                             Exit Try
                         Catch ex As Exception
                             MostraErrore(ex, "", "")
+                            If RigaAggiungere IsNot Nothing AndAlso RigaAggiungere.RowState = DataRowState.Added Then RigaAggiungere.RejectChanges()
                             Exit Try
                         End Try
                         ' AcceptChanges runs whether Update succeeded or not. A row that failed to
-                        ' save is therefore marked unchanged and is not sent again by the next
-                        ' Update.
+                        ' save has already been taken out by RejectChanges, so memory keeps only
+                        ' the rows that were saved.
                         VbAvvioCarriera.DsArchivi.Tables("DatiUtili").AcceptChanges()
                     Next
                 Catch ex As Exception
@@ -1050,12 +1055,12 @@ Module VBCaricaArchivi
     Friend Function EldazaNumeroAnniPreruoloValidi(Optional ByRef DataInizio As Date = #1/1/1900#, Optional ByRef DataFine As Date = #1/1/2100#) As Integer
         Dim CodiceAnno As Integer = 1900
         ' If DataFine's year is not in the table (the default 2100 lies past the generated years),
-        ' every row flagged AnnoUtileCarriera is counted. Otherwise only valid years before the
+        ' every row flagged AnnoUtile_Carriera is counted. Otherwise only valid years before the
         ' one holding DataFine are counted. For example, 15/01/2010 falls in year 2009, so rows up
         ' to 2008 count. Each row stands for one school year.
         If Not TrovaAnnoScolasticoPerData(DataFine.ToString, Nothing, Nothing, CodiceAnno) Then
             'anno Non trovato Prendo i numeri validi
-            Dim filtro As String = "codicelavoratore = '" & VbAvvioCarriera.C_Anagrafe.CodiceDipende & "' and AnnoUtileCarriera = True"
+            Dim filtro As String = "codicelavoratore = '" & VbAvvioCarriera.C_Anagrafe.CodiceDipende & "' and AnnoUtile_Carriera = True"
             Dim righedati As DataRow() = DsArchivi.Tables("DatiUtili").Select(filtro)
             If righedati.Length > 0 Then
                 Return righedati.Length

@@ -210,7 +210,7 @@ CREATE TABLE TipoScuola (
 );
 INSERT INTO TipoScuola VALUES
     ('ScSta', 'Statale', 1), ('ScPar', 'Paritaria', 1), ('ScNPa', 'NON Paritaria', 0),
-    ('ScPri', 'Privata', 0), ('ScSus', 'Comunale', 0), ('ScPaf', 'Regionale', 0), ('ScLRi', 'Popolare', 0);
+    ('ScPri', 'Privata', 0), ('ScSus', 'Sussidiata', 0), ('ScPaf', 'Parificata', 0), ('ScLRi', 'Legalmente Ronosciuta', 0);
 
 CREATE TABLE TipoNomina (
     CodiceTipoNomina VARCHAR(5) NOT NULL COLLATE NOCASE PRIMARY KEY,
