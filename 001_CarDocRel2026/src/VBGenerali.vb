@@ -209,7 +209,7 @@ Module VBGenerali
     ''' before DataInizio, the results come back negative. The outputs are cleared first, so an
     ''' early exit never leaves old values in them.
     ''' </summary>
-    Friend Sub DiffDate(ByVal DataInizio As Date, ByVal DataFine As Date, ByRef Anno As Integer, ByRef Mese As Integer, ByRef Giorno As Integer, Optional ByVal Stato As Integer = 0)
+    Friend Sub DiffDate(ByVal DataInizio As Date, ByVal DataFine As Date, ByRef Anno As Integer, ByRef Mese As Integer, ByRef Giorno As Integer, Optional ByRef Stato As Integer = 0)
         Dim DataMinore As Date
         Dim DataMaggiore As Date
         Dim Segno As Integer
@@ -283,7 +283,7 @@ Module VBGenerali
         ' An exact number of months needs no day count.
         If Datadopo = DataMaggiore Then
             Anno = NmesiDiff \ 12
-            Mese = NmesiDiff Mod 12
+            Mese = (NmesiDiff Mod 12) * Segno
             Anno = Anno * Segno
             NmesiDiff = NmesiDiff * Segno
 
@@ -319,7 +319,7 @@ Trappola:
 
     'Calcola i tre numeri: anni, mesi, giorni in base ai
     'giorni totali (anno commerciale di 360 giorni)
-    Public Sub DividiGiorni(ByVal GiorniTotali As Integer, ByRef Anni As Integer, ByRef Mesi As Integer, ByRef Giorni As Integer, Optional ByVal Stato As Integer = 0)
+    Public Sub DividiGiorni(ByVal GiorniTotali As Integer, ByRef Anni As Integer, ByRef Mesi As Integer, ByRef Giorni As Integer, Optional ByRef Stato As Integer = 0)
 
         ' A zero or negative total only raises a status message; the division still runs. A
         ' negative total gives negative parts, so -400 gives -1, -1, -10.
@@ -346,7 +346,7 @@ Trappola:
 
     'Calcola i due numeri: anni, mesi in base ai
     'mesi totali 
-    Public Sub DividiMesi(ByVal MesiTotali As Integer, ByRef Anni As Integer, ByRef Mesi As Integer, Optional ByVal Stato As Integer = 0)
+    Public Sub DividiMesi(ByVal MesiTotali As Integer, ByRef Anni As Integer, ByRef Mesi As Integer, Optional ByRef Stato As Integer = 0)
 
         ' A zero or negative total is treated as 0 months after the status message.
         If MesiTotali <= 0 Then
@@ -372,7 +372,7 @@ Trappola:
 
     'Calcola i giorni totali in base ad anni, mesi, giorni
     '(anno commerciale di 360 giorni)
-    Public Sub SommaGiorni(ByRef GiorniTotali As Integer, ByVal Anni As Integer, ByVal Mesi As Integer, ByVal Giorni As Integer, Optional ByVal Stato As Integer = 0)
+    Public Sub SommaGiorni(ByRef GiorniTotali As Integer, ByVal Anni As Integer, ByVal Mesi As Integer, ByVal Giorni As Integer, Optional ByRef Stato As Integer = 0)
         ' Inverse of DividiGiorni: 1 year, 2 months, 3 days gives 423. The total stays 0 when
         ' no part is positive.
         GiorniTotali = 0
@@ -982,7 +982,7 @@ Trappola:
             With ColGiorniTotaliBuonuscita
                 .DataType = Type.GetType("System.Int32")
                 .ColumnName = "GiorniTotaliBuonuscita"
-                .Caption = "Giorni Totali Pensione"
+                .Caption = "Giorni Totali Buonuscita"
                 .Expression = "IIF(ValidoBuonuscita=true, GiorniTotali, 0)"
             End With
 
