@@ -129,6 +129,7 @@ Module VBLeggeImporti
             Case Diret, Presi, DirigSco 'Direttori e Presidi
                 ImpAumento = 600000
         End Select
+        Return ImpAumento
     End Function
     Public Function AbakImportiFissi(ByVal Mansione As Integer,
                               ByVal DataCalcolo As Date) As Decimal
@@ -501,8 +502,8 @@ Errore:
     ''' InvalidOperationException on an empty match, and nothing here catches it.
     ''' </summary>
     Friend Function ImpDetrazioni(ByVal DataCalcolo As Date, ByVal ImportoCor As Long,
-                                    ByVal DetMoglie As Single, ByVal DetFigli As Single,
-                                    ByVal DetFam As Single, ByVal DetLav As Single) As Boolean
+                                    ByRef DetMoglie As Single, ByRef DetFigli As Single,
+                                    ByRef DetFam As Single, ByRef DetLav As Single) As Boolean
 
         'Purpose: ricerca i parametri ipef adatto all'imp. pass.
         'Inputs: DataCalcolo - data alla quale calcolare gli importi
@@ -617,7 +618,7 @@ Errore:
             Dim RisAltriFam() As DataRow
             RisAltriFam = Ds.Tables("DetrazioniAltriFam").Select(Filter)
             Dim ImpFam As Single
-            ImpFam = RisAltriFam.Last.Item("importodetrazione") / 12
+            ImpFam = RisAltriFam.Last.Item("importodetrazione")
             Dim Numerofam As Integer
             Numerofam = VbAvvioCarriera.C_Anagrafe.NumeroAltriFam
             DetFam = Numerofam * ImpFam / 12
@@ -689,6 +690,10 @@ Errore:
         Dim PercSta As Single
         ValoreCorrente = ImportoCor
         Dim ImpCorrente As Decimal = ValoreCorrente
+
+        NumeroConiuge = VbAvvioCarriera.C_Anagrafe.DatoConiuge
+        NumeroFigli = VbAvvioCarriera.C_Anagrafe.NumeroFigliMag3
+        NumeroAltriFam = VbAvvioCarriera.C_Anagrafe.NumeroAltriFam
 
         'percentuale sulla detrazione coniuge per lo Stato di Separazione
         If NumeroConiuge = 0 Then
@@ -777,8 +782,8 @@ Errore:
             DaDateMoglie.Fill(Ds, "DateDetrazioniMoglie")
             DaFigli.Fill(Ds, "DetrazioniFigli")
             DaDateFiglio.Fill(Ds, "DateDetrazioniFigli")
-            DaAltriFam.Fill(Ds, "DetrazioniAltriF")
-            DaDateAltriF.Fill(Ds, "dateDetrazioniAltriF")
+            DaAltriFam.Fill(Ds, "Detrazionialtrifamiliari")
+            DaDateAltriF.Fill(Ds, "DateDetrazionialtrifamiliari")
         Catch ex As Exception
             VBGenerali.MostraErrore(ex, "Calcolo Detrazioni", "")
             Return False
