@@ -178,11 +178,13 @@ Module VbAvvioCarriera
                 CnArcStip.ConnectionString = "" Or
                 CnArcDip.ConnectionString = "" Then
 ' This repeats until all three connections open, searching the archives again after each failure.
-' Only success or an exception leaves the loop.
+' The program ends when the user declines to retry or the search fails.
 LabelCercaArchivi:
                 If AggiornaStringaConnessioneDatabase() = False Then
-                    If SettaggioInizialePosizioneArchivi() = False Then
+                    If MsgBox("Archivi non accessibili, riprovo?", 4, "Attenzione") <> MsgBoxResult.Yes OrElse
+                        SettaggioInizialePosizioneArchivi() = False Then
                         MsgBox("Impossibile Trovare gli archivi il programma  viene terminato", 16, "Attenzione ")
+                        End
                     End If
                     GoTo LabelCercaArchivi
                 End If
@@ -409,7 +411,9 @@ Label1:
         Catch exs As Exception
             ' The partly written file is removed so the next start does not read a truncated
             ' layout. The method then returns False.
-            My.Computer.FileSystem.DeleteFile(Application.StartupPath & "\" & FileSettaggio)
+            If My.Computer.FileSystem.FileExists(Application.StartupPath & "\" & FileSettaggio) Then
+                My.Computer.FileSystem.DeleteFile(Application.StartupPath & "\" & FileSettaggio)
+            End If
             If My.User.IsInRole(ApplicationServices.BuiltInRole.Administrator) = False Then
 
                 MessageBox.Show("Per il salvataggio in uscita è necessario eseguire  il programma come amministratore", "ATTENZIONE", MessageBoxButtons.OK, MessageBoxIcon.Warning)
@@ -644,16 +648,17 @@ Label1:
         Sql = "SELECT  *  From  CoefficienteRaccordo"
         ComClas = New OleDbCommand(Sql, CnArcIrpef)
         DaClas = New OleDbDataAdapter(ComClas)
+        Dim IrpefGiaAperta As Boolean = (CnArcIrpef.State = ConnectionState.Open)
         Try
-            ' On any load failure the connection is closed in Finally, and the function returns
-            ' False before changing any data.
-            CnArcIrpef.Open()
+            ' On any load failure the connection is closed in Finally unless it was already open,
+            ' and the function returns False before changing any data.
+            If Not IrpefGiaAperta Then CnArcIrpef.Open()
             DaIstat.Fill(Ds, "IndiciIstat")
             DaClas.Fill(Ds, "CoefficienteRaccordo")
         Catch ex As Exception
             Return False
         Finally
-            CnArcIrpef.Close()
+            If Not IrpefGiaAperta Then CnArcIrpef.Close()
         End Try
         AnnoBase = 1980
         Anno = AnnoBase
@@ -678,9 +683,11 @@ Label1:
                     End If
                     ' For example, an average of 100 with a coefficient of 1.5 gives 150.
                     Dim MediaRival As Single = CoeffCalc * Media
-                    rowNew("Anno") = Anno
-                    rowNew("MediaIstat") = Media
-                    rowNew("MediaRivalutata") = MediaRival
+                    If rowNew IsNot Nothing Then
+                        rowNew("Anno") = Anno
+                        rowNew("MediaIstat") = Media
+                        rowNew("MediaRivalutata") = MediaRival
+                    End If
                     row("CoeffRaccordo") = CoeffCalc
                 Next
             Next
@@ -695,7 +702,7 @@ Label1:
 
         ' A saved code that is missing, blank, or equal to CodiceDipendePredefinito in any letter
         ' case goes to the placeholder branch.
-        If CodiceDipendeSalvatoInUscita > "" And CodiceDipendeSalvatoInUscita.ToString.ToUpper <> CodiceDipendePredefinito Then
+        If CodiceDipendeSalvatoInUscita > "" AndAlso CodiceDipendeSalvatoInUscita.ToString.ToUpper <> CodiceDipendePredefinito Then
             LeggeBdsDipende(CodiceDipendeSalvatoInUscita)
         Else
             Dim Posizione As Integer = BdsAnagrafe.Find("CodiceLavoratore", CodiceDipendePredefinito)
