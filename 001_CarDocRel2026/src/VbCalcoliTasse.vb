@@ -164,6 +164,8 @@ Module VbCalcoliTasse
                 CnArcIrpef.Open()
                 IrpefDeduzioniRegionalo.Fill(DsDeduzioni, "NoTaxFamiglia")
             Catch ex As Exception
+                MostraErrore(ex, "Calcolo No Family Area", "")
+                Return 0
             Finally
                 CnArcIrpef.Close()
             End Try
@@ -173,7 +175,7 @@ Module VbCalcoliTasse
                 Chiave = "DataInizio <= #" & DataCalcolo.ToString("MM/dd/yyyy") & "#"
 
 
-                Dim DeduzioniFamiliRow() As DataRow = DsDeduzioni.Tables("NoTaxFamiglia").Select(Chiave)
+                Dim DeduzioniFamiliRow() As DataRow = DsDeduzioni.Tables("NoTaxFamiglia").Select(Chiave, "DataInizio")
                 If DeduzioniFamiliRow.Length = 0 Then
                     Dim strMessaggio As String = "ERRORE: Non trovato data in NO tax Family"
                     MsgBar(strMessaggio, 0)
@@ -186,8 +188,8 @@ Module VbCalcoliTasse
                 FigliF = NumiglioMin3 + NumeroFigliMag3
                 NumeroAltloFamiliari = C_Anagrafe.NumeroAltriFam
                 DatoConiuge = CInt(C_Anagrafe.DatoConiuge)
-                ' All amounts come from the last row the filter returns, in the order the table
-                ' was filled; the query sets no ORDER BY.
+                ' All amounts come from the last row the filter returns, sorted by DataInizio;
+                ' the query itself sets no ORDER BY.
                 BaseCalcolo = CDec(DeduzioniFamiliRow.Last().Item("BaseCalcoloDeduzione"))
 
 
@@ -312,7 +314,7 @@ Module VbCalcoliTasse
         If DetLavorSingle > DetMin Then
             DetrazioniLavDip = DetLavorSingle
         ElseIf DetLavorSingle > 0 And DetLavorSingle <= (DetLav + DetMin) Then
-            DetrazioniLavDip = DetLav
+            DetrazioniLavDip = DetLavorSingle
         ElseIf DetLavorSingle < 0 Then 'se detrazioni sono negative le lascia a zero...
             DetrazioniLavDip = 0
         End If
@@ -343,6 +345,8 @@ Module VbCalcoliTasse
             IrpefRegiomale.Fill(dsIrpef, "IrpefRegione")
             DateIrpefRegionale.Fill(dsIrpef, "DateIrpefRegione")
         Catch ex As Exception
+            MostraErrore(ex, "Calcolo Irpef Regionale", "")
+            Return 0
         Finally
             CnArcIrpef.Close()
         End Try
@@ -405,6 +409,8 @@ Module VbCalcoliTasse
             DaIrpef.Fill(dsIrpef, "AliquoteIrpef")
             DaIrpefDate.Fill(dsIrpef, "DateIrpef")
         Catch ex As Exception
+            MostraErrore(ex, "Calcolo Irpef", "")
+            Return 0
         Finally
             CnArcIrpef.Close()
         End Try
@@ -460,7 +466,7 @@ Module VbCalcoliTasse
     Public Function CalcoloRiduzioni(ByVal stipendio As Decimal, ByVal Contingenza As Decimal, ByVal RetribuzProfessionale As Decimal,
                            ByVal Aggiunte As Decimal, ByVal Mansione As Integer, ByVal DataCalcolo As Date, ByRef Riduz As Collection,
                            ByRef TotaleRid As Decimal, ByRef TotaleRitAggiunte As Decimal, _
-                           ByVal TotaleRid13 As Decimal) As Boolean
+                           ByRef TotaleRid13 As Decimal) As Boolean
 
         Dim DsRiduzioni As New DataSet
         Dim strSelectDate As String = "SELECT DISTINCT Datainizio From Riduzioni  ORDER BY Datainizio"
@@ -489,6 +495,7 @@ Module VbCalcoliTasse
             Qriduz.Fill(DsRiduzioni, "Qriduzioni")
         Catch ex As Exception
             MostraErrore(ex, "Calcola Riduzioni", "")
+            Return False
         Finally
             CnArcIrpef.Close()
         End Try
@@ -614,6 +621,8 @@ Module VbCalcoliTasse
             DaIrpef.Fill(dsIrpef, "AliquoteIrpef")
             DaIrpefDate.Fill(dsIrpef, "DateIrpef")
         Catch ex As Exception
+            MostraErrore(ex, "Percentuale Max su Irpef", "")
+            Return 0
         Finally
             CnArcIrpef.Close()
         End Try

@@ -172,9 +172,9 @@ Public Class CalcoliTest
     ''' <summary>
     ''' March 2026, class 9-14: 27261/12 + 540 + 60 = 2871.75 gross; withholdings INP 8.8% of
     ''' 2871.75, OPR 2.5% of 80% of 2811.75, FCR 0.35% of 2871.75 = 319.00; IRPEF on
-    ''' 12 x 2871.75 + 2811.75 - 12 x 319.00 = 33444.75 is 6440 + 35% of 5444.75, less the work
-    ''' (1910 x 16555.25 / 22000) and spouse (690) deductions, spread over 13 months: 478.34;
-    ''' net (2871.75 - 319.00) - 478.34.
+    ''' 12 x 2871.75 + 2811.75 - (12 x 319.00 + 313.51 of the 13th month) = 33131.24 is 6440 +
+    ''' 35% of 5131.24, less the work deduction (1910 x 16868.76 / 22000) and none for the spouse
+    ''' (DatoConiuge 1), spread over 13 months: 520.88; net (2871.75 - 319.00) - 520.88.
     ''' </summary>
     <Fact>
     Public Sub CalcolaStipendioDelMese()
@@ -185,10 +185,10 @@ Public Class CalcoliTest
         Assert.Equal(2271.75D, CDec(Mese("StipendioBase")))
         Assert.Equal(2871.75D, CDec(Mese("TotaleImpStipendio")))
         Assert.Equal(319D, Math.Round(CDec(Mese("TotaleRitenute")), 2))
-        Assert.Equal(478.34D, Math.Round(CDec(Mese("Irpef")), 2))
-        Assert.Equal(2074.41D, Math.Round(CDec(Mese("StipendioNetto")), 2))
+        Assert.Equal(520.88D, Math.Round(CDec(Mese("Irpef")), 2))
+        Assert.Equal(2031.87D, Math.Round(CDec(Mese("StipendioNetto")), 2))
         Assert.Equal(2871.75D.ToString("N2"), Resoconti.EtiTotaleImpStipendio.Text)
-        Assert.Equal(2074.41D.ToString("N2"), Resoconti.EtiSipendioNetto.Text)
+        Assert.Equal(2031.87D.ToString("N2"), Resoconti.EtiSipendioNetto.Text)
     End Sub
 
     <Fact>
