@@ -335,6 +335,7 @@ End Function
 				rc = MessageBox.Show(CreaMessaggio(CType(Cx.Row, DtsArchivi.AnagrafeRow)), _
 				"Errore di Concorrenza ", MessageBoxButtons.YesNo)
 				ProcessaLaRisposta(rc)
+				If rc = System.Windows.Forms.DialogResult.No Then Return False
 
 			Catch ex As Exception
 				MostraErrore(ex, "Errore in salvataggio")
@@ -346,7 +347,7 @@ End Function
 		End Try
 
 		' The in-memory code and status bar panel 2 change only after the update path, which a
-		' concurrency conflict also reaches.
+		' concurrency conflict answered Yes also reaches.
 		C_Anagrafe.CodiceDipende = CodiceDaSalvare '24.3.0
 		MdiInizio.BarraStato.Panels(2).Text = C_Anagrafe.CodiceDipende
 
@@ -425,6 +426,7 @@ End Function
 				rc = MessageBox.Show(CreaMessaggio(CType(Cx.Row, DtsArchivi.AnagrafeRow)), _
 				"Errore di Concorrenza ", MessageBoxButtons.YesNo)
 				ProcessaLaRisposta(rc)
+				If rc = System.Windows.Forms.DialogResult.No Then Return False
 
 			Catch ex As Exception
 				MostraErrore(ex, "Errore in salvataggio")
@@ -697,12 +699,12 @@ End Function
 				Return True
 
 			Catch ex As System.Data.DBConcurrencyException
-				' After a conflict, the message is shown and execution falls through to Return
-				' True.
+				' After a conflict, the message is shown and the result is False.
 				Dim builder As String = "Concurrency violation" & vbCrLf
 				builder &= ex.Row(0)
 
 				System.Windows.Forms.MessageBox.Show(builder)
+				Return False
 			Catch ex As Exception
 				MostraErrore(ex, "Errore in cancella")
 				Return False
@@ -1109,12 +1111,13 @@ End Function
 				Catch ex As Exception
 					MostraErrore(ex, "Salva Servizi Prestati",
 									 " Controlla Date")
+					Exit Sub
 				End Try
 			Finally
 				CnArcDip.Close()
 			End Try
-			' This runs even when the update failed, since that error is caught inside. Memory
-			' then drops deleted rows that the database may still hold.
+			' This runs only when the update succeeded; on failure the pending changes stay in
+			' memory for a later save.
 			DsArchivi.Tables("ServiziPreruolo").AcceptChanges()
 
 		Catch ex As Exception
@@ -1174,12 +1177,13 @@ End Function
 					MostraErrore(ex, "Salva Servizi Detratti",
 									 " Controllo Date")
 					MostraErrore(ex, "") 'Possibilità di rivalutare l'errore
+					Exit Sub
 				End Try
 			Finally
 				CnArcDip.Close()
 			End Try
 
-			' As with preruolo, this runs even if the update failed.
+			' As with preruolo, this runs only if the update succeeded.
 			DsArchivi.ServiziDetratti.AcceptChanges()
 
 		Catch ex As Exception
