@@ -450,9 +450,8 @@ errore:
         Select Case Err.Number
             Case 5
                 ShowError()
-                ' Resume re-runs the failing statement, so it ends only if the cause has gone away
-                ' between tries.
-                Resume
+                ' Error 5 shows the message once and ends the sub.
+                Exit Sub
             Case 91, 430
                 ShowError()
                 Exit Sub
@@ -467,12 +466,12 @@ errore:
     End Sub
 
     ''' <summary>
-    ''' Stato is passed by value, so the assignments here only change the local copy. Every ByRef
-    ''' output is reset first, so an early exit returns zeros and an empty class.
+    ''' Every ByRef output is reset first, so an early exit returns zeros, an empty class and a
+    ''' Stato of -1.
     ''' </summary>
     Sub CalcolaPosizStipGiorni(ByVal DataCalcolo As Date, ByVal GiorniTotali As Integer, ByRef GiorniEconomici As Integer,
                                ByVal Mansione As Integer, ByRef AnnoClasseAssegnata As Integer, ByRef ClasseAssegnata As String, ByRef Scatti As Integer,
-                               ByRef MesiMancTot As Integer, ByRef MesiMancGiur As Integer, ByRef DataProssima As Date, Optional ByVal Stato As Integer = 0)
+                               ByRef MesiMancTot As Integer, ByRef MesiMancGiur As Integer, ByRef DataProssima As Date, Optional ByRef Stato As Integer = 0)
 
         '---------------------------------------------------
         Dim livello As Integer
@@ -1199,11 +1198,11 @@ errore:
             Case 9  'Ausiliari
                 Limite11 = 288
         End Select
-        If GiorniGiuridici > Limite11 Then
+        If GiorniGiuridici > Limite11 * 30 Then
             Return DataImGiuridica
         End If
 
-        Call DividiGiorni(gg11, Aa11, Mm11, gg11, Stato11) 'trova il nr. giorni economici
+        Call DividiGiorni(Limite11 * 30 - GiorniGiuridici, Aa11, Mm11, gg11, Stato11) 'trova il nr. giorni economici
         If gg11 > 15 Then Mm11 += 1 'calcola i mesi giuridici
         Mm11 = Mm11 + Aa11 * 12
 
