@@ -69,7 +69,7 @@ Module VbLeggeDatiMansioneNominaMotivazione
         Riga = DsArchivi.Tables("TipoNomina").Rows.Find(Codice)
 
         If Not Riga Is Nothing Then Return Riga("Nomina").ToString
-        If Codice = 0 Then Return "Varie"
+        If Codice = "0" Then Return "Varie"
 
         Dim Messaggio As String = "Errore nel codice della Nomina"
         Dim ColoreMsg As Short = VbMsgBarStili.VbRosso
@@ -203,14 +203,15 @@ Module VbLeggeDatiMansioneNominaMotivazione
         End If
         Riga = DsStipendi.Tables("TabMotivazione").Rows.Find(CodiceMotivazione)
 
-        ' Nomemotivazione is written only when a row is found. True is returned either way, so
-        ' only the status bar reports an unknown code.
+        ' Nomemotivazione is written only when a row is found. An unknown code is reported on
+        ' the status bar and returns False.
         If Not Riga Is Nothing Then
             Nomemotivazione = Riga("NomeMotivazione")
         Else
             Messaggio = "Errore nel codice della Mansione"
             ColoreMsg = VbMsgBarStili.VbRosso
             VBGenerali.MsgBar(Messaggio, ColoreMsg)
+            Return False
         End If
         Return True
     End Function
