@@ -41,7 +41,7 @@ Module VbSceltaArchivi
 
         Msg = ""
         ' Controllo che la variabile StringaDatabaseIniziale non sia una stringa vuota e carico il nome del database
-        TmpStringaDatabaseIniziale = ""
+        TmpStringaDatabaseIniziale = StringaDatabaseIniziale
         ControlloDatabase = ""
         If StringaDatabaseIniziale > "" Then ControlloDatabase = Dir(StringaDatabaseIniziale, FileAttribute.Normal)
 
@@ -175,6 +175,8 @@ Module VbSceltaArchivi
             MsgBox(ex.Message, CType(MsgBoxStyle.Critical, MsgBoxStyle), "Ricerca Archivi")
             TrovaArchivi = False
 
+        Finally
+            TmpApriDocumento.Dispose()
         End Try
     End Function
 
