@@ -320,6 +320,7 @@ Module VbStampaFunzioni
         VbAvvioCarriera.C_DatiUtili.CalcolaDatiUtili(1900)
         Dim Rptstampa As New ClsStampaServizi
         With Rptstampa
+            .FlagStampaDiretta = _FlagStampaDiretta
             .TabellaDati = VbAvvioCarriera.DsArchivi.DatiUtili.DefaultView.ToTable
             .Nometabella = "DatiUtili_Forniti"
         End With
@@ -370,6 +371,7 @@ Module VbStampaFunzioni
         VbAvvioCarriera.DsCalcoliRuolo.RiepilogoStipendi_Carriera.DefaultView.Sort = "DataCorrente ASC"
         With Rptstampa
             .DatiAnagrafe = VbAvvioCarriera.C_Anagrafe
+            .FlagStampaDiretta = _FlagStampaDiretta
             .TabellaDati = VbAvvioCarriera.DsCalcoliRuolo.RiepilogoStipendi_Carriera.DefaultView.ToTable
             .Nometabella = "RiepilogoImportiStipendi"
         End With
@@ -430,6 +432,8 @@ Module VbStampaFunzioni
         Catch ex As Exception
             MostraErrore(ex, "Stampa", "")
             Return False
+        Finally
+            sF.Dispose()
         End Try
     End Function
     ''' <summary>
@@ -518,17 +522,35 @@ Module VbStampaFunzioni
         e.Graphics.DrawLine(aPen, aPosiXin, PuntoIn.Y, aPosiXFin, PuntoIn.Y)
         sF.Alignment = StringAlignment.Near
         PuntoIn.Y = CType(PuntoIn.Y + TrasformainCentPollici(1), Integer)
+        MyDatiStampa.Font = FontStampa
+        MyDatiStampa.Coloretesto = Brushes.Black
+        MyDatiStampa.PosiY = PuntoIn.Y
+        MyDatiStampa.Larghezza = LarghezzaTesto
+        MyDatiStampa.LarghezzaF = LarghezzaTesto
+        MyDatiStampa.Altezza = AltezzaTesto
+        MyDatiStampa.AltezzaF = AltezzaTesto
+        MyDatiStampa.DisegnaRettangolo = DisegnaRettangolo
+        MyDatiStampa.ColoraRettangolo = ColoraRettangolo
+        MyDatiStampa.AllineamentoCor = StringAlignment.Near
         'Data
         TestoCor = Today.ToShortDateString
+        MyDatiStampa.PosiX = PuntoIn.X
+        MyDatiStampa.Testo = TestoCor
         StampaTestoCor(MyDatiStampa, e)
         'Pagina corrente
         PuntoIn.X = CType(TrasformainCentPollici(140), Integer)
         TestoCor = "pag. " + PaginaCorrente.ToString
+        MyDatiStampa.PosiX = PuntoIn.X
+        MyDatiStampa.Testo = TestoCor
         StampaTestoCor(MyDatiStampa, e)
         'Pagine totali
         PuntoIn.X = CType(TrasformainCentPollici(155), Integer)
         TestoCor = "di  " + PagineTotali.ToString
+        MyDatiStampa.PosiX = PuntoIn.X
+        MyDatiStampa.Testo = TestoCor
         StampaTestoCor(MyDatiStampa, e)
+        FontStampa.Dispose()
+        aPen.Dispose()
         Return True
     End Function
     ''' <summary>
@@ -1515,6 +1537,9 @@ Module VbStampaFunzioni
         'Dati di stampa
         MyDatiStampa.RapportoAltezzaRiga = 1
         StampaTestoCor(MyDatiStampa, e)
+        FontStampa.Dispose()
+        FontCorsivo.Dispose()
+        aPen.Dispose()
         Return True
     End Function
     ''' <summary>
@@ -1546,6 +1571,9 @@ Module VbStampaFunzioni
         MyDatiStampa.RapportoAltezzaRiga = -1   'linea continua non devo andare avanti 
         MyDatiStampa.AllineamentoF = StringAlignment.Center
         StampaTestoCor(MyDatiStampa, e)
+        FontStampa.Dispose()
+        FontCorsivo.Dispose()
+        aPen.Dispose()
     End Function
     ''' <summary>
     ''' Calibration page: a frame of the print area, a blue grid, and two columns of 100 cells,
@@ -1593,9 +1621,9 @@ Module VbStampaFunzioni
         e.Graphics.DrawRectangle(Pens.Black, aRectangle)
         'verticale a sx e dx 
         For i As Integer = 0 To NumeroSuddivisioniGrigia - 1
-            ' Vertical lines sit at the left margin plus VetoreTabulatori(i).pp. Example: i =
-            ' 1 gives 25 units in.
-            Dim PosiX01 As Integer = VetoreTabulatori(i).pp + MargineXsinistro  'SUDDIVISIONI VERTICALI 
+            ' Vertical lines sit at the left margin plus i times MultipliX. Example: i =
+            ' 1 gives about 10 units in.
+            Dim PosiX01 As Integer = CType(MargineXsinistro + i * MultipliX, Integer)  'SUDDIVISIONI VERTICALI 
             Dim PosiY01 As Integer = aPosiYin
             Dim PosiCor1 As New Point(PosiX01, PosiY01)
             Dim PosiCor2 As New Point(PosiX01, PosiY01 + aPosiXFin)
@@ -1658,6 +1686,16 @@ Module VbStampaFunzioni
             StampaTestoCor(MyDatiStampa, e)
             YRiga = CType(YRiga + AltezzaFont2, Integer)
         Next
+        FontStampa.Dispose()
+        FontCorsivo.Dispose()
+        FontBC.Dispose()
+        Font12.Dispose()
+        Font12B.Dispose()
+        Font12BC.Dispose()
+        Font14.Dispose()
+        Font14I.Dispose()
+        Font14BI.Dispose()
+        aPen.Dispose()
     End Sub
     ''' <summary>
     ''' PrintPage handler body; it draws only the test grid. HasMorePages is never set, so it
