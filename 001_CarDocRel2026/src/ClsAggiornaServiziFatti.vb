@@ -71,8 +71,8 @@ Public Class ClsAggiornaServiziFatti
                 ' A service matches only if it is in the requested year and spans the whole
                 ' period. DataView filters read dates between # signs as month/day/year, hence the
                 ' fixed format.
-                Dim WsCriterio As String = "CodiceAnno ='" & _CodiceAnno & "' and DataInizio <= #" & WsDataInizio.ToString("M/dd/yyyy") & "#"
-                WsCriterio = WsCriterio & " And DataFine >= #" & WsDataFine.ToString("M/dd/yyyy") & "#"
+                Dim WsCriterio As String = "CodiceAnno ='" & _CodiceAnno & "' and DataInizio <= #" & WsDataInizio.ToString("M/dd/yyyy", CultureInfo.InvariantCulture) & "#"
+                WsCriterio = WsCriterio & " And DataFine >= #" & WsDataFine.ToString("M/dd/yyyy", CultureInfo.InvariantCulture) & "#"
 
                 Dim TabServiziFatti_Mansione As New DataView(_TabServiziFatti_Mansione)
                 TabServiziFatti_Mansione.Sort = "DataInizio ASC"

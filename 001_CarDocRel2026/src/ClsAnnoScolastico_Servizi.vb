@@ -555,8 +555,8 @@ Public Class ClsAnnoScolastico_Servizi
         Dim DataFebbraio As Date = DateSerial(AnnoCompleto, 2, 1)
 
         '1 Verifica Presenze di Servizi Detratti nel primo giorno di febbraio
-        Dim RowsDetratte() As DataRow = Me.TabServiziDetratti.Select("datainizio <= #" & DataFebbraio.ToString("MM/dd/yyyy") & "# And datafine >= #" _
-        & DataFebbraio.ToString("MM/dd/yyyy") & "#")
+        Dim RowsDetratte() As DataRow = Me.TabServiziDetratti.Select("datainizio <= #" & DataFebbraio.ToString("MM/dd/yyyy", CultureInfo.InvariantCulture) & "# And datafine >= #" _
+        & DataFebbraio.ToString("MM/dd/yyyy", CultureInfo.InvariantCulture) & "#")
 
         ' Any deducted period covering February 1 rules the year out before the other checks.
         If RowsDetratte.Length > 0 Then Return False ' esistono servizi detratti nel giorno di febbraio
@@ -580,8 +580,8 @@ Public Class ClsAnnoScolastico_Servizi
         Next
 
         '3 Verifica Dive
-        Dim Rows() As DataRow = Me.TabServiziNetti_Ricalcolati.Select("datainizio <= #" & DataFebbraio.ToString("MM/dd/yyyy") & "# And datafine >= #" _
-        & DataFebbraio.ToString("MM/dd/yyyy") & "#")
+        Dim Rows() As DataRow = Me.TabServiziNetti_Ricalcolati.Select("datainizio <= #" & DataFebbraio.ToString("MM/dd/yyyy", CultureInfo.InvariantCulture) & "# And datafine >= #" _
+        & DataFebbraio.ToString("MM/dd/yyyy", CultureInfo.InvariantCulture) & "#")
         '
         If Rows.Length = 0 Then Return False
         '

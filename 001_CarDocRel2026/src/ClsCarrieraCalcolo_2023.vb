@@ -222,7 +222,7 @@ Public Class ClsCarrieraCalcolo_2023
                 TabellaScatti.DefaultView.Sort = "DataCorrente ASC" ' il dato con la data minore
                 ' Only step rows on or before the calculation date are kept. After the
                 ' ascending sort, the last row is the latest step.
-                Dim filtro = "DataCorrente <=#" & DataCalcolo.ToString("M/dd/yyyy") & "#"
+                Dim filtro = "DataCorrente <=#" & DataCalcolo.ToString("M/dd/yyyy", CultureInfo.InvariantCulture) & "#"
 
                 Dim RigheScatto = TabellaScatti.DefaultView.ToTable.Select(filtro)
                 C_Inquadramento.ClassePrecedentePosseduta = 0
@@ -1122,7 +1122,7 @@ Public Class ClsCarrieraCalcolo_2023
                                  Adpersonam As Decimal, CodiceMotivazione As Integer, Optional Stato As Integer = 0) As Boolean
         ' l'unica verifica che posso effettuare è la data ambivalente: crea solo riga anziche due
 
-        Dim SelRiga = "CodiceDipende = '" & VbAvvioCarriera.C_Anagrafe.CodiceDipende & "'  and DataCorrente =#" & DataCalcolo.ToString("M/dd/yyyy") & "# and CodiceMOtivazione = '" & CodiceMotivazione & "'"
+        Dim SelRiga = "CodiceDipende = '" & VbAvvioCarriera.C_Anagrafe.CodiceDipende & "'  and DataCorrente =#" & DataCalcolo.ToString("M/dd/yyyy", CultureInfo.InvariantCulture) & "# and CodiceMOtivazione = '" & CodiceMotivazione & "'"
 
         Dim righe() As DataRow = TabellaDati.Select(SelRiga)
         If righe.Length > 0 Then
@@ -1131,7 +1131,7 @@ Public Class ClsCarrieraCalcolo_2023
 
         ' If a row already exists on this date with motivation 105 (initial placement),
         ' nothing else is added on that day. Only the first row found for the date is checked.
-        SelRiga = "CodiceDipende = '" & VbAvvioCarriera.C_Anagrafe.CodiceDipende & "'  and DataCorrente =#" & DataCalcolo.ToString("M/dd/yyyy") & "#"
+        SelRiga = "CodiceDipende = '" & VbAvvioCarriera.C_Anagrafe.CodiceDipende & "'  and DataCorrente =#" & DataCalcolo.ToString("M/dd/yyyy", CultureInfo.InvariantCulture) & "#"
 
         Dim RigaMot105() As DataRow = TabellaDati.Select(SelRiga)
         If RigaMot105.Length > 0 Then

@@ -309,7 +309,7 @@ Public Class ClsCarriera_Base
         ' A row with the same employee, date and motivation is not added again; the method returns
         ' False without a message.
         Dim Appoggio As String = "CodiceDipende = '" & C_Anagrafe.CodiceDipende & "' " _
-                                            & " and DataCorrente =#" & DataCalcolo.ToString("M/dd/yyyy") & "# and CodiceMOtivazione = '" & CodiceMotivazione & "'"
+                                            & " and DataCorrente =#" & DataCalcolo.ToString("M/dd/yyyy", CultureInfo.InvariantCulture) & "# and CodiceMOtivazione = '" & CodiceMotivazione & "'"
         Dim ListaVerifica() As DataRow
         ListaVerifica = TabellaDati.Select(Appoggio)
         If ListaVerifica.Length > 0 Then
@@ -318,7 +318,7 @@ Public Class ClsCarriera_Base
         End If
         'verifica data 105
         Appoggio = "CodiceDipende = '" & C_Anagrafe.CodiceDipende & "' " _
-                                            & " and DataCorrente =#" & DataCalcolo.ToString("M/dd/yyyy") & "#"
+                                            & " and DataCorrente =#" & DataCalcolo.ToString("M/dd/yyyy", CultureInfo.InvariantCulture) & "#"
         ' A date already held by an initial grading row (code 105) takes no other row, as long as
         ' that row is the first match found.
         ListaVerifica = TabellaDati.Select(Appoggio)

@@ -167,7 +167,7 @@ Public Class ClsCarriera_Calcolo
                 TabDatiRicostruzione.DefaultView.Sort = ("DataCorrente ASC")
                 ' Keeps only rows on or before the calculation date. Last() then takes the latest
                 ' of them, which relies on the ascending sort of the view.
-                Dim Filtro As String = "DataCorrente <=#" & DataCalcolo.ToString("M/dd/yyyy") & "#"
+                Dim Filtro As String = "DataCorrente <=#" & DataCalcolo.ToString("M/dd/yyyy", CultureInfo.InvariantCulture) & "#"
                 Dim DatiRic() As DataRow = (TabDatiRicostruzione.DefaultView.ToTable).Select(Filtro)
                 C_Inquadramento.ClassePrecedentePosseduta = 0
                 C_Inquadramento.CodiceMansionePrecedentePosseduta = CodiceMansione_Ricostruzione
@@ -917,11 +917,11 @@ Public Class ClsCarriera_Calcolo
         ' the 105 row at the calculation date is never joined by another row on the same date. The
         ' #...# date literal in a Select expression is read as month/day/year whatever the
         ' culture, so the M/dd/yyyy format must stay.
-        Dim Rigadatitab() As DataRow = TabellaDati.Select("CodiceDipende = '" & C_Anagrafe.CodiceDipende & "'  and DataCorrente =#" & DataCalcolo.ToString("M/dd/yyyy") & "# and CodiceMOtivazione = '" & CodiceMotivazione & "'")
+        Dim Rigadatitab() As DataRow = TabellaDati.Select("CodiceDipende = '" & C_Anagrafe.CodiceDipende & "'  and DataCorrente =#" & DataCalcolo.ToString("M/dd/yyyy", CultureInfo.InvariantCulture) & "# and CodiceMOtivazione = '" & CodiceMotivazione & "'")
         If Rigadatitab.Length > 0 Then
             Return (False)
         Else
-            Rigadatitab = TabellaDati.Select("CodiceDipende = '" & C_Anagrafe.CodiceDipende & "'  and DataCorrente =#" & DataCalcolo.ToString("M/dd/yyyy") & "#")
+            Rigadatitab = TabellaDati.Select("CodiceDipende = '" & C_Anagrafe.CodiceDipende & "'  and DataCorrente =#" & DataCalcolo.ToString("M/dd/yyyy", CultureInfo.InvariantCulture) & "#")
             If Rigadatitab.Length > 0 Then
                 If Rigadatitab(0).Item("CodiceMotivazione") = 105 Then
                     Return (False)

@@ -61,8 +61,8 @@ Public Class ClsServiziDate_Complessivi
           ' DataTable.Select reads #...# date literals in month/day/year order whatever the
           ' culture, so the format is fixed; 3 September 2021 becomes #9/03/2021#. A base service
           ' matches when it contains the period's start date.
-          SQL_Date = "DataInizio <= " & "#" & DataCorrente.ToString("M/dd/yyyy") & "#"
-          SQL_Date = SQL_Date & " And DataFine >= #" & DataCorrente.ToString("M/dd/yyyy") & "#"
+          SQL_Date = "DataInizio <= " & "#" & DataCorrente.ToString("M/dd/yyyy", CultureInfo.InvariantCulture) & "#"
+          SQL_Date = SQL_Date & " And DataFine >= #" & DataCorrente.ToString("M/dd/yyyy", CultureInfo.InvariantCulture) & "#"
 
           oRows = _TabServiziBase.Select(SQL_Date)
           If oRows.Length = 0 Then Continue For

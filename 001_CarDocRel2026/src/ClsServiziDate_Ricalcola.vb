@@ -115,7 +115,7 @@ Public Class ClsServiziDate_Ricalcola
 
                     ' A # literal in a DataTable filter is read month first, hence the MM/dd/yyyy
                     ' format.
-                    Dim Righe() As DataRow = TabellaCopiaSuFunzione.Select("datainizio = #" & MioInizio.ToString("MM/dd/yyyy") & "# and datafine = #" & MioFine.ToString("MM/dd/yyyy") & "#")
+                    Dim Righe() As DataRow = TabellaCopiaSuFunzione.Select("datainizio = #" & MioInizio.ToString("MM/dd/yyyy", CultureInfo.InvariantCulture) & "# and datafine = #" & MioFine.ToString("MM/dd/yyyy", CultureInfo.InvariantCulture) & "#")
                     ' Exact duplicates of the earliest period are reduced to one.
                     If Righe.Length > 1 Then
                         For K = 1 To Righe.Length - 1
@@ -130,7 +130,7 @@ Public Class ClsServiziDate_Ricalcola
 
                     ' A row with the same start but a later end keeps only the part after the
                     ' current end, so it no longer overlaps.
-                    Righe = TabellaCopiaSuFunzione.Select("datainizio = #" & MioInizio.ToString("MM/dd/yyyy") & "# and datafine > #" & MioFine.ToString("MM/dd/yyyy") & "#")
+                    Righe = TabellaCopiaSuFunzione.Select("datainizio = #" & MioInizio.ToString("MM/dd/yyyy", CultureInfo.InvariantCulture) & "# and datafine > #" & MioFine.ToString("MM/dd/yyyy", CultureInfo.InvariantCulture) & "#")
                     For Each RigaCorrente As DataRow In Righe
                         RigaCorrente("Datainizio") = MioFine.AddDays(1)
                     Next
@@ -142,7 +142,7 @@ Public Class ClsServiziDate_Ricalcola
                     ' The current period is cut to end the day before the earliest such start. For
                     ' example, 1/9–30/11 with 1/10–31/12 gives 1/9–30/9, then 1/10–30/11, then
                     ' 1/12–31/12.
-                    TabellaCopiaSuFunzione.DefaultView.RowFilter = "datainizio > #" & MioInizio.ToString("MM/dd/yyyy") & "# and datainizio <= #" & MioFine.ToString("MM/dd/yyyy") & "#"
+                    TabellaCopiaSuFunzione.DefaultView.RowFilter = "datainizio > #" & MioInizio.ToString("MM/dd/yyyy", CultureInfo.InvariantCulture) & "# and datainizio <= #" & MioFine.ToString("MM/dd/yyyy", CultureInfo.InvariantCulture) & "#"
                     Dim NuovaDataFine As Date = MioFine
                     If TabellaCopiaSuFunzione.DefaultView.Count > 0 Then
                         Dim NuovoInizio As Date = TabellaCopiaSuFunzione.DefaultView(0)("DataInizio")

@@ -155,7 +155,7 @@ Public Class CLsClasseStipendio
             ' table starting on or before the calculation date.
             xFiltro = "DataInizio ASC"
             ' Occorre ricercare per il 1995 perche si potrebbe aver scelto una tabella in cui esiste solo Anno/Livello/Giorin/Classe
-            Dim FiltroFasce = "DataInizio <= #" & DataCalcolo.ToString("M/dd/yyyy") & "#"
+            Dim FiltroFasce = "DataInizio <= #" & DataCalcolo.ToString("M/dd/yyyy", CultureInfo.InvariantCulture) & "#"
             RowFiltrate = DsStipendi.Tables("QDateStipendi").Select(FiltroFasce, xFiltro)
 
             ' If no salary table starts on or before the date, nothing is set and the lookup
@@ -174,7 +174,7 @@ Public Class CLsClasseStipendio
 
         ds.RowFilter = Nothing
         ' Band rows must match both the level and the exact start date of the chosen table.
-        ds.RowFilter = "livello = " & LivelloStip & " and DataInizio = #" & DataStip.ToString("M/dd/yyyy") & "#"
+        ds.RowFilter = "livello = " & LivelloStip & " and DataInizio = #" & DataStip.ToString("M/dd/yyyy", CultureInfo.InvariantCulture) & "#"
         ds.Sort = "Anno"
 
         Dim Anno As Integer

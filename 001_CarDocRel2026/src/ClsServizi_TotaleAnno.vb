@@ -322,8 +322,8 @@ Public Class ClsServizi_TotaleAnno
 
         'QUESTA PARTE DI CODICE è NEL CASO SI PRENDA IN CONTO SOLO LA MANSIONE LICEALE. E VIENE TROVATO IL FEBBRAIO
         'IN CUI IL SERVIZIO DEL LICEO RIFERISCE SOLO LE ULTIME ORE DI SERVIZIO PREVISTE DAL CONTRATTO (ORA NON LO FACCHIAMOZ)
-        Dim _RighePrim As DataRow() = Me.TabServizi_NettiRicalcolati.Select("datainizio <= #" & _InizioFeb.ToString("MM/dd/yyyy") _
-                                                                                                     & "# And datafine >= #" & _InizioFeb.ToString("MM/dd/yyyy") & "#")
+        Dim _RighePrim As DataRow() = Me.TabServizi_NettiRicalcolati.Select("datainizio <= #" & _InizioFeb.ToString("MM/dd/yyyy", CultureInfo.InvariantCulture) _
+                                                                                                     & "# And datafine >= #" & _InizioFeb.ToString("MM/dd/yyyy", CultureInfo.InvariantCulture) & "#")
 
         ' No row spans 1 Feb, so the service cannot be continuous from February.
         If _RighePrim.Length = 0 Then Return False

@@ -724,7 +724,7 @@ Public Class ClsStampaCarriera
                 ' DataView filters read dates between # in month/day/year order, so the request
                 ' date is formatted explicitly instead of using the current culture's short date.
                 ' Only this worker's rows that start strictly before the request date are kept.
-                DV1.RowFilter = "CodiceLavoratore = '" & DatiAnagrafe.CodiceDipende & "' and   C_DataInizio < #" & DataVal.ToString("M/dd/yyyy") & "#"
+                DV1.RowFilter = "CodiceLavoratore = '" & DatiAnagrafe.CodiceDipende & "' and   C_DataInizio < #" & DataVal.ToString("M/dd/yyyy", CultureInfo.InvariantCulture) & "#"
 
                 Dim DTDatiUtiliSelezionati As DataTable = DV1.ToTable()
                 NumRiga = 5

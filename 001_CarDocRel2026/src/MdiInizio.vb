@@ -73,7 +73,7 @@ Partial Public Class MdiInizio
         DataLocale = VbAvvioCarriera.C_Anagrafe.DataCalcoloStipendio
         ' DataTable.Select reads a #...# date literal month first, so 5 March 2026 becomes
         ' #03/05/2026#. The summary rows in force at the pay date are those dated on or before it.
-        FiltroLocale = "DataCorrente <= #" & DataLocale.ToString("MM/dd/yyyy") & "#"
+        FiltroLocale = "DataCorrente <= #" & DataLocale.ToString("MM/dd/yyyy", CultureInfo.InvariantCulture) & "#"
         rRowStipendio = VbAvvioCarriera.DsCalcoliRuolo.RiepilogoStipendi_Carriera.Select(FiltroLocale)
 
         ' An empty selection means the pay date falls before the first summary row.

@@ -426,7 +426,7 @@ Module VBCaricaArchivi
         ' Both bounds are inclusive. DataTable expressions read #...# dates month first, which is
         ' why the date is formatted month first. If more than one row holds the date, the first
         ' row returned by Select is used.
-        Dim Filtro As String = " DataInizio <= #" & DataCor.ToString("M/dd/yyyy") & "# and DataFine >= #" & DataCor.ToString("M/dd/yyyy") & "#"
+        Dim Filtro As String = " DataInizio <= #" & DataCor.ToString("M/dd/yyyy", CultureInfo.InvariantCulture) & "# and DataFine >= #" & DataCor.ToString("M/dd/yyyy", CultureInfo.InvariantCulture) & "#"
         Dim RigaAnno As DataRow() = DsArchivi.Tables("AnniScolastici").Select(Filtro)
         If RigaAnno.Length > 0 Then
             CodiceAnno = RigaAnno(0)("CodiceAnno")

@@ -675,8 +675,8 @@ F2:     If Risp > "" And (Len(Risp) > 6 Or Len(Risp) < 11) Then
         ' DataTable expressions read #...# dates month first, which is why the M/dd/yyyy pattern
         ' is fixed here. Both ends of the range are inclusive, and if ranges overlap the first
         ' matching row wins.
-        Dim Criterio As String = "DataInizio <= " & "#" & DataCor.ToString("M/dd/yyyy") & "#" _
-                                     & " and DataFine >= " & "#" & DataCor.ToString("M/dd/yyyy") & "#"
+        Dim Criterio As String = "DataInizio <= " & "#" & DataCor.ToString("M/dd/yyyy", CultureInfo.InvariantCulture) & "#" _
+                                     & " and DataFine >= " & "#" & DataCor.ToString("M/dd/yyyy", CultureInfo.InvariantCulture) & "#"
         DvAnno = VbAvvioCarriera.DsArchivi.Tables("AnniScolastici").Select(Criterio)
         If DvAnno.Length > 0 Then
             CodiceAnno = DvAnno(0)("CodiceAnno")

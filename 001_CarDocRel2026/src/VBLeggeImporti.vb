@@ -190,7 +190,7 @@ Module VBLeggeImporti
         ' most recent start on or before DataCalcolo.
         Filter = "anno <= " &
                 Classe & " and livello =" &
-            Livello & " and datainizio <=#" & DataCalcolo.ToString("M/dd/yyyy") & "#"
+            Livello & " and datainizio <=#" & DataCalcolo.ToString("M/dd/yyyy", CultureInfo.InvariantCulture) & "#"
         Dim sort As String = "DataInizio ASC"
 
         Dim ris() As DataRow = VbAvvioCarriera.DsStipendi.Tables("CompensoAggiuntivo").Select(Filter, sort)
@@ -246,8 +246,8 @@ Errore:
         ' Validity is half-open: datainizio <= date < datatermine. No sort is given, so Last is
         ' the last matching row in table order.
         Filter = "anno <= " & Classe & " and livello = " & Livello &
-            " and datainizio <= #" & DataCalcolo.ToString("M/dd/yyyy") & "# and datatermine >#" &
-                                            DataCalcolo.ToString("M/dd/yyyy") & "#"
+            " and datainizio <= #" & DataCalcolo.ToString("M/dd/yyyy", CultureInfo.InvariantCulture) & "# and datatermine >#" &
+                                            DataCalcolo.ToString("M/dd/yyyy", CultureInfo.InvariantCulture) & "#"
         Dim ris() As DataRow = VbAvvioCarriera.DsStipendi.Tables("VacaAumenti").Select(Filter)
 
         If ris.Length > 0 Then
@@ -317,7 +317,7 @@ Errore:
 
         ' cerca l'importo della contingenza
         Filter = "anno = " & Classe & " and livello =" & ClasseSg &
-                " and datainizio <=#" & DataCalcolo.ToString("M/dd/yyyy") & "#"
+                " and datainizio <=#" & DataCalcolo.ToString("M/dd/yyyy", CultureInfo.InvariantCulture) & "#"
 
         Dim dw As New DataView(VbAvvioCarriera.DsStipendi.Tables("Contingenza"))
         dw.RowFilter = Filter
@@ -365,7 +365,7 @@ Errore:
         ' Classe.
         Filter = "anno = " & Anno & " and livello =" &
                     Livello & " and datainizio <=#" &
-                    DataCalcolo.ToString("M/dd/yyyy") & "#"
+                    DataCalcolo.ToString("M/dd/yyyy", CultureInfo.InvariantCulture) & "#"
         sort = "DataInizio ASC"
         Ris = VbAvvioCarriera.DsStipendi.Tables("Stipendi").Select(Filter, sort)
         If Ris.Length > 0 Then
@@ -416,7 +416,7 @@ Errore:
 
         Filter = "anno = " & Anno & " and livello =" &
                     Livello & " and datainizio <=#" &
-                    DataCalcolo.ToString("M/dd/yyyy") & "#"
+                    DataCalcolo.ToString("M/dd/yyyy", CultureInfo.InvariantCulture) & "#"
 
         sort = "DataInizio ASC"
         Ris = VbAvvioCarriera.DsStipendi.Tables("Funzione").Select(Filter, sort)
@@ -443,7 +443,7 @@ Errore:
         Dim ricerca() As DataRow
 
         Try
-            ricerca = VbAvvioCarriera.DsCalcoliRuolo.ImportiScattiStip.Select("DataCorrente <= #" & DataCorrente.ToString("MM/dd/yyyy") & "#")
+            ricerca = VbAvvioCarriera.DsCalcoliRuolo.ImportiScattiStip.Select("DataCorrente <= #" & DataCorrente.ToString("MM/dd/yyyy", CultureInfo.InvariantCulture) & "#")
 
             If ricerca.Length = 0 Then
                 Return 0
@@ -481,8 +481,8 @@ Errore:
                 fine = ImportiAdPers(i + 1).Item("DataCorrente")
                 coAdPersonam = ImportiAdPers(i).Item("CodiceMotivazione")
                 If coAdPersonam = 43 Then
-                    Dim Filtro As String = "DataCorrente >= #" & inizio.ToString("MM/dd/yyyy") &
-                          "#  and DataCorrente < #" & fine.ToString("MM/dd/yyyy") & "#"
+                    Dim Filtro As String = "DataCorrente >= #" & inizio.ToString("MM/dd/yyyy", CultureInfo.InvariantCulture) &
+                          "#  and DataCorrente < #" & fine.ToString("MM/dd/yyyy", CultureInfo.InvariantCulture) & "#"
                     Dim ricercaImporto() As DataRow = VbAvvioCarriera.DsCalcoliRuolo.RiepilogoStipendi_Carriera.Select(Filtro)
                     For Each rigaImporto As DataRow In ricercaImporto
                         rigaImporto.Item("AdPersonam") = ImportiAdPers(i).Item("AdPersonam")
@@ -602,7 +602,7 @@ Errore:
 
         ' The same band rule serves every table. The queries order by Datainizio, so without a
         ' sort Last is the latest matching band.
-        Filter = "Datainizio <= #" & DataCalcolo.ToString("M/dd/yyyy") & "# and  ImportoFinale > " & ImpCorrente &
+        Filter = "Datainizio <= #" & DataCalcolo.ToString("M/dd/yyyy", CultureInfo.InvariantCulture) & "# and  ImportoFinale > " & ImpCorrente &
                 " and  ImportoIniziale <= " & ImpCorrente & ""
 
         Ris = Ds.Tables("DetrazioniLav").Select(Filter)
@@ -808,7 +808,7 @@ Errore:
         Dim riapAltriF As Integer = ViewdateAltriF.Count
 
         Dim filtro As String
-        filtro = "Datainizio <= #" & DataCalcolo.ToString("M/dd/yyyy") & "# and  ImportoFinale > " & ImpCorrente &
+        filtro = "Datainizio <= #" & DataCalcolo.ToString("M/dd/yyyy", CultureInfo.InvariantCulture) & "# and  ImportoFinale > " & ImpCorrente &
                 " and  ImportoIniziale <= " & ImpCorrente & ""
 
         Dim sort As String = "DataInizio ASC"

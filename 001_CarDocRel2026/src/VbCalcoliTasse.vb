@@ -172,7 +172,7 @@ Module VbCalcoliTasse
             If DsDeduzioni.Tables("NoTaxFamiglia").Rows.Count = 0 Then
                 CalcoloNoFamiliArea = 0
             Else
-                Chiave = "DataInizio <= #" & DataCalcolo.ToString("MM/dd/yyyy") & "#"
+                Chiave = "DataInizio <= #" & DataCalcolo.ToString("MM/dd/yyyy", CultureInfo.InvariantCulture) & "#"
 
 
                 Dim DeduzioniFamiliRow() As DataRow = DsDeduzioni.Tables("NoTaxFamiglia").Select(Chiave, "DataInizio")
@@ -358,11 +358,11 @@ Module VbCalcoliTasse
             Dim stringaRicerca As String = Importo.ToString
             stringaRicerca = Replace(stringaRicerca, ",", ".")
             'Ricerca date coerenti....l'ultima elencata in ordine crescente
-            Dim Chiave As String = "DataInizio <= #" & DataCalcolo.ToString("MM/dd/yyyy") & "#"
+            Dim Chiave As String = "DataInizio <= #" & DataCalcolo.ToString("MM/dd/yyyy", CultureInfo.InvariantCulture) & "#"
 
             Dim DateIrpefRegioneRow() As DataRow = dsIrpef.Tables("DateIrpefRegione").Select(Chiave)
             Dim DataRiferimento As Date = CDate(DateIrpefRegioneRow.Last().Item("DataInizio"))
-            Chiave = "datainizio = #" & DataRiferimento.ToString("MM/dd/yyyy") & "# and ImportoIniziale <= " & stringaRicerca & ""
+            Chiave = "datainizio = #" & DataRiferimento.ToString("MM/dd/yyyy", CultureInfo.InvariantCulture) & "# and ImportoIniziale <= " & stringaRicerca & ""
 
             Dim AliquoteIrRegioneRow() As DataRow = dsIrpef.Tables("IrpefRegione").Select(Chiave)
             Dim ImportoFinale As Decimal = CDec(AliquoteIrRegioneRow.Last().Item("ImportoFinale"))
@@ -425,14 +425,14 @@ Module VbCalcoliTasse
             ' current culture, which may write a comma, and it adds no group separators.
             stringaRicerca = Replace(stringaRicerca, ",", ".")
             'Ricerca date coerenti....l'ultima elencata in ordine crescente
-            Dim Chiave As String = "DataInizio <= #" & DataCalcolo.ToString("MM/dd/yyyy") & "#"
+            Dim Chiave As String = "DataInizio <= #" & DataCalcolo.ToString("MM/dd/yyyy", CultureInfo.InvariantCulture) & "#"
 
             Dim DateIrpefRow() As DataRow = dsIrpef.Tables("DateIrpef").Select(Chiave)
             ' Fill keeps the query order and Select with no sort returns rows in that order, so
             ' Last() is the latest DataInizio on or before DataCalcolo. A DataCalcolo before every
             ' DataInizio leaves an empty array, and Last() throws InvalidOperationException.
             Dim DataRiferimento As Date = CDate(DateIrpefRow.Last().Item("DataInizio"))
-            Chiave = "datainizio = #" & DataRiferimento.ToString("MM/dd/yyyy") & "# and ImportoIniziale <= " & stringaRicerca & ""
+            Chiave = "datainizio = #" & DataRiferimento.ToString("MM/dd/yyyy", CultureInfo.InvariantCulture) & "# and ImportoIniziale <= " & stringaRicerca & ""
 
             ' Within one date the rows are ordered by ImportoFinale, so the last row whose
             ' ImportoIniziale does not exceed the amount is the bracket that contains it.
@@ -509,12 +509,12 @@ Module VbCalcoliTasse
             Exit Function
         Else
 
-            Dim Chiave As String = "datainizio <= #" & DataCalcolo.ToString("MM/dd/yyyy") & "#"
+            Dim Chiave As String = "datainizio <= #" & DataCalcolo.ToString("MM/dd/yyyy", CultureInfo.InvariantCulture) & "#"
             ' Same date rule as the tax tables: every reduction of the latest DataInizio on or
             ' before DataCalcolo. Before the first date, Last() throws.
             Dim DateRiduzioneRow() As DataRow = DsRiduzioni.Tables("DateRiduzioni").Select(Chiave)
             Dim DataRiferimento As Date = CDate(DateRiduzioneRow.Last().Item("DataInizio"))
-            Chiave = "DataInizio = #" & DataRiferimento.ToString("MM/dd/yyyy") & "#"
+            Chiave = "DataInizio = #" & DataRiferimento.ToString("MM/dd/yyyy", CultureInfo.InvariantCulture) & "#"
 
             ' DataSet table lookup ignores case when only one table matches, so "QRiduzioni" finds
             ' "Qriduzioni".
@@ -634,11 +634,11 @@ Module VbCalcoliTasse
             Dim stringaRicerca As String = Importo.ToString
             stringaRicerca = Replace(stringaRicerca, ",", ".")
             'Ricerca date coerenti....l'ultima elencata in ordine crescente
-            Dim Chiave As String = "DataInizio <= #" & DataCalcolo.ToString("MM/dd/yyyy") & "#"
+            Dim Chiave As String = "DataInizio <= #" & DataCalcolo.ToString("MM/dd/yyyy", CultureInfo.InvariantCulture) & "#"
 
             Dim DateIrpefRow() As DataRow = dsIrpef.Tables("DateIrpef").Select(Chiave)
             Dim DataRiferimento As Date = CDate(DateIrpefRow.Last().Item("DataInizio"))
-            Chiave = "datainizio = #" & DataRiferimento.ToString("MM/dd/yyyy") & "# and ImportoIniziale <= " & stringaRicerca & ""
+            Chiave = "datainizio = #" & DataRiferimento.ToString("MM/dd/yyyy", CultureInfo.InvariantCulture) & "# and ImportoIniziale <= " & stringaRicerca & ""
 
             Dim AliquoteIrRow() As DataRow = dsIrpef.Tables("AliquoteIrpef").Select(Chiave)
             Dim ImportoFinale As Decimal = CDec(AliquoteIrRow.Last().Item("ImportoFinale"))

@@ -181,7 +181,7 @@ L0:
 
             'DATE STIPENDIO 
             'per far coincidere con lista in dsStipendi 
-            StringaSql = "DataInizio >= #" & DataIniDipendente.ToString("MM/dd/yyyy") & "# AND DataInizio <= #" & CurrDataFine.ToString("MM/dd/yyyy") & "#"
+            StringaSql = "DataInizio >= #" & DataIniDipendente.ToString("MM/dd/yyyy", CultureInfo.InvariantCulture) & "# AND DataInizio <= #" & CurrDataFine.ToString("MM/dd/yyyy", CultureInfo.InvariantCulture) & "#"
             ' DataTable expressions read #...# literals in US month/day order whatever the current
             ' culture, hence MM/dd/yyyy. Both window ends are included.
             For Each RowQstipendi In DsStipendi.Tables("QDateStipendi").Select(StringaSql)
@@ -273,11 +273,11 @@ L0:
                 Dim RowCarriera As DataRowView = TabCarriera.DefaultView(i)
                 Dim CurrDataCorr As Date = RowCarriera("DataCorrente")
                 If i = TabCarriera.Rows.Count - 1 Then
-                    StringaSql = "DataCorrente = #" & CurrDataCorr.ToString("MM/dd/yyyy") & "#"
+                    StringaSql = "DataCorrente = #" & CurrDataCorr.ToString("MM/dd/yyyy", CultureInfo.InvariantCulture) & "#"
                 Else
                     Dim RowCarrSucc As DataRowView = TabCarriera.DefaultView(i + 1)
                     Dim CurrDataCorrSucc As Date = RowCarrSucc("DataCorrente")
-                    StringaSql = "DataCorrente >= #" & CurrDataCorr.ToString("MM/dd/yyyy") & "# AND DataCorrente < #" & CurrDataCorrSucc.ToString("MM/dd/yyyy") & "#"
+                    StringaSql = "DataCorrente >= #" & CurrDataCorr.ToString("MM/dd/yyyy", CultureInfo.InvariantCulture) & "# AND DataCorrente < #" & CurrDataCorrSucc.ToString("MM/dd/yyyy", CultureInfo.InvariantCulture) & "#"
                 End If
                 For Each RowImpFind In _TabellaRiepilogoStipendi.Select(StringaSql)
                     RowImpFind("CodiceDipende") = RowCarriera("CodiceDipende")
@@ -762,7 +762,7 @@ L0:
         Dim RapportoSTip As Single = (MaxHours) / (MinderRif)
         Dim CurrDataCorrente As Date = DataCorrenteStipendio
         ' The summary row in force at the pay date: the latest one dated on or before it.
-        Dim StringaSql As String = "DataCorrente <= #" & CurrDataCorrente.ToString("MM/dd/yyyy") & "#"
+        Dim StringaSql As String = "DataCorrente <= #" & CurrDataCorrente.ToString("MM/dd/yyyy", CultureInfo.InvariantCulture) & "#"
         Dim RowRiepilogoSt() As DataRow = DsCalcoliRuolo.RiepilogoStipendi_Carriera.Select(StringaSql, "DataCorrente DESC")
         If RowRiepilogoSt.Length = 0 Then
             MsgBar("ERRORE: Impossibile calcolare lo stipendio mensile ", 0)

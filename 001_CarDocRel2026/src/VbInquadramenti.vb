@@ -589,7 +589,7 @@ errore:
         Scatti = 0
         ' The "/" in the format is replaced by the current culture's date separator. The # literal
         ' in the filter expects "/".
-        SpTiroStipend = "livello =" & livello & " and datainizio = #" & DataContrattoGiur.ToString("M/dd/yyyy") & "#"
+        SpTiroStipend = "livello =" & livello & " and datainizio = #" & DataContrattoGiur.ToString("M/dd/yyyy", CultureInfo.InvariantCulture) & "#"
         ' This changes the shared DefaultView of the table, and the filter and sort stay set after
         ' this sub.
         DsStipendi.Tables("Stipendi").DefaultView.RowFilter = SpTiroStipend
@@ -827,7 +827,7 @@ errore:
             Dim strOrd As String
             strOrd = "DataInizio ASC"
             Dim strFind As String
-            strFind = "DataInizio <= #" & DataCalcolo.ToString("M/dd/yyyy") & "#"
+            strFind = "DataInizio <= #" & DataCalcolo.ToString("M/dd/yyyy", CultureInfo.InvariantCulture) & "#"
             Dim raw As DataRow()
             raw = VbAvvioCarriera.DsStipendi.Tables("QDateStipendi").Select(strFind, strOrd)
 
@@ -845,7 +845,7 @@ errore:
 
         TabInquadra = New DataView(VbAvvioCarriera.DsStipendi.Tables("Stipendi"))
         TabInquadra.RowFilter = Nothing
-        TabInquadra.RowFilter = "livello = " & Livello & " and DataInizio = #" & DataInizioCorrente.ToString("M/dd/yyyy") & "#"
+        TabInquadra.RowFilter = "livello = " & Livello & " and DataInizio = #" & DataInizioCorrente.ToString("M/dd/yyyy", CultureInfo.InvariantCulture) & "#"
         TabInquadra.Sort = "Anno"
         ' This scans from the highest Anno down to the first one not above aad. Example: rows 0,
         ' 3, 9, 15 and 11 years give 9.
@@ -1005,7 +1005,7 @@ errore:
             Dim strOrd As String
             strOrd = "DataInizio ASC"
             Dim strFind As String
-            strFind = "DataInizio <= #" & DataCalcolo.ToString("M/dd/yyyy") & "#"
+            strFind = "DataInizio <= #" & DataCalcolo.ToString("M/dd/yyyy", CultureInfo.InvariantCulture) & "#"
             Dim raw As DataRow()
             raw = VbAvvioCarriera.DsStipendi.Tables("QDateStipendi").Select(strFind, strOrd)
 
@@ -1023,7 +1023,7 @@ errore:
         DataContratto = DataInizioCorrente
         TabInquadra = New DataView(VbAvvioCarriera.DsStipendi.Tables("Stipendi"))
         TabInquadra.RowFilter = Nothing
-        TabInquadra.RowFilter = "livello = " & Livello & " and DataInizio = #" & DataInizioCorrente.ToString("M/dd/yyyy") & "#"
+        TabInquadra.RowFilter = "livello = " & Livello & " and DataInizio = #" & DataInizioCorrente.ToString("M/dd/yyyy", CultureInfo.InvariantCulture) & "#"
         TabInquadra.Sort = "Anno"
         Index = TabInquadra.Count - 1
 
@@ -1070,7 +1070,7 @@ errore:
 
         TabTroValori = New DataView(DsStipendi.Tables("Stipendi"))
         TabTroValori.RowFilter = Nothing
-        TabTroValori.RowFilter = "livello = " & livello & " and anno = " & AnnoFascia & " and datainizio <=  #" & DataCalcolo.ToString("M/dd/yyyy") & "#"
+        TabTroValori.RowFilter = "livello = " & livello & " and anno = " & AnnoFascia & " and datainizio <=  #" & DataCalcolo.ToString("M/dd/yyyy", CultureInfo.InvariantCulture) & "#"
         ' This picks the newest tariff on or before the date. If no row matches, indexing row 0
         ' throws, and there is no handler here.
         TabTroValori.Sort = "datainizio DESC"
