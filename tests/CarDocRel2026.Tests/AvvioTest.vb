@@ -4,6 +4,10 @@ Public Class AvvioTest
         AvviaDati()
         Assert.True(DsArchivi.TabMansione.Rows.Count > 0)
         Assert.True(DsArchivi.AnniScolastici.Rows.Count > 0)
+        ' Up to 1974 a school year runs 1/10 to 30/9, its last day included.
+        Dim CodiceAnno As Integer
+        Assert.True(TrovaAnnoPerData(#9/30/1972#, , , CodiceAnno))
+        Assert.Equal(1971, CodiceAnno)
         Assert.True(DsStipendi.Tables("Stipendi").Rows.Count > 0)
         Assert.Equal(0, DsArchivi.Anagrafe.Rows.Count)
     End Sub

@@ -25,7 +25,8 @@ Public Class CalcoliTest
     ''' DateCarriera 203); saved and read as the program reads an employee.
     ''' </summary>
     Private Sub CreaDipende(Codice As String, Mansione As Integer, AnnoInizio As Integer, NumeroAnni As Integer,
-                            Optional AnniBrevi As Integer = 0, Optional ConDatiUtili As Boolean = True)
+                            Optional AnniBrevi As Integer = 0, Optional ConDatiUtili As Boolean = True,
+                            Optional DataTitolo As Date = #7/1/2010#)
         AvviaDati()
         If DsArchivi.Anagrafe.Rows.Find(Codice) Is Nothing Then
             Dipendenti.Add(Codice)
@@ -45,7 +46,7 @@ Public Class CalcoliTest
                 Servizio("Anni") = Giorni \ 360 : Servizio("Mesi") = (Giorni Mod 360) \ 30 : Servizio("Giorni") = Giorni Mod 30
                 If ConDatiUtili Then AggiungiDatoUtile(Codice, Nr, Anno, Mansione, Giorni, Ore)
             Next
-            AggiungiDataCarriera(Codice, If(Mansione <= 26, 201, 202), #7/1/2010#, Mansione)
+            AggiungiDataCarriera(Codice, If(Mansione <= 26, 201, 202), DataTitolo, Mansione)
             AggiungiDataCarriera(Codice, 203, #9/1/2023#, Mansione)
             SalvaRigheDipendenti()
         End If
@@ -125,6 +126,25 @@ Public Class CalcoliTest
         Dim Esito As Boolean = True
         Assert.Equal({"La Carriera non è stata aggiornata, nessun calcolo effettuato"}, Messaggi(Sub() Esito = Principale.EseguiCalcolaStipendi("SchedaStipendio")))
         Assert.False(Esito)
+    End Sub
+
+    ''' <summary>
+    ''' 21 years from 2002 graded at 1/9/2023 (15 years 4 months legal): the 16 years that recover
+    ''' the economic days are reached on 1/5/2024, before the next class, in one 107 row only.
+    ''' </summary>
+    <Fact>
+    Public Sub RecuperoAnzianitaUnaVolta()
+        For Each Nuova As Boolean In {False, True}
+            CreaDipende("T11REC1", 27, 2001, 22, DataTitolo:=#7/1/2001#)
+            Principale.CkCalcoloNuovaNorma.Checked = Nuova
+            Principale.CkCalcoloVecchiaNorma.Checked = Not Nuova
+            Esegui(Function(M) M.EseguiRicostruzioneCarriera(), "SchedaCarriera")
+            Dim Carriera As DataTable = C_Anagrafe.Carriera.TabCarrieraCompleta
+            Dim Recupero As DataRow = Riga(Carriera, #5/1/2024#, 107)
+            Assert.Equal({7800, 0}, {CInt(Recupero("GiorniTot_Giuridici")), CInt(Recupero("GiorniTot_Economici"))})
+            Assert.Single(Carriera.Select("CodiceMotivazione = 107"))
+            Assert.Empty(Carriera.Select("DataCorrente < #1/1/2001#"))
+        Next
     End Sub
 
     ''' <summary>

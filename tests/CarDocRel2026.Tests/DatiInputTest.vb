@@ -113,6 +113,10 @@ Public Class DatiInputTest
         Assert.Equal(#2/1/2018#, Rimasta("DataInizio"))
         Assert.Equal(2017, CInt(Rimasta("CodiceAnno")))
         Assert.Equal({0, 0, 15}, {CInt(Rimasta("Anni")), CInt(Rimasta("Mesi")), CInt(Rimasta("Giorni"))})
+
+        ' One running past the end of the 2017 service cuts it there and stretches it no further.
+        Assert.Empty(Messaggi(Sub() Principale.InserisciServizioDetratto("T10B", #6/20/2018#, #7/10/2018#)))
+        Assert.Equal(#6/20/2018#, C_Servizi_Prestati.TabDateServiziNetti.Compute("MAX(DataFine)", "DataFine < #9/1/2018#"))
     End Sub
 
 End Class

@@ -52,6 +52,16 @@ Public Class TabelleTest
                 Assert.Equal({286, 270}, Utili.Select(Function(R) CInt(R("GiorniTotali"))).ToArray)
                 Assert.Equal({True, False}, Utili.Select(Function(R) CBool(R("Valido_Scatti"))).ToArray)
                 Assert.True(Utili.All(Function(R) CBool(R("Valido_carriera")) AndAlso CBool(R("AnnoValido_Calcolato"))))
+
+                ' Under 180 days a year is valid only with service from 1 February on, unbroken
+                ' to June: not for 1/9-31/1 (code 227), but for 7/1-31/3 and 1/4-30/6 (code 221).
+                AggiungeServizio("T5TAB1", 4, 2012, #9/1/2012#, #1/31/2013#, "IncAn")
+                AggiungeServizio("T5TAB1", 5, 2013, #1/7/2014#, #3/31/2014#, "SupTe")
+                AggiungeServizio("T5TAB1", 6, 2013, #4/1/2014#, #6/30/2014#, "SupTe")
+                Assert.True(C_Servizi_Prestati.Calcola(1900))
+                Utili = .TabDatiUtili_Calcolati.Select("CodiceDipende = 'T5TAB1' AND CodiceAnno > 2011", "CodiceAnno")
+                Assert.Equal({227, 221}, Utili.Select(Function(R) CInt(R("CodiceMotivazione"))).ToArray)
+                Assert.Equal({False, True}, Utili.Select(Function(R) CBool(R("AnnoValido_Calcolato"))).ToArray)
             End With
         Finally
             ' Deleting the employee takes his services with him (the relation cascades).
