@@ -61,8 +61,8 @@ Public Class ClsServiziDate_Complessivi
           ' DataTable.Select reads #...# date literals in month/day/year order whatever the
           ' culture, so the format is fixed; 3 September 2021 becomes #9/03/2021#. A base service
           ' matches when it contains the period's start date.
-          SQL_Date = "DataInizio <= " & "#" & DataCorrente.ToString("M/dd/yyyy") & "#"
-          SQL_Date = SQL_Date & " And DataFine >= #" & DataCorrente.ToString("M/dd/yyyy") & "#"
+          SQL_Date = "DataInizio <= " & "#" & DataCorrente.ToString("M/dd/yyyy", CultureInfo.InvariantCulture) & "#"
+          SQL_Date = SQL_Date & " And DataFine >= #" & DataCorrente.ToString("M/dd/yyyy", CultureInfo.InvariantCulture) & "#"
 
           oRows = _TabServiziBase.Select(SQL_Date)
           If oRows.Length = 0 Then Continue For
@@ -105,8 +105,9 @@ Public Class ClsServiziDate_Complessivi
             If oRows(Periodo).Item("CodiceMansione") > 0 Then
               CodiceMansione = oRows(Periodo).Item("CodiceMansione")
             End If
-            If oRows(Periodo).Item("Ragionistrutturali") > 0 Then
+            If oRows(Periodo).Item("Ragionistrutturali") = True Then
               bRagionistrutturali = oRows(Periodo).Item("Ragionistrutturali")
+              uRigaRicalcolata.Item("RagioniStrutturali") = bRagionistrutturali
             End If
             If oRows(Periodo).Item("CodiceTipoNomina") = "IncAn" Then
               uRigaRicalcolata.Item("IncaricoAnnuale") = True
@@ -126,7 +127,7 @@ Public Class ClsServiziDate_Complessivi
           TabServiziRicalcolati.Rows.Add(uRigaRicalcolata)
         Catch ex As Exception
           '   gestisco
-          MostraErrore(ex, "Completa Servizi Anno: " & _CodiceAnno.ToString, "")
+          MostraErrore(ex, "Completa Servizi Anno: " & ORiga.Item("CodiceAnno").ToString, "")
         End Try
       Next
       '

@@ -129,6 +129,7 @@ Module VBLeggeImporti
             Case Diret, Presi, DirigSco 'Direttori e Presidi
                 ImpAumento = 600000
         End Select
+        Return ImpAumento
     End Function
     Public Function AbakImportiFissi(ByVal Mansione As Integer,
                               ByVal DataCalcolo As Date) As Decimal
@@ -189,7 +190,7 @@ Module VBLeggeImporti
         ' most recent start on or before DataCalcolo.
         Filter = "anno <= " &
                 Classe & " and livello =" &
-            Livello & " and datainizio <=#" & DataCalcolo.ToString("M/dd/yyyy") & "#"
+            Livello & " and datainizio <=#" & DataCalcolo.ToString("M/dd/yyyy", CultureInfo.InvariantCulture) & "#"
         Dim sort As String = "DataInizio ASC"
 
         Dim ris() As DataRow = VbAvvioCarriera.DsStipendi.Tables("CompensoAggiuntivo").Select(Filter, sort)
@@ -245,8 +246,8 @@ Errore:
         ' Validity is half-open: datainizio <= date < datatermine. No sort is given, so Last is
         ' the last matching row in table order.
         Filter = "anno <= " & Classe & " and livello = " & Livello &
-            " and datainizio <= #" & DataCalcolo.ToString("M/dd/yyyy") & "# and datatermine >#" &
-                                            DataCalcolo.ToString("M/dd/yyyy") & "#"
+            " and datainizio <= #" & DataCalcolo.ToString("M/dd/yyyy", CultureInfo.InvariantCulture) & "# and datatermine >#" &
+                                            DataCalcolo.ToString("M/dd/yyyy", CultureInfo.InvariantCulture) & "#"
         Dim ris() As DataRow = VbAvvioCarriera.DsStipendi.Tables("VacaAumenti").Select(Filter)
 
         If ris.Length > 0 Then
@@ -316,7 +317,7 @@ Errore:
 
         ' cerca l'importo della contingenza
         Filter = "anno = " & Classe & " and livello =" & ClasseSg &
-                " and datainizio <=#" & DataCalcolo.ToString("M/dd/yyyy") & "#"
+                " and datainizio <=#" & DataCalcolo.ToString("M/dd/yyyy", CultureInfo.InvariantCulture) & "#"
 
         Dim dw As New DataView(VbAvvioCarriera.DsStipendi.Tables("Contingenza"))
         dw.RowFilter = Filter
@@ -364,7 +365,7 @@ Errore:
         ' Classe.
         Filter = "anno = " & Anno & " and livello =" &
                     Livello & " and datainizio <=#" &
-                    DataCalcolo.ToString("M/dd/yyyy") & "#"
+                    DataCalcolo.ToString("M/dd/yyyy", CultureInfo.InvariantCulture) & "#"
         sort = "DataInizio ASC"
         Ris = VbAvvioCarriera.DsStipendi.Tables("Stipendi").Select(Filter, sort)
         If Ris.Length > 0 Then
@@ -415,7 +416,7 @@ Errore:
 
         Filter = "anno = " & Anno & " and livello =" &
                     Livello & " and datainizio <=#" &
-                    DataCalcolo.ToString("M/dd/yyyy") & "#"
+                    DataCalcolo.ToString("M/dd/yyyy", CultureInfo.InvariantCulture) & "#"
 
         sort = "DataInizio ASC"
         Ris = VbAvvioCarriera.DsStipendi.Tables("Funzione").Select(Filter, sort)
@@ -442,7 +443,7 @@ Errore:
         Dim ricerca() As DataRow
 
         Try
-            ricerca = VbAvvioCarriera.DsCalcoliRuolo.ImportiScattiStip.Select("DataCorrente <= #" & DataCorrente.ToString("MM/dd/yyyy") & "#")
+            ricerca = VbAvvioCarriera.DsCalcoliRuolo.ImportiScattiStip.Select("DataCorrente <= #" & DataCorrente.ToString("MM/dd/yyyy", CultureInfo.InvariantCulture) & "#")
 
             If ricerca.Length = 0 Then
                 Return 0
@@ -480,8 +481,8 @@ Errore:
                 fine = ImportiAdPers(i + 1).Item("DataCorrente")
                 coAdPersonam = ImportiAdPers(i).Item("CodiceMotivazione")
                 If coAdPersonam = 43 Then
-                    Dim Filtro As String = "DataCorrente >= #" & inizio.ToString("MM/dd/yyyy") &
-                          "#  and DataCorrente < #" & fine.ToString("MM/dd/yyyy") & "#"
+                    Dim Filtro As String = "DataCorrente >= #" & inizio.ToString("MM/dd/yyyy", CultureInfo.InvariantCulture) &
+                          "#  and DataCorrente < #" & fine.ToString("MM/dd/yyyy", CultureInfo.InvariantCulture) & "#"
                     Dim ricercaImporto() As DataRow = VbAvvioCarriera.DsCalcoliRuolo.RiepilogoStipendi_Carriera.Select(Filtro)
                     For Each rigaImporto As DataRow In ricercaImporto
                         rigaImporto.Item("AdPersonam") = ImportiAdPers(i).Item("AdPersonam")
@@ -501,8 +502,8 @@ Errore:
     ''' InvalidOperationException on an empty match, and nothing here catches it.
     ''' </summary>
     Friend Function ImpDetrazioni(ByVal DataCalcolo As Date, ByVal ImportoCor As Long,
-                                    ByVal DetMoglie As Single, ByVal DetFigli As Single,
-                                    ByVal DetFam As Single, ByVal DetLav As Single) As Boolean
+                                    ByRef DetMoglie As Single, ByRef DetFigli As Single,
+                                    ByRef DetFam As Single, ByRef DetLav As Single) As Boolean
 
         'Purpose: ricerca i parametri ipef adatto all'imp. pass.
         'Inputs: DataCalcolo - data alla quale calcolare gli importi
@@ -601,7 +602,7 @@ Errore:
 
         ' The same band rule serves every table. The queries order by Datainizio, so without a
         ' sort Last is the latest matching band.
-        Filter = "Datainizio <= #" & DataCalcolo.ToString("M/dd/yyyy") & "# and  ImportoFinale > " & ImpCorrente &
+        Filter = "Datainizio <= #" & DataCalcolo.ToString("M/dd/yyyy", CultureInfo.InvariantCulture) & "# and  ImportoFinale > " & ImpCorrente &
                 " and  ImportoIniziale <= " & ImpCorrente & ""
 
         Ris = Ds.Tables("DetrazioniLav").Select(Filter)
@@ -617,7 +618,7 @@ Errore:
             Dim RisAltriFam() As DataRow
             RisAltriFam = Ds.Tables("DetrazioniAltriFam").Select(Filter)
             Dim ImpFam As Single
-            ImpFam = RisAltriFam.Last.Item("importodetrazione") / 12
+            ImpFam = RisAltriFam.Last.Item("importodetrazione")
             Dim Numerofam As Integer
             Numerofam = VbAvvioCarriera.C_Anagrafe.NumeroAltriFam
             DetFam = Numerofam * ImpFam / 12
@@ -689,6 +690,10 @@ Errore:
         Dim PercSta As Single
         ValoreCorrente = ImportoCor
         Dim ImpCorrente As Decimal = ValoreCorrente
+
+        NumeroConiuge = VbAvvioCarriera.C_Anagrafe.DatoConiuge
+        NumeroFigli = VbAvvioCarriera.C_Anagrafe.NumeroFigliMag3
+        NumeroAltriFam = VbAvvioCarriera.C_Anagrafe.NumeroAltriFam
 
         'percentuale sulla detrazione coniuge per lo Stato di Separazione
         If NumeroConiuge = 0 Then
@@ -777,8 +782,8 @@ Errore:
             DaDateMoglie.Fill(Ds, "DateDetrazioniMoglie")
             DaFigli.Fill(Ds, "DetrazioniFigli")
             DaDateFiglio.Fill(Ds, "DateDetrazioniFigli")
-            DaAltriFam.Fill(Ds, "DetrazioniAltriF")
-            DaDateAltriF.Fill(Ds, "dateDetrazioniAltriF")
+            DaAltriFam.Fill(Ds, "Detrazionialtrifamiliari")
+            DaDateAltriF.Fill(Ds, "DateDetrazionialtrifamiliari")
         Catch ex As Exception
             VBGenerali.MostraErrore(ex, "Calcolo Detrazioni", "")
             Return False
@@ -803,7 +808,7 @@ Errore:
         Dim riapAltriF As Integer = ViewdateAltriF.Count
 
         Dim filtro As String
-        filtro = "Datainizio <= #" & DataCalcolo.ToString("M/dd/yyyy") & "# and  ImportoFinale > " & ImpCorrente &
+        filtro = "Datainizio <= #" & DataCalcolo.ToString("M/dd/yyyy", CultureInfo.InvariantCulture) & "# and  ImportoFinale > " & ImpCorrente &
                 " and  ImportoIniziale <= " & ImpCorrente & ""
 
         Dim sort As String = "DataInizio ASC"

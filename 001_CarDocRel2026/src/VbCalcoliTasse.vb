@@ -164,16 +164,18 @@ Module VbCalcoliTasse
                 CnArcIrpef.Open()
                 IrpefDeduzioniRegionalo.Fill(DsDeduzioni, "NoTaxFamiglia")
             Catch ex As Exception
+                MostraErrore(ex, "Calcolo No Family Area", "")
+                Return 0
             Finally
                 CnArcIrpef.Close()
             End Try
             If DsDeduzioni.Tables("NoTaxFamiglia").Rows.Count = 0 Then
                 CalcoloNoFamiliArea = 0
             Else
-                Chiave = "DataInizio <= #" & DataCalcolo.ToString("MM/dd/yyyy") & "#"
+                Chiave = "DataInizio <= #" & DataCalcolo.ToString("MM/dd/yyyy", CultureInfo.InvariantCulture) & "#"
 
 
-                Dim DeduzioniFamiliRow() As DataRow = DsDeduzioni.Tables("NoTaxFamiglia").Select(Chiave)
+                Dim DeduzioniFamiliRow() As DataRow = DsDeduzioni.Tables("NoTaxFamiglia").Select(Chiave, "DataInizio")
                 If DeduzioniFamiliRow.Length = 0 Then
                     Dim strMessaggio As String = "ERRORE: Non trovato data in NO tax Family"
                     MsgBar(strMessaggio, 0)
@@ -186,8 +188,8 @@ Module VbCalcoliTasse
                 FigliF = NumiglioMin3 + NumeroFigliMag3
                 NumeroAltloFamiliari = C_Anagrafe.NumeroAltriFam
                 DatoConiuge = CInt(C_Anagrafe.DatoConiuge)
-                ' All amounts come from the last row the filter returns, in the order the table
-                ' was filled; the query sets no ORDER BY.
+                ' All amounts come from the last row the filter returns, sorted by DataInizio;
+                ' the query itself sets no ORDER BY.
                 BaseCalcolo = CDec(DeduzioniFamiliRow.Last().Item("BaseCalcoloDeduzione"))
 
 
@@ -312,7 +314,7 @@ Module VbCalcoliTasse
         If DetLavorSingle > DetMin Then
             DetrazioniLavDip = DetLavorSingle
         ElseIf DetLavorSingle > 0 And DetLavorSingle <= (DetLav + DetMin) Then
-            DetrazioniLavDip = DetLav
+            DetrazioniLavDip = DetLavorSingle
         ElseIf DetLavorSingle < 0 Then 'se detrazioni sono negative le lascia a zero...
             DetrazioniLavDip = 0
         End If
@@ -343,6 +345,8 @@ Module VbCalcoliTasse
             IrpefRegiomale.Fill(dsIrpef, "IrpefRegione")
             DateIrpefRegionale.Fill(dsIrpef, "DateIrpefRegione")
         Catch ex As Exception
+            MostraErrore(ex, "Calcolo Irpef Regionale", "")
+            Return 0
         Finally
             CnArcIrpef.Close()
         End Try
@@ -354,11 +358,11 @@ Module VbCalcoliTasse
             Dim stringaRicerca As String = Importo.ToString
             stringaRicerca = Replace(stringaRicerca, ",", ".")
             'Ricerca date coerenti....l'ultima elencata in ordine crescente
-            Dim Chiave As String = "DataInizio <= #" & DataCalcolo.ToString("MM/dd/yyyy") & "#"
+            Dim Chiave As String = "DataInizio <= #" & DataCalcolo.ToString("MM/dd/yyyy", CultureInfo.InvariantCulture) & "#"
 
             Dim DateIrpefRegioneRow() As DataRow = dsIrpef.Tables("DateIrpefRegione").Select(Chiave)
             Dim DataRiferimento As Date = CDate(DateIrpefRegioneRow.Last().Item("DataInizio"))
-            Chiave = "datainizio = #" & DataRiferimento.ToString("MM/dd/yyyy") & "# and ImportoIniziale <= " & stringaRicerca & ""
+            Chiave = "datainizio = #" & DataRiferimento.ToString("MM/dd/yyyy", CultureInfo.InvariantCulture) & "# and ImportoIniziale <= " & stringaRicerca & ""
 
             Dim AliquoteIrRegioneRow() As DataRow = dsIrpef.Tables("IrpefRegione").Select(Chiave)
             Dim ImportoFinale As Decimal = CDec(AliquoteIrRegioneRow.Last().Item("ImportoFinale"))
@@ -405,6 +409,8 @@ Module VbCalcoliTasse
             DaIrpef.Fill(dsIrpef, "AliquoteIrpef")
             DaIrpefDate.Fill(dsIrpef, "DateIrpef")
         Catch ex As Exception
+            MostraErrore(ex, "Calcolo Irpef", "")
+            Return 0
         Finally
             CnArcIrpef.Close()
         End Try
@@ -419,14 +425,14 @@ Module VbCalcoliTasse
             ' current culture, which may write a comma, and it adds no group separators.
             stringaRicerca = Replace(stringaRicerca, ",", ".")
             'Ricerca date coerenti....l'ultima elencata in ordine crescente
-            Dim Chiave As String = "DataInizio <= #" & DataCalcolo.ToString("MM/dd/yyyy") & "#"
+            Dim Chiave As String = "DataInizio <= #" & DataCalcolo.ToString("MM/dd/yyyy", CultureInfo.InvariantCulture) & "#"
 
             Dim DateIrpefRow() As DataRow = dsIrpef.Tables("DateIrpef").Select(Chiave)
             ' Fill keeps the query order and Select with no sort returns rows in that order, so
             ' Last() is the latest DataInizio on or before DataCalcolo. A DataCalcolo before every
             ' DataInizio leaves an empty array, and Last() throws InvalidOperationException.
             Dim DataRiferimento As Date = CDate(DateIrpefRow.Last().Item("DataInizio"))
-            Chiave = "datainizio = #" & DataRiferimento.ToString("MM/dd/yyyy") & "# and ImportoIniziale <= " & stringaRicerca & ""
+            Chiave = "datainizio = #" & DataRiferimento.ToString("MM/dd/yyyy", CultureInfo.InvariantCulture) & "# and ImportoIniziale <= " & stringaRicerca & ""
 
             ' Within one date the rows are ordered by ImportoFinale, so the last row whose
             ' ImportoIniziale does not exceed the amount is the bracket that contains it.
@@ -460,7 +466,7 @@ Module VbCalcoliTasse
     Public Function CalcoloRiduzioni(ByVal stipendio As Decimal, ByVal Contingenza As Decimal, ByVal RetribuzProfessionale As Decimal,
                            ByVal Aggiunte As Decimal, ByVal Mansione As Integer, ByVal DataCalcolo As Date, ByRef Riduz As Collection,
                            ByRef TotaleRid As Decimal, ByRef TotaleRitAggiunte As Decimal, _
-                           ByVal TotaleRid13 As Decimal) As Boolean
+                           ByRef TotaleRid13 As Decimal) As Boolean
 
         Dim DsRiduzioni As New DataSet
         Dim strSelectDate As String = "SELECT DISTINCT Datainizio From Riduzioni  ORDER BY Datainizio"
@@ -489,6 +495,7 @@ Module VbCalcoliTasse
             Qriduz.Fill(DsRiduzioni, "Qriduzioni")
         Catch ex As Exception
             MostraErrore(ex, "Calcola Riduzioni", "")
+            Return False
         Finally
             CnArcIrpef.Close()
         End Try
@@ -502,12 +509,12 @@ Module VbCalcoliTasse
             Exit Function
         Else
 
-            Dim Chiave As String = "datainizio <= #" & DataCalcolo.ToString("MM/dd/yyyy") & "#"
+            Dim Chiave As String = "datainizio <= #" & DataCalcolo.ToString("MM/dd/yyyy", CultureInfo.InvariantCulture) & "#"
             ' Same date rule as the tax tables: every reduction of the latest DataInizio on or
             ' before DataCalcolo. Before the first date, Last() throws.
             Dim DateRiduzioneRow() As DataRow = DsRiduzioni.Tables("DateRiduzioni").Select(Chiave)
             Dim DataRiferimento As Date = CDate(DateRiduzioneRow.Last().Item("DataInizio"))
-            Chiave = "DataInizio = #" & DataRiferimento.ToString("MM/dd/yyyy") & "#"
+            Chiave = "DataInizio = #" & DataRiferimento.ToString("MM/dd/yyyy", CultureInfo.InvariantCulture) & "#"
 
             ' DataSet table lookup ignores case when only one table matches, so "QRiduzioni" finds
             ' "Qriduzioni".
@@ -614,6 +621,8 @@ Module VbCalcoliTasse
             DaIrpef.Fill(dsIrpef, "AliquoteIrpef")
             DaIrpefDate.Fill(dsIrpef, "DateIrpef")
         Catch ex As Exception
+            MostraErrore(ex, "Percentuale Max su Irpef", "")
+            Return 0
         Finally
             CnArcIrpef.Close()
         End Try
@@ -625,11 +634,11 @@ Module VbCalcoliTasse
             Dim stringaRicerca As String = Importo.ToString
             stringaRicerca = Replace(stringaRicerca, ",", ".")
             'Ricerca date coerenti....l'ultima elencata in ordine crescente
-            Dim Chiave As String = "DataInizio <= #" & DataCalcolo.ToString("MM/dd/yyyy") & "#"
+            Dim Chiave As String = "DataInizio <= #" & DataCalcolo.ToString("MM/dd/yyyy", CultureInfo.InvariantCulture) & "#"
 
             Dim DateIrpefRow() As DataRow = dsIrpef.Tables("DateIrpef").Select(Chiave)
             Dim DataRiferimento As Date = CDate(DateIrpefRow.Last().Item("DataInizio"))
-            Chiave = "datainizio = #" & DataRiferimento.ToString("MM/dd/yyyy") & "# and ImportoIniziale <= " & stringaRicerca & ""
+            Chiave = "datainizio = #" & DataRiferimento.ToString("MM/dd/yyyy", CultureInfo.InvariantCulture) & "# and ImportoIniziale <= " & stringaRicerca & ""
 
             Dim AliquoteIrRow() As DataRow = dsIrpef.Tables("AliquoteIrpef").Select(Chiave)
             Dim ImportoFinale As Decimal = CDec(AliquoteIrRow.Last().Item("ImportoFinale"))

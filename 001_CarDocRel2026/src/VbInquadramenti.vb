@@ -450,9 +450,8 @@ errore:
         Select Case Err.Number
             Case 5
                 ShowError()
-                ' Resume re-runs the failing statement, so it ends only if the cause has gone away
-                ' between tries.
-                Resume
+                ' Error 5 shows the message once and ends the sub.
+                Exit Sub
             Case 91, 430
                 ShowError()
                 Exit Sub
@@ -467,12 +466,12 @@ errore:
     End Sub
 
     ''' <summary>
-    ''' Stato is passed by value, so the assignments here only change the local copy. Every ByRef
-    ''' output is reset first, so an early exit returns zeros and an empty class.
+    ''' Every ByRef output is reset first, so an early exit returns zeros, an empty class and a
+    ''' Stato of -1.
     ''' </summary>
     Sub CalcolaPosizStipGiorni(ByVal DataCalcolo As Date, ByVal GiorniTotali As Integer, ByRef GiorniEconomici As Integer,
                                ByVal Mansione As Integer, ByRef AnnoClasseAssegnata As Integer, ByRef ClasseAssegnata As String, ByRef Scatti As Integer,
-                               ByRef MesiMancTot As Integer, ByRef MesiMancGiur As Integer, ByRef DataProssima As Date, Optional ByVal Stato As Integer = 0)
+                               ByRef MesiMancTot As Integer, ByRef MesiMancGiur As Integer, ByRef DataProssima As Date, Optional ByRef Stato As Integer = 0)
 
         '---------------------------------------------------
         Dim livello As Integer
@@ -590,7 +589,7 @@ errore:
         Scatti = 0
         ' The "/" in the format is replaced by the current culture's date separator. The # literal
         ' in the filter expects "/".
-        SpTiroStipend = "livello =" & livello & " and datainizio = #" & DataContrattoGiur.ToString("M/dd/yyyy") & "#"
+        SpTiroStipend = "livello =" & livello & " and datainizio = #" & DataContrattoGiur.ToString("M/dd/yyyy", CultureInfo.InvariantCulture) & "#"
         ' This changes the shared DefaultView of the table, and the filter and sort stay set after
         ' this sub.
         DsStipendi.Tables("Stipendi").DefaultView.RowFilter = SpTiroStipend
@@ -828,7 +827,7 @@ errore:
             Dim strOrd As String
             strOrd = "DataInizio ASC"
             Dim strFind As String
-            strFind = "DataInizio <= #" & DataCalcolo.ToString("M/dd/yyyy") & "#"
+            strFind = "DataInizio <= #" & DataCalcolo.ToString("M/dd/yyyy", CultureInfo.InvariantCulture) & "#"
             Dim raw As DataRow()
             raw = VbAvvioCarriera.DsStipendi.Tables("QDateStipendi").Select(strFind, strOrd)
 
@@ -846,7 +845,7 @@ errore:
 
         TabInquadra = New DataView(VbAvvioCarriera.DsStipendi.Tables("Stipendi"))
         TabInquadra.RowFilter = Nothing
-        TabInquadra.RowFilter = "livello = " & Livello & " and DataInizio = #" & DataInizioCorrente.ToString("M/dd/yyyy") & "#"
+        TabInquadra.RowFilter = "livello = " & Livello & " and DataInizio = #" & DataInizioCorrente.ToString("M/dd/yyyy", CultureInfo.InvariantCulture) & "#"
         TabInquadra.Sort = "Anno"
         ' This scans from the highest Anno down to the first one not above aad. Example: rows 0,
         ' 3, 9, 15 and 11 years give 9.
@@ -1006,7 +1005,7 @@ errore:
             Dim strOrd As String
             strOrd = "DataInizio ASC"
             Dim strFind As String
-            strFind = "DataInizio <= #" & DataCalcolo.ToString("M/dd/yyyy") & "#"
+            strFind = "DataInizio <= #" & DataCalcolo.ToString("M/dd/yyyy", CultureInfo.InvariantCulture) & "#"
             Dim raw As DataRow()
             raw = VbAvvioCarriera.DsStipendi.Tables("QDateStipendi").Select(strFind, strOrd)
 
@@ -1024,7 +1023,7 @@ errore:
         DataContratto = DataInizioCorrente
         TabInquadra = New DataView(VbAvvioCarriera.DsStipendi.Tables("Stipendi"))
         TabInquadra.RowFilter = Nothing
-        TabInquadra.RowFilter = "livello = " & Livello & " and DataInizio = #" & DataInizioCorrente.ToString("M/dd/yyyy") & "#"
+        TabInquadra.RowFilter = "livello = " & Livello & " and DataInizio = #" & DataInizioCorrente.ToString("M/dd/yyyy", CultureInfo.InvariantCulture) & "#"
         TabInquadra.Sort = "Anno"
         Index = TabInquadra.Count - 1
 
@@ -1071,7 +1070,7 @@ errore:
 
         TabTroValori = New DataView(DsStipendi.Tables("Stipendi"))
         TabTroValori.RowFilter = Nothing
-        TabTroValori.RowFilter = "livello = " & livello & " and anno = " & AnnoFascia & " and datainizio <=  #" & DataCalcolo.ToString("M/dd/yyyy") & "#"
+        TabTroValori.RowFilter = "livello = " & livello & " and anno = " & AnnoFascia & " and datainizio <=  #" & DataCalcolo.ToString("M/dd/yyyy", CultureInfo.InvariantCulture) & "#"
         ' This picks the newest tariff on or before the date. If no row matches, indexing row 0
         ' throws, and there is no handler here.
         TabTroValori.Sort = "datainizio DESC"
@@ -1199,11 +1198,11 @@ errore:
             Case 9  'Ausiliari
                 Limite11 = 288
         End Select
-        If GiorniGiuridici > Limite11 Then
+        If GiorniGiuridici > Limite11 * 30 Then
             Return DataImGiuridica
         End If
 
-        Call DividiGiorni(gg11, Aa11, Mm11, gg11, Stato11) 'trova il nr. giorni economici
+        Call DividiGiorni(Limite11 * 30 - GiorniGiuridici, Aa11, Mm11, gg11, Stato11) 'trova il nr. giorni economici
         If gg11 > 15 Then Mm11 += 1 'calcola i mesi giuridici
         Mm11 = Mm11 + Aa11 * 12
 

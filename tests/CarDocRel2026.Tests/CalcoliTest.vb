@@ -25,7 +25,8 @@ Public Class CalcoliTest
     ''' DateCarriera 203); saved and read as the program reads an employee.
     ''' </summary>
     Private Sub CreaDipende(Codice As String, Mansione As Integer, AnnoInizio As Integer, NumeroAnni As Integer,
-                            Optional AnniBrevi As Integer = 0, Optional ConDatiUtili As Boolean = True)
+                            Optional AnniBrevi As Integer = 0, Optional ConDatiUtili As Boolean = True,
+                            Optional DataTitolo As Date = #7/1/2010#)
         AvviaDati()
         If DsArchivi.Anagrafe.Rows.Find(Codice) Is Nothing Then
             Dipendenti.Add(Codice)
@@ -45,7 +46,7 @@ Public Class CalcoliTest
                 Servizio("Anni") = Giorni \ 360 : Servizio("Mesi") = (Giorni Mod 360) \ 30 : Servizio("Giorni") = Giorni Mod 30
                 If ConDatiUtili Then AggiungiDatoUtile(Codice, Nr, Anno, Mansione, Giorni, Ore)
             Next
-            AggiungiDataCarriera(Codice, If(Mansione <= 26, 201, 202), #7/1/2010#, Mansione)
+            AggiungiDataCarriera(Codice, If(Mansione <= 26, 201, 202), DataTitolo, Mansione)
             AggiungiDataCarriera(Codice, 203, #9/1/2023#, Mansione)
             SalvaRigheDipendenti()
         End If
@@ -128,6 +129,25 @@ Public Class CalcoliTest
     End Sub
 
     ''' <summary>
+    ''' 21 years from 2002 graded at 1/9/2023 (15 years 4 months legal): the 16 years that recover
+    ''' the economic days are reached on 1/5/2024, before the next class, in one 107 row only.
+    ''' </summary>
+    <Fact>
+    Public Sub RecuperoAnzianitaUnaVolta()
+        For Each Nuova As Boolean In {False, True}
+            CreaDipende("T11REC1", 27, 2001, 22, DataTitolo:=#7/1/2001#)
+            Principale.CkCalcoloNuovaNorma.Checked = Nuova
+            Principale.CkCalcoloVecchiaNorma.Checked = Not Nuova
+            Esegui(Function(M) M.EseguiRicostruzioneCarriera(), "SchedaCarriera")
+            Dim Carriera As DataTable = C_Anagrafe.Carriera.TabCarrieraCompleta
+            Dim Recupero As DataRow = Riga(Carriera, #5/1/2024#, 107)
+            Assert.Equal({7800, 0}, {CInt(Recupero("GiorniTot_Giuridici")), CInt(Recupero("GiorniTot_Economici"))})
+            Assert.Single(Carriera.Select("CodiceMotivazione = 107"))
+            Assert.Empty(Carriera.Select("DataCorrente < #1/1/2001#"))
+        Next
+    End Sub
+
+    ''' <summary>
     ''' A step every 24 useful months, counted at the start of the following year.
     ''' </summary>
     <Fact>
@@ -172,9 +192,9 @@ Public Class CalcoliTest
     ''' <summary>
     ''' March 2026, class 9-14: 27261/12 + 540 + 60 = 2871.75 gross; withholdings INP 8.8% of
     ''' 2871.75, OPR 2.5% of 80% of 2811.75, FCR 0.35% of 2871.75 = 319.00; IRPEF on
-    ''' 12 x 2871.75 + 2811.75 - 12 x 319.00 = 33444.75 is 6440 + 35% of 5444.75, less the work
-    ''' (1910 x 16555.25 / 22000) and spouse (690) deductions, spread over 13 months: 478.34;
-    ''' net (2871.75 - 319.00) - 478.34.
+    ''' 12 x 2871.75 + 2811.75 - (12 x 319.00 + 313.51 of the 13th month) = 33131.24 is 6440 +
+    ''' 35% of 5131.24, less the work deduction (1910 x 16868.76 / 22000) and none for the spouse
+    ''' (DatoConiuge 1), spread over 13 months: 520.88; net (2871.75 - 319.00) - 520.88.
     ''' </summary>
     <Fact>
     Public Sub CalcolaStipendioDelMese()
@@ -185,10 +205,10 @@ Public Class CalcoliTest
         Assert.Equal(2271.75D, CDec(Mese("StipendioBase")))
         Assert.Equal(2871.75D, CDec(Mese("TotaleImpStipendio")))
         Assert.Equal(319D, Math.Round(CDec(Mese("TotaleRitenute")), 2))
-        Assert.Equal(478.34D, Math.Round(CDec(Mese("Irpef")), 2))
-        Assert.Equal(2074.41D, Math.Round(CDec(Mese("StipendioNetto")), 2))
+        Assert.Equal(520.88D, Math.Round(CDec(Mese("Irpef")), 2))
+        Assert.Equal(2031.87D, Math.Round(CDec(Mese("StipendioNetto")), 2))
         Assert.Equal(2871.75D.ToString("N2"), Resoconti.EtiTotaleImpStipendio.Text)
-        Assert.Equal(2074.41D.ToString("N2"), Resoconti.EtiSipendioNetto.Text)
+        Assert.Equal(2031.87D.ToString("N2"), Resoconti.EtiSipendioNetto.Text)
     End Sub
 
     <Fact>
