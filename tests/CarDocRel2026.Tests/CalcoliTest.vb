@@ -94,11 +94,13 @@ Public Class CalcoliTest
     End Sub
 
     ''' <summary>
-    ''' Issue 7: the reconstruction grades at 1/9/2023 only with 1440 days (4 years) of pre-role
+    ''' The reconstruction grades at 1/9/2023 only with 1440 days (4 years) of pre-role
     ''' service. Five whole years are 1800 days: 1440 + 2/3 of 360 legal, 120 economic; the 60
     ''' months give class 0-8, and the next class (9 years) comes 52 months later. With two of
     ''' the five years under 180 days, 1080 days: no grading, only the yearly rows. Role 28 (upper
-    ''' secondary) recovers its economic days after 16 years, as role 27.
+    ''' secondary) recovers its economic days after 16 years, as role 27. 22 years from 2001 (2013
+    ''' not counted) graded with 15 years 4 months legal reach those 16 years on 1/5/2024, before
+    ''' the next class, in one 107 row only.
     ''' </summary>
     <Fact>
     Public Sub RicostruzioneCarrieraSopraESottoLaSoglia()
@@ -117,34 +119,23 @@ Public Class CalcoliTest
             ' The old rules run on the employee's own career object, the 2023 rules on their own.
             Assert.Equal(Not Nuova, C_Anagrafe.Carriera.C_Inquadramento.InquadramentoInizialeEffettuato)
 
+            CreaDipende("T11REC1", 27, 2001, 22, DataTitolo:=#7/1/2001#)
+            Esegui(Function(M) M.EseguiRicostruzioneCarriera(), "SchedaCarriera")
+            Dim Recupero As DataRow = Riga(C_Anagrafe.Carriera.TabCarrieraCompleta, #5/1/2024#, 107)
+            Assert.Equal({7800, 0}, {CInt(Recupero("GiorniTot_Giuridici")), CInt(Recupero("GiorniTot_Economici"))})
+            Assert.Single(C_Anagrafe.Carriera.TabCarrieraCompleta.Select("CodiceMotivazione = 107"))
+            Assert.Empty(C_Anagrafe.Carriera.TabCarrieraCompleta.Select("DataCorrente < #1/1/2001#"))
+
             CreaDipende("T11RIC2", 27, 2018, 5, 2)
             Esegui(Function(M) M.EseguiRicostruzioneCarriera(), "SchedaCarriera")
             Assert.Equal(5, C_Anagrafe.Carriera.TabCarrieraCompleta.Rows.Count)
             Assert.Empty(C_Anagrafe.Carriera.TabCarrieraCompleta.Select("CodiceMotivazione = 105"))
+
         Next
         ' Without the grading there is no pay to compute.
         Dim Esito As Boolean = True
         Assert.Equal({"La Carriera non è stata aggiornata, nessun calcolo effettuato"}, Messaggi(Sub() Esito = Principale.EseguiCalcolaStipendi("SchedaStipendio")))
         Assert.False(Esito)
-    End Sub
-
-    ''' <summary>
-    ''' 21 years from 2002 graded at 1/9/2023 (15 years 4 months legal): the 16 years that recover
-    ''' the economic days are reached on 1/5/2024, before the next class, in one 107 row only.
-    ''' </summary>
-    <Fact>
-    Public Sub RecuperoAnzianitaUnaVolta()
-        For Each Nuova As Boolean In {False, True}
-            CreaDipende("T11REC1", 27, 2001, 22, DataTitolo:=#7/1/2001#)
-            Principale.CkCalcoloNuovaNorma.Checked = Nuova
-            Principale.CkCalcoloVecchiaNorma.Checked = Not Nuova
-            Esegui(Function(M) M.EseguiRicostruzioneCarriera(), "SchedaCarriera")
-            Dim Carriera As DataTable = C_Anagrafe.Carriera.TabCarrieraCompleta
-            Dim Recupero As DataRow = Riga(Carriera, #5/1/2024#, 107)
-            Assert.Equal({7800, 0}, {CInt(Recupero("GiorniTot_Giuridici")), CInt(Recupero("GiorniTot_Economici"))})
-            Assert.Single(Carriera.Select("CodiceMotivazione = 107"))
-            Assert.Empty(Carriera.Select("DataCorrente < #1/1/2001#"))
-        Next
     End Sub
 
     ''' <summary>
