@@ -2,7 +2,7 @@ Imports System.Collections.Generic
 Imports System.Linq
 Imports Mono.Data.Sqlite
 
-''' <summary>Archivi menu: export to XLS, restore, clear (issue 13).</summary>
+''' <summary>Archivi menu: export to XLS, restore, clear.</summary>
 Public Class ArchiviTest
 
     ' Two employees saved as the program saves them: the anagrafica through SalvaAnagrafe, a

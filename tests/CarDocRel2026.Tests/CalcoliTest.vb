@@ -1,5 +1,5 @@
 ''' <summary>
-''' The Calcoli and Quadri jobs of MdiInizio (issue 11), run through the routines their handlers
+''' The Calcoli and Quadri jobs of MdiInizio, run through the routines their handlers
 ''' call, on religion teachers made in memory. The figures come from the seeded tables: livello 7
 ''' (role 27) earns 21500 a year in class 0 from 1/3/2018, 23300 from 1/1/2024 and 27261 in class
 ''' 9; contingenza 540 and RPD 720/12 a month; a step is 2.5% of the class-0 salary.
@@ -223,7 +223,7 @@ Public Class CalcoliTest
     End Sub
 
     ''' <summary>
-    ''' Issue 6: livello 7, class 9 on 1/6/2020 reads the 2018 table (21500 x 1.17) and on
+    ''' Livello 7, class 9 on 1/6/2020 reads the 2018 table (21500 x 1.17) and on
     ''' 1/2/2024 the 2024 one (23300 x 1.17); contingenza 540 and RPD 720 a year are added.
     ''' </summary>
     <Fact>

@@ -1,5 +1,5 @@
 ''' <summary>
-''' The Dati Input jobs of MdiInizio (issue 10), through the routines their handlers call, on a
+''' The Dati Input jobs of MdiInizio, through the routines their handlers call, on a
 ''' primary religion teacher (role 26) with a service in each of the school years 2016-2018.
 ''' </summary>
 Public Class DatiInputTest

@@ -2,7 +2,7 @@ Imports System.Drawing
 Imports System.Drawing.Printing
 
 ''' <summary>
-''' The Stampa menus of MdiInizio (issue 12), clicked as the user clicks them: each print opens
+''' The Stampa menus of MdiInizio, clicked as the user clicks them: each print opens
 ''' ClsPrintPreviewDialogSelectPrinter, whose document is rendered here with a
 ''' PreviewPrintController; the table rows on its pages are counted from their rules.
 ''' </summary>
