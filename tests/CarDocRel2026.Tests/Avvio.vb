@@ -14,10 +14,10 @@ Friend Module Avvio
 
     Friend Function CartellaSorgenti() As String
         Dim Cartella As New DirectoryInfo(AppDomain.CurrentDomain.BaseDirectory)
-        Do Until Directory.Exists(Path.Combine(Cartella.FullName, "001_CarDocRel2026"))
+        Do Until Directory.Exists(Path.Combine(Cartella.FullName, "CarDocRel2026"))
             Cartella = Cartella.Parent
         Loop
-        Return Path.Combine(Cartella.FullName, "001_CarDocRel2026", "src")
+        Return Path.Combine(Cartella.FullName, "CarDocRel2026", "src")
     End Function
 
     Friend Function CreaArchivio(Nome As String) As String
