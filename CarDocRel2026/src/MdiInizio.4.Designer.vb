@@ -1,4 +1,0 @@
-Partial Class MdiInizio
-    Inherits System.Windows.Forms.Form
-
-End Class
