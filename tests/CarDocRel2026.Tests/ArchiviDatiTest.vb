@@ -9,28 +9,28 @@ Public Class ArchiviDatiTest
         Dim Ds As DtsArchivi = DsArchivi.Copy()
         Dim Mansione As Short = Ds.TabMansione(0)("CodiceMansione")
         Dim Anagrafe = Ds.Anagrafe.NewAnagrafeRow()
-        Anagrafe("CodiceLavoratore") = "T3"
+        Anagrafe("CodiceLavoratore") = "TA"
         Anagrafe("Cognome") = "Rossi"
         Anagrafe("Nome") = "Mario"
         Ds.Anagrafe.AddAnagrafeRow(Anagrafe)
         Dim Servizio = Ds.ServiziPreruolo.NewServiziPreruoloRow()
-        Servizio("CodiceLavoratore") = "T3"
+        Servizio("CodiceLavoratore") = "TA"
         Servizio("NumeroRiga") = 1
         Servizio("CodiceMansione") = Mansione
         Completa(Servizio)
         Ds.ServiziPreruolo.AddServiziPreruoloRow(Servizio)
         Dim DatoUtile = Ds.DatiUtili.NewDatiUtiliRow()
-        DatoUtile("CodiceLavoratore") = "T3"
+        DatoUtile("CodiceLavoratore") = "TA"
         DatoUtile("CodiceMansione") = Mansione
         Completa(DatoUtile)
         Ds.DatiUtili.AddDatiUtiliRow(DatoUtile)
 
-        Assert.Equal("Rossi Mario", Ds.Anagrafe.FindByCodiceLavoratore("T3")("C_CognomeNome"))
+        Assert.Equal("Rossi Mario", Ds.Anagrafe.FindByCodiceLavoratore("TA")("C_CognomeNome"))
         Assert.Equal(Ds.TabMansione(0)("NomeMansione"), Servizio("C_Mansione"))
 
-        Ds.Anagrafe.FindByCodiceLavoratore("T3").Delete()
-        Assert.Empty(Ds.ServiziPreruolo.Select("CodiceLavoratore = 'T3'"))
-        Assert.Empty(Ds.DatiUtili.Select("CodiceLavoratore = 'T3'"))
+        Ds.Anagrafe.FindByCodiceLavoratore("TA").Delete()
+        Assert.Empty(Ds.ServiziPreruolo.Select("CodiceLavoratore = 'TA'"))
+        Assert.Empty(Ds.DatiUtili.Select("CodiceLavoratore = 'TA'"))
     End Sub
 
     ''' <summary>
@@ -53,18 +53,18 @@ Public Class ArchiviDatiTest
         AvviaDati()
         Assert.True(DsStipendi.Tables("Stipendi").Rows.Count > 0)
         Dim Riga As DataRow = DsArchivi.Anagrafe.NewRow()
-        Riga("CodiceLavoratore") = "T4"
+        Riga("CodiceLavoratore") = "TB"
         Riga("Cognome") = "Bianchi"
         Riga("Nome") = "Anna"
         DsArchivi.Anagrafe.Rows.Add(Riga)
         DaAnagrafe.Update(DsArchivi, "Anagrafe")
-        DsArchivi.Anagrafe.FindByCodiceLavoratore("T4")("Cognome") = "Verdi"
+        DsArchivi.Anagrafe.FindByCodiceLavoratore("TB")("Cognome") = "Verdi"
         DaAnagrafe.Update(DsArchivi, "Anagrafe")
 
         DsArchivi.Anagrafe.Clear()
         CaricaDsArchivi()
-        Assert.Equal("Verdi", DsArchivi.Anagrafe.FindByCodiceLavoratore("T4")("Cognome"))
-        DsArchivi.Anagrafe.FindByCodiceLavoratore("T4").Delete()
+        Assert.Equal("Verdi", DsArchivi.Anagrafe.FindByCodiceLavoratore("TB")("Cognome"))
+        DsArchivi.Anagrafe.FindByCodiceLavoratore("TB").Delete()
         DaAnagrafe.Update(DsArchivi, "Anagrafe")
     End Sub
 End Class

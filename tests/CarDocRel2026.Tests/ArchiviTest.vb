@@ -12,7 +12,7 @@ Public Class ArchiviTest
             For Each Codice As String In {Prefisso & "001", Prefisso & "002"}
                 C_Anagrafe = New ClsAnagrafe
                 C_Anagrafe.Cognome = "Prova" & Codice
-                C_Anagrafe.Nome = "Tredici"
+                C_Anagrafe.Nome = "Maria"
                 Assert.True(SalvaAnagrafe(Codice, "", True))
                 Dim Servizio As DataRow = DsArchivi.ServiziPreruolo.NewRow
                 Servizio("CodiceLavoratore") = Codice : Servizio("Numero_Riga") = 1 : Servizio("NumeroRiga") = 1
@@ -57,18 +57,18 @@ Public Class ArchiviTest
     <Fact>
     Public Sub AzzeraArchiviCancellaDipendentiEServizi()
         AvviaDati()
-        SalvaDipendenti("T13Z")
+        SalvaDipendenti("TARZ")
         ' Anything but "S" leaves the archives as they are.
         Using R As New Risposte(Risposte.Scrivi("N"))
             Assert.False(AzzeraArchivi(Nothing, Nothing))
         End Using
-        Assert.Equal(2L, ContaNellArchivio("Anagrafe", "T13Z"))
+        Assert.Equal(2L, ContaNellArchivio("Anagrafe", "TARZ"))
         Using R As New Risposte(Risposte.Scrivi("S"), Risposte.Premi(DialogResult.OK))
             Assert.True(AzzeraArchivi(Nothing, Nothing))
             R.NessunaInattesa()
         End Using
         For Each Tabella As String In {"Anagrafe", "ServiziPreruolo", "ServiziDetratti", "DateCarriera"}
-            Assert.Equal(0L, ContaNellArchivio(Tabella, "T13Z"))
+            Assert.Equal(0L, ContaNellArchivio(Tabella, "TARZ"))
             Assert.Equal(0, DsArchivi.Tables(Tabella).Rows.Count)
         Next
     End Sub
@@ -76,24 +76,24 @@ Public Class ArchiviTest
     <Fact>
     Public Sub EsportaInXlsERipristina()
         AvviaDati()
-        SalvaDipendenti("T13R")
+        SalvaDipendenti("TARR")
         Dim Cartella As String = NuovaCartella()
         Using R As New Risposte(Risposte.Premi(DialogResult.OK), Risposte.Premi(DialogResult.OK))
-            EffettuaBackupArchivi("", "Copia13", "XLS")
+            EffettuaBackupArchivi("", "CopiaArc", "XLS")
             R.NessunaInattesa()
         End Using
         Dim Backup As String = Directory.GetFiles(Cartella).Single()
         Using R As New Risposte(Risposte.Scrivi("S"), Risposte.Premi(DialogResult.OK))
             AzzeraArchivi(Nothing, Nothing)
         End Using
-        Assert.Equal(0L, ContaNellArchivio("Anagrafe", "T13R"))
+        Assert.Equal(0L, ContaNellArchivio("Anagrafe", "TARR"))
 
         ' A cancelled file dialog restores nothing and shows nothing more.
         Using R As New Risposte(Risposte.Premi(DialogResult.Cancel))
             LeggeBackupArchivi("")
             R.NessunaInattesa()
         End Using
-        Assert.Equal(0L, ContaNellArchivio("Anagrafe", "T13R"))
+        Assert.Equal(0L, ContaNellArchivio("Anagrafe", "TARR"))
         ' A file that is not a workbook: the program's message, then nothing more.
         Dim Finto As String = Path.Combine(Cartella, "Finto.xls")
         File.WriteAllText(Finto, "non un foglio")
@@ -101,7 +101,7 @@ Public Class ArchiviTest
             LeggeBackupArchivi("")
             R.NessunaInattesa()
         End Using
-        Assert.Equal(0L, ContaNellArchivio("Anagrafe", "T13R"))
+        Assert.Equal(0L, ContaNellArchivio("Anagrafe", "TARR"))
 
         Dim Tabelle As New List(Of String)
         Using R As New Risposte(Risposte.ApreFile(Backup),
@@ -115,33 +115,33 @@ Public Class ArchiviTest
             R.NessunaInattesa()
         End Using
         Assert.Equal({"Anagrafe", "DateCarriera", "DatiUtili", "ServiziDetratti", "ServiziPreRuolo"}, Tabelle)
-        Assert.Equal(2L, ContaNellArchivio("Anagrafe", "T13R"))
-        Assert.Equal(2L, ContaNellArchivio("ServiziPreruolo", "T13R"))
-        Assert.Equal(2L, ContaNellArchivio("ServiziDetratti", "T13R"))
-        Assert.Equal(2L, ContaNellArchivio("DateCarriera", "T13R"))
-        Dim Servizio As DataRow = DsArchivi.ServiziPreruolo.Select("CodiceLavoratore = 'T13R002'").Single()
+        Assert.Equal(2L, ContaNellArchivio("Anagrafe", "TARR"))
+        Assert.Equal(2L, ContaNellArchivio("ServiziPreruolo", "TARR"))
+        Assert.Equal(2L, ContaNellArchivio("ServiziDetratti", "TARR"))
+        Assert.Equal(2L, ContaNellArchivio("DateCarriera", "TARR"))
+        Dim Servizio As DataRow = DsArchivi.ServiziPreruolo.Select("CodiceLavoratore = 'TARR002'").Single()
         Assert.Equal(#6/30/2016#, Servizio("DataFine"))
         Assert.Equal(CShort(101), Servizio("CodiceMansione"))
-        Assert.Equal("ProvaT13R002", DsArchivi.Anagrafe.Rows.Find("T13R002")("Cognome"))
+        Assert.Equal("ProvaTARR002", DsArchivi.Anagrafe.Rows.Find("TARR002")("Cognome"))
     End Sub
 
     <Fact>
     Public Sub EsportaInXlsNonCancellaIlFilePresente()
         AvviaDati()
         Dim Cartella As String = NuovaCartella()
-        Dim Nome As String = "Doppio13_" & Today.ToOADate.ToString
+        Dim Nome As String = "DoppioArc_" & Today.ToOADate.ToString
         Dim Presente As String = Path.Combine(Cartella, Nome & ".XLS")
         File.WriteAllText(Presente, "vecchio")
         ' No: nothing is written.
         Using R As New Risposte(Risposte.Premi(DialogResult.OK), Risposte.Premi(DialogResult.No), Risposte.Premi(DialogResult.OK))
-            EffettuaBackupArchivi("", "Doppio13", "XLS")
+            EffettuaBackupArchivi("", "DoppioArc", "XLS")
             R.NessunaInattesa()
         End Using
         Assert.Equal("vecchio", File.ReadAllText(Presente))
         Assert.Single(Directory.GetFiles(Cartella))
         ' Cancel: the old file stays and the backup goes to the name with "0" appended.
         Using R As New Risposte(Risposte.Premi(DialogResult.OK), Risposte.Premi(DialogResult.Cancel), Risposte.Premi(DialogResult.OK))
-            EffettuaBackupArchivi("", "Doppio13", "XLS")
+            EffettuaBackupArchivi("", "DoppioArc", "XLS")
             R.NessunaInattesa()
         End Using
         Assert.Equal("vecchio", File.ReadAllText(Presente))

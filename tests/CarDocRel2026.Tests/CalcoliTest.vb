@@ -74,7 +74,7 @@ Public Class CalcoliTest
 
     <Fact>
     Public Sub RiepilogoServiziMostraITotali()
-        CreaDipende("T11SER1", 27, 2015, 8, 1)
+        CreaDipende("TCASER1", 27, 2015, 8, 1)
         Dim Resoconti As FrmResoconti = Esegui(Function(M) M.EseguiRiepilogoServizi(), "SchedaResoconto")
         ' 100 days in 2015, a whole year in each of the next seven.
         With C_Servizi_Prestati
@@ -106,7 +106,7 @@ Public Class CalcoliTest
     Public Sub RicostruzioneCarrieraSopraESottoLaSoglia()
         For Each Norma As String In {"Vecchia", "2023"}
             Dim Nuova As Boolean = Norma = "2023"
-            CreaDipende("T11RIC1", 28, 2018, 5)
+            CreaDipende("TCARIC1", 28, 2018, 5)
             Principale.CkCalcoloNuovaNorma.Checked = Nuova
             Principale.CkCalcoloVecchiaNorma.Checked = Not Nuova
             Dim Resoconti As FrmResoconti = Esegui(Function(M) M.EseguiRicostruzioneCarriera(), "SchedaCarriera")
@@ -119,14 +119,14 @@ Public Class CalcoliTest
             ' The old rules run on the employee's own career object, the 2023 rules on their own.
             Assert.Equal(Not Nuova, C_Anagrafe.Carriera.C_Inquadramento.InquadramentoInizialeEffettuato)
 
-            CreaDipende("T11REC1", 27, 2001, 22, DataTitolo:=#7/1/2001#)
+            CreaDipende("TCAREC1", 27, 2001, 22, DataTitolo:=#7/1/2001#)
             Esegui(Function(M) M.EseguiRicostruzioneCarriera(), "SchedaCarriera")
             Dim Recupero As DataRow = Riga(C_Anagrafe.Carriera.TabCarrieraCompleta, #5/1/2024#, 107)
             Assert.Equal({7800, 0}, {CInt(Recupero("GiorniTot_Giuridici")), CInt(Recupero("GiorniTot_Economici"))})
             Assert.Single(C_Anagrafe.Carriera.TabCarrieraCompleta.Select("CodiceMotivazione = 107"))
             Assert.Empty(C_Anagrafe.Carriera.TabCarrieraCompleta.Select("DataCorrente < #1/1/2001#"))
 
-            CreaDipende("T11RIC2", 27, 2018, 5, 2)
+            CreaDipende("TCARIC2", 27, 2018, 5, 2)
             Esegui(Function(M) M.EseguiRicostruzioneCarriera(), "SchedaCarriera")
             Assert.Equal(5, C_Anagrafe.Carriera.TabCarrieraCompleta.Rows.Count)
             Assert.Empty(C_Anagrafe.Carriera.TabCarrieraCompleta.Select("CodiceMotivazione = 105"))
@@ -143,7 +143,7 @@ Public Class CalcoliTest
     ''' </summary>
     <Fact>
     Public Sub ScattiStipendiPreruolo()
-        CreaDipende("T11SCA1", 27, 2015, 8)
+        CreaDipende("TCASCA1", 27, 2015, 8)
         Dim Resoconti As FrmResoconti = Esegui(Function(M) M.EseguiScattiStipendiPreruolo(), "SchedaCarriera")
         Dim Scatti As DataTable = C_Anagrafe.Carriera.TabCarrieraScatti
         Assert.Same(Scatti, Resoconti.TabellaCarriera)
@@ -158,7 +158,7 @@ Public Class CalcoliTest
     ''' </summary>
     <Fact>
     Public Sub CarrieraCompletaSenzaRuolo()
-        CreaDipende("T11CAR1", 27, 2015, 8)
+        CreaDipende("TCACAR1", 27, 2015, 8)
         Esegui(Function(M) M.EseguiCarrieraCompleta(), "SchedaCarriera")
         Dim Carriera As DataTable = C_Anagrafe.Carriera.TabCarrieraCompleta
         Dim Inquadramento As DataRow = Riga(Carriera, #9/1/2023#, 105)
@@ -169,7 +169,7 @@ Public Class CalcoliTest
 
     <Fact>
     Public Sub RiepilogoStipendiDallaCarriera()
-        CreaDipende("T11RIE1", 27, 2015, 8)
+        CreaDipende("TCARIE1", 27, 2015, 8)
         Esegui(Function(M) M.EseguiRiepilogoStipendi(), "SchedaRiepilogoStipendi")
         Dim Riepilogo As DataTable = DsCalcoliRuolo.RiepilogoStipendi_Carriera
         ' The 2024 table, class 0 and the ad personam of the grading.
@@ -189,7 +189,7 @@ Public Class CalcoliTest
     ''' </summary>
     <Fact>
     Public Sub CalcolaStipendioDelMese()
-        CreaDipende("T11STI1", 27, 2015, 8)
+        CreaDipende("TCASTI1", 27, 2015, 8)
         Dim Resoconti As FrmResoconti = Esegui(Function(M) M.EseguiCalcolaStipendi("SchedaStipendio"), "SchedaStipendio")
         Dim Mese As DataRow = DsCalcoliRuolo.StipendioMese.Rows(0)
         Assert.Equal(#3/1/2026#, Mese("DataCalcolo"))
@@ -204,7 +204,7 @@ Public Class CalcoliTest
 
     <Fact>
     Public Sub CarrieraConEmolumenti()
-        CreaDipende("T11EMO1", 27, 2015, 8)
+        CreaDipende("TCAEMO1", 27, 2015, 8)
         Esegui(Function(M) M.EseguiCalcolaStipendi("SchedaRiepilogoStipendi"), "SchedaRiepilogoStipendi")
         ' The month's pay (March 2026) comes from the summary row in force, that of 1/1/2026.
         Dim InVigore As DataRow = Riga(DsCalcoliRuolo.RiepilogoStipendi_Carriera, #1/1/2026#)
@@ -213,7 +213,7 @@ Public Class CalcoliTest
 
     <Fact>
     Public Sub SenzaCodiceODatiUtiliNessunCalcolo()
-        CreaDipende("T11NODU", 27, 2015, 5, 0, False)
+        CreaDipende("TCANODU", 27, 2015, 5, 0, False)
         Dim Esito As Boolean = True
         Assert.Equal({"ERRORE: Dati Utili non presenti, impossibile continuare il calcolo"}, Messaggi(Sub() Esito = Principale.EseguiRicostruzioneCarriera()))
         Assert.False(Esito)

@@ -46,37 +46,37 @@ Public Class DatiInputTest
         Try
             Assert.Empty(Messaggi(AddressOf DateCarriera))
         Finally
-            TogliDipendente("T10A")
+            TogliDipendente("TDIA")
         End Try
     End Sub
 
     Private Sub DateCarriera()
-        CaricaDipendente("T10A")
-        Principale.InserisciDatoUtile("T10A", 2017, 26)
-        Dim Dato As DataRow = DsArchivi.DatiUtili.Select("CodiceLavoratore = 'T10A'")(0)
+        CaricaDipendente("TDIA")
+        Principale.InserisciDatoUtile("TDIA", 2017, 26)
+        Dim Dato As DataRow = DsArchivi.DatiUtili.Select("CodiceLavoratore = 'TDIA'")(0)
         Dato("GiorniComplessivi") = 303
         Principale.SalvaDatiUtili()
         Assert.Equal(0, CInt(Dato("MesiUtili_Carriera")))
 
-        Principale.SalvaDateTitoloStudio("T10A", #7/1/2014#, Date.MaxValue)
-        Principale.SalvaDateTitoloStudio("T10A", #7/15/2015#, Date.MaxValue)
-        Principale.SalvaDataRicostruzione("T10A", #10/10/2019#, 26)
-        Assert.Single(DsArchivi.DateCarriera.Select("CodiceLavoratore = 'T10A' and CodiceMotivazione = 201"))
-        Principale.InserisciDatoUtile("T10A", 2018, 26)
-        Assert.True(CBool(DsArchivi.DatiUtili.Select("CodiceLavoratore = 'T10A' and CodiceAnno = 2018")(0)("PossessoTitolo")))
+        Principale.SalvaDateTitoloStudio("TDIA", #7/1/2014#, Date.MaxValue)
+        Principale.SalvaDateTitoloStudio("TDIA", #7/15/2015#, Date.MaxValue)
+        Principale.SalvaDataRicostruzione("TDIA", #10/10/2019#, 26)
+        Assert.Single(DsArchivi.DateCarriera.Select("CodiceLavoratore = 'TDIA' and CodiceMotivazione = 201"))
+        Principale.InserisciDatoUtile("TDIA", 2018, 26)
+        Assert.True(CBool(DsArchivi.DatiUtili.Select("CodiceLavoratore = 'TDIA' and CodiceAnno = 2018")(0)("PossessoTitolo")))
 
         DsArchivi.DateCarriera.Clear()
         DaDateCarriera.Fill(DsArchivi, "DateCarriera")
         Dim DataElementare, DataMedia, DataRicostruzione As Date
         Dim Mansione As Integer = -1
-        TrovaDatePossessotitolo("T10A", DataElementare, DataMedia)
-        TrovaDataRicostruzioneCarriera("T10A", DataRicostruzione, Mansione)
+        TrovaDatePossessotitolo("TDIA", DataElementare, DataMedia)
+        TrovaDataRicostruzioneCarriera("TDIA", DataRicostruzione, Mansione)
         Assert.Equal(#7/15/2015#, DataElementare)
         Assert.Equal(Date.MaxValue, DataMedia)
         Assert.Equal(#10/10/2019#, DataRicostruzione)
         Assert.Equal(26, Mansione)
 
-        Assert.True(LeggeBdsDipende("T10A"))
+        Assert.True(LeggeBdsDipende("TDIA"))
         Assert.Equal(#7/15/2015#, C_Anagrafe.Carriera.DataInizioPossessoTitoloElementare)
         Assert.Equal(#10/10/2019#, C_Anagrafe.Carriera.DataCalcolo_Ricostruzione)
         Assert.Equal(26, C_Anagrafe.Carriera.CodiceMansione_Ricostruzione)
@@ -95,27 +95,27 @@ Public Class DatiInputTest
         Try
             Interruzioni()
         Finally
-            TogliDipendente("T10B")
+            TogliDipendente("TDIB")
         End Try
     End Sub
 
     Private Sub Interruzioni()
-        CaricaDipendente("T10B")
-        Assert.Empty(Messaggi(Sub() Principale.InserisciServizioDetratto("T10B", #2/1/2018#, #2/15/2018#)))
+        CaricaDipendente("TDIB")
+        Assert.Empty(Messaggi(Sub() Principale.InserisciServizioDetratto("TDIB", #2/1/2018#, #2/15/2018#)))
         Assert.Equal(4, C_Servizi_Prestati.TabDateServiziNetti.Rows.Count)
 
-        Assert.Contains("Errore nei dati detratti", Assert.Single(Messaggi(Sub() Principale.InserisciServizioDetratto("T10B", #3/1/2020#, #3/10/2020#))))
-        Assert.Contains("successiva", Assert.Single(Messaggi(Sub() Principale.InserisciServizioDetratto("T10B", #5/15/2018#, #5/1/2018#))))
+        Assert.Contains("Errore nei dati detratti", Assert.Single(Messaggi(Sub() Principale.InserisciServizioDetratto("TDIB", #3/1/2020#, #3/10/2020#))))
+        Assert.Contains("successiva", Assert.Single(Messaggi(Sub() Principale.InserisciServizioDetratto("TDIB", #5/15/2018#, #5/1/2018#))))
 
         DsArchivi.ServiziDetratti.Clear()
         DaServiziDetratti.Fill(DsArchivi, "ServiziDetratti")
-        Dim Rimasta As DataRow = Assert.Single(DsArchivi.ServiziDetratti.Select("CodiceLavoratore = 'T10B'"))
+        Dim Rimasta As DataRow = Assert.Single(DsArchivi.ServiziDetratti.Select("CodiceLavoratore = 'TDIB'"))
         Assert.Equal(#2/1/2018#, Rimasta("DataInizio"))
         Assert.Equal(2017, CInt(Rimasta("CodiceAnno")))
         Assert.Equal({0, 0, 15}, {CInt(Rimasta("Anni")), CInt(Rimasta("Mesi")), CInt(Rimasta("Giorni"))})
 
         ' One running past the end of the 2017 service cuts it there and stretches it no further.
-        Assert.Empty(Messaggi(Sub() Principale.InserisciServizioDetratto("T10B", #6/20/2018#, #7/10/2018#)))
+        Assert.Empty(Messaggi(Sub() Principale.InserisciServizioDetratto("TDIB", #6/20/2018#, #7/10/2018#)))
         Assert.Equal(#6/20/2018#, C_Servizi_Prestati.TabDateServiziNetti.Compute("MAX(DataFine)", "DataFine < #9/1/2018#"))
     End Sub
 

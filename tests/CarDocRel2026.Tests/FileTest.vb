@@ -48,7 +48,7 @@ Public Class FileTest
     <Fact>
     Public Sub NuovoSalvatoERiletto()
         AvviaDati()
-        Assert.True(Nuovo("T8A0001", "D'Amico", "Anna Maria"))
+        Assert.True(Nuovo("TFA0001", "D'Amico", "Anna Maria"))
         ' A title date before the save: it goes with the new employee under his code.
         Assert.Empty(Messaggi(Sub() Principale.SalvaDateTitoloStudio(C_Anagrafe.CodiceDipende, #7/15/1998#, Date.MaxValue)))
         Assert.True(Salva())
@@ -62,8 +62,8 @@ Public Class FileTest
 
         Riavvia()
         Assert.Null(DsArchivi.Anagrafe.FindByCodiceLavoratore(CodiceDipendePredefinito))
-        Assert.True(Principale.LeggeDipende("t8a0001"))
-        Assert.Equal({"T8A0001", "D'Amico", "Anna Maria"}, {C_Anagrafe.CodiceDipende, C_Anagrafe.Cognome, C_Anagrafe.Nome})
+        Assert.True(Principale.LeggeDipende("tfa0001"))
+        Assert.Equal({"TFA0001", "D'Amico", "Anna Maria"}, {C_Anagrafe.CodiceDipende, C_Anagrafe.Cognome, C_Anagrafe.Nome})
         Assert.Equal(22, C_Anagrafe.CodiceMansioneRicostruzione)
         Assert.Equal({#3/15/1970#, #9/1/2016#, #9/1/2017#}, {C_Anagrafe.DataNascita, C_Anagrafe.DataImmissioneGiuridica, C_Anagrafe.DataImmissioneEconomica})
         Assert.Equal(#7/15/1998#, C_Anagrafe.DataInizioPossessoTitoloElementare)
@@ -80,39 +80,39 @@ Public Class FileTest
     <Fact>
     Public Sub NuovoDopoLAvvioRestaInArchivio()
         AvviaDati()
-        For Each Codice In {"T8D0001", "T8D0002"}
+        For Each Codice In {"TFD0001", "TFD0002"}
             Assert.True(Nuovo(Codice, "Gallo", "Rita"))
             Assert.True(Salva())
         Next
         CodiceDipendeSalvatoInUscita = ""
         GetType(MdiInizio).Assembly.GetType("CarDocRel_2026.VbAvvioCarriera").GetMethod("CaricaDipendeIniziale", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).Invoke(Nothing, Nothing)
-        Assert.True(Nuovo("T8D0003", "Rosa", "Ida"))
+        Assert.True(Nuovo("TFD0003", "Rosa", "Ida"))
         Assert.True(Salva())
-        Assert.True(Nuovo("T8D0004", "Neri", "Eva"))
+        Assert.True(Nuovo("TFD0004", "Neri", "Eva"))
         Riavvia()
-        Assert.NotNull(DsArchivi.Anagrafe.FindByCodiceLavoratore("T8D0003"))
-        Assert.True(Principale.LeggeDipende("T8D0003"))
+        Assert.NotNull(DsArchivi.Anagrafe.FindByCodiceLavoratore("TFD0003"))
+        Assert.True(Principale.LeggeDipende("TFD0003"))
         Assert.Equal("Rosa", C_Anagrafe.Cognome)
     End Sub
 
     <Fact>
     Public Sub SalvaConNomeCopiaIlDipendente()
         AvviaDati()
-        Assert.True(Nuovo("T8B0001", "Verdi", "Carla"))
+        Assert.True(Nuovo("TFB0001", "Verdi", "Carla"))
         Assert.True(Salva())
         ' His elementary title date (DateCarriera 201) goes with him to the copy.
         Dim Titolo As DataRow = DsArchivi.DateCarriera.NewRow()
-        Titolo("CodiceLavoratore") = "T8B0001"
+        Titolo("CodiceLavoratore") = "TFB0001"
         Titolo("CodiceMotivazione") = 201
         Titolo("DataCorrente") = #7/10/2005#
         DsArchivi.DateCarriera.Rows.Add(Titolo)
         DaDateCarriera.Update(DsArchivi, "DateCarriera")
 
-        Assert.True(Principale.SalvaDipendeConNome("t8b0002"))
-        Salvati.Add("T8B0002")
-        Assert.Equal("T8B0002", C_Anagrafe.CodiceDipende)
+        Assert.True(Principale.SalvaDipendeConNome("tfb0002"))
+        Salvati.Add("TFB0002")
+        Assert.Equal("TFB0002", C_Anagrafe.CodiceDipende)
         Riavvia()
-        For Each Codice In {"T8B0001", "T8B0002"}
+        For Each Codice In {"TFB0001", "TFB0002"}
             Assert.True(Principale.LeggeDipende(Codice))
             Assert.Equal("Verdi", C_Anagrafe.Cognome)
             Assert.Equal(#7/10/2005#, C_Anagrafe.DataInizioPossessoTitoloElementare)
@@ -122,23 +122,23 @@ Public Class FileTest
     <Fact>
     Public Sub RifiutiDelMenuFile()
         AvviaDati()
-        Assert.True(Nuovo("T8C0001", "Neri", "Ugo"))
+        Assert.True(Nuovo("TFC0001", "Neri", "Ugo"))
         Assert.True(Salva())
 
         ' Nuovo: a code already in the archive is refused by the form.
-        Assert.Contains("già in archivio", Assert.Single(Messaggi(Sub() Assert.False(Nuovo("T8C0001", "Gialli", "Eva")))))
+        Assert.Contains("già in archivio", Assert.Single(Messaggi(Sub() Assert.False(Nuovo("TFC0001", "Gialli", "Eva")))))
         ' Nuovo again: the new employee left unsaved is offered as backup data, here deleted.
-        Assert.Contains("Backup", Assert.Single(Messaggi(Sub() Assert.True(Nuovo("T8C0002", "", "Eva")), DialogResult.Yes)))
+        Assert.Contains("Backup", Assert.Single(Messaggi(Sub() Assert.True(Nuovo("TFC0002", "", "Eva")), DialogResult.Yes)))
         ' Salva: an empty surname is refused and nothing is saved.
         Assert.Contains("Manca il Cognome", Assert.Single(Messaggi(Sub() Assert.False(Salva()))))
-        Assert.Null(DsArchivi.Anagrafe.FindByCodiceLavoratore("T8C0002"))
+        Assert.Null(DsArchivi.Anagrafe.FindByCodiceLavoratore("TFC0002"))
         ' Leggi: an unknown code is refused; the current employee stays.
-        Assert.True(Principale.LeggeDipende("T8C0001"))
-        Assert.Contains("non è in archivio", Assert.Single(Messaggi(Sub() Assert.False(Principale.LeggeDipende("T8C0009")))))
-        Assert.Equal("T8C0001", C_Anagrafe.CodiceDipende)
+        Assert.True(Principale.LeggeDipende("TFC0001"))
+        Assert.Contains("non è in archivio", Assert.Single(Messaggi(Sub() Assert.False(Principale.LeggeDipende("TFC0009")))))
+        Assert.Equal("TFC0001", C_Anagrafe.CodiceDipende)
         ' Salva con nome: a code not of 7 characters, or one already used, is refused.
-        Assert.Contains("errato", Assert.Single(Messaggi(Sub() Assert.False(Principale.SalvaDipendeConNome("T8C01")))))
-        Assert.Contains("presente", Assert.Single(Messaggi(Sub() Assert.False(Principale.SalvaDipendeConNome("T8C0001")))))
-        Assert.Equal(1, DsArchivi.Anagrafe.Select("CodiceLavoratore like 'T8C*'").Length)
+        Assert.Contains("errato", Assert.Single(Messaggi(Sub() Assert.False(Principale.SalvaDipendeConNome("TFC01")))))
+        Assert.Contains("presente", Assert.Single(Messaggi(Sub() Assert.False(Principale.SalvaDipendeConNome("TFC0001")))))
+        Assert.Equal(1, DsArchivi.Anagrafe.Select("CodiceLavoratore like 'TFC*'").Length)
     End Sub
 End Class

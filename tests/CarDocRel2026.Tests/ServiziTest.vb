@@ -29,7 +29,7 @@ Public Class ServiziTest
 
     <Fact>
     Public Sub DateErrateRifiutate()
-        CaricaDipendente("T9B")
+        CaricaDipendente("TSB")
         Using Frm As New FrmServiziPrestati
             Frm.Show()
             Frm.NuovoServizio()
@@ -47,8 +47,8 @@ Public Class ServiziTest
             Assert.Contains("incompleti", Assert.Single(Messaggi(Sub() Assert.False(Frm.SalvaServizi()))))
             Messaggi(Sub() Frm.Close(), DialogResult.No)
         End Using
-        Assert.Empty(DsArchivi.ServiziPreruolo.Select("CodiceLavoratore = 'T9B'"))
-        CancellaDipende("T9B")
+        Assert.Empty(DsArchivi.ServiziPreruolo.Select("CodiceLavoratore = 'TSB'"))
+        CancellaDipende("TSB")
     End Sub
     ''' <summary>
     ''' As the user enters them: a service with Nuovo and its dates, then July-December 2021 with
@@ -59,10 +59,10 @@ Public Class ServiziTest
     ''' </summary>
     <Fact>
     Public Sub ServiziInseritiCalcolatiESalvati()
-        CaricaDipendente("T9C", 28)
-        AggiungiServizio("T9C", 1, "SupTe", 28, #9/1/2019#, #6/30/2020#, 18)
+        CaricaDipendente("TSC", 28)
+        AggiungiServizio("TSC", 1, "SupTe", 28, #9/1/2019#, #6/30/2020#, 18)
         SalvaRigheDipendenti()
-        CaricaDipendente("T9A", 28)
+        CaricaDipendente("TSA", 28)
         Using Frm As New FrmServiziPrestati
             Frm.Show()
             Frm.NuovoServizio()
@@ -88,15 +88,15 @@ Public Class ServiziTest
             Frm.EliminaServizio()
         End Using
         Assert.Equal({"1 15/09/2020 30/06/2021 2020 9 16", "2 01/09/2021 31/12/2021 2021 4 0"}, Archivio())
-        CancellaDipende("T9A")
-        CancellaDipende("T9C")
+        CancellaDipende("TSA")
+        CancellaDipende("TSC")
     End Sub
 
     ''' <summary>The employee's services as ArcDip holds them, by start date.</summary>
     Private Shared Function Archivio() As String()
         Dim Tabella As New DataTable
         DaServiziPreRuolo.Fill(Tabella)
-        Return (From R In Tabella.Select("CodiceLavoratore = 'T9A'", "DataInizio")
+        Return (From R In Tabella.Select("CodiceLavoratore = 'TSA'", "DataInizio")
                 Select String.Join(" ", R("NumeroRiga"), CDate(R("DataInizio")).ToString("dd/MM/yyyy"), CDate(R("DataFine")).ToString("dd/MM/yyyy"),
                                    R("CodiceAnno"), R("Mesi"), R("Giorni"))).ToArray()
     End Function

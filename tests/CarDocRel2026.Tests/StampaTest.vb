@@ -115,23 +115,23 @@ Public Class StampaTest
         Dim Stampe As ToolStripMenuItem() = {Principale.MnuStampaServiziPreruoloForniti, Principale.MnuStampaServiziPreruoloRicalcolati,
             Principale.MnuStampaInterruzioni, Principale.MnuStampaDatiUtiliForniti, Principale.MnuStampaDatiUtiliCalcolati}
         Dim Pagine As New Dictionary(Of String, PreviewPageInfo())
-        CreaDipende("T12UNO", {#10/1/2016#, #6/30/2017#}, {#1/10/2017#, #2/20/2017#})
-        Pagine("T12UNO") = Stampe.Select(Function(Voce) Pagina(Voce)).ToArray
-        CreaDipende("T12TRE", {#9/15/2015#, #6/30/2016#, #10/1/2016#, #12/22/2016#, #12/1/2016#, #6/10/2017#, #9/12/2017#, #6/30/2018#},
+        CreaDipende("TSTUNO", {#10/1/2016#, #6/30/2017#}, {#1/10/2017#, #2/20/2017#})
+        Pagine("TSTUNO") = Stampe.Select(Function(Voce) Pagina(Voce)).ToArray
+        CreaDipende("TSTTRE", {#9/15/2015#, #6/30/2016#, #10/1/2016#, #12/22/2016#, #12/1/2016#, #6/10/2017#, #9/12/2017#, #6/30/2018#},
                     {#1/10/2016#, #2/20/2016#, #2/1/2018#, #3/15/2018#})
-        Pagine("T12TRE") = Stampe.Select(Function(Voce) Pagina(Voce)).ToArray
+        Pagine("TSTTRE") = Stampe.Select(Function(Voce) Pagina(Voce)).ToArray
 
-        CancellaDipende("T12UNO")
-        CancellaDipende("T12TRE")
+        CancellaDipende("TSTUNO")
+        CancellaDipende("TSTTRE")
         Dim RigheInPiu As Integer() = Enumerable.Range(0, Stampe.Length).Select(
-            Function(I) Righe(Pagine("T12TRE")(I)).Count - Righe(Pagine("T12UNO")(I)).Count).ToArray
+            Function(I) Righe(Pagine("TSTTRE")(I)).Count - Righe(Pagine("TSTUNO")(I)).Count).ToArray
         ' Forniti: 4 services against 1; Ricalcolati: 5 periods (the overlap is one of its own)
         ' against 1; Interruzioni: 2 against 1; dati utili forniti and calcolati: 3 school years
         ' against 1.
         Assert.Equal({3, 4, 1, 2, 2}, RigheInPiu)
         For I As Integer = 0 To Stampe.Length - 1
             Dim Orizzontale As Boolean = Stampe(I).OwnerItem Is Principale.MnuStampaDatiUtiliPreruolo
-            Assert.Equal(Orizzontale, Pagine("T12TRE")(I).Image.Width > Pagine("T12TRE")(I).Image.Height)
+            Assert.Equal(Orizzontale, Pagine("TSTTRE")(I).Image.Width > Pagine("TSTTRE")(I).Image.Height)
         Next
     End Sub
 
@@ -141,7 +141,7 @@ Public Class StampaTest
     ''' </summary>
     <Fact>
     Public Sub TotaliMarginiEFoglioCampione()
-        CreaDipende("T12TOT", {#9/1/2012#, #6/30/2013#, #9/1/2013#, #6/30/2014#}, {})
+        CreaDipende("TSTTOT", {#9/1/2012#, #6/30/2013#, #9/1/2013#, #6/30/2014#}, {})
         Dim Totali As List(Of Integer) = Righe(Pagina(Principale.MnuStampaTotaliPreruolo))
         Assert.True(Totali.Count >= 6)
         ' The totals it prints: of the 600 valid days (two school years of 10 months), those of
@@ -159,6 +159,6 @@ Public Class StampaTest
         End Try
 
         Assert.True(Righe(Pagina(Principale.FoglioCampioneToolStripMenuItem)).Count > 20)
-        CancellaDipende("T12TOT")
+        CancellaDipende("TSTTOT")
     End Sub
 End Class

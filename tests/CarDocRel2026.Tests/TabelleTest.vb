@@ -24,14 +24,14 @@ Public Class TabelleTest
     Public Sub CalcoloServiziRiempieLeTabelle()
         AvviaDati()
         Dim Dipendente As DataRow = DsArchivi.Anagrafe.NewRow
-        Dipendente("CodiceLavoratore") = "T5TAB1"
+        Dipendente("CodiceLavoratore") = "TTAB01"
         DsArchivi.Anagrafe.Rows.Add(Dipendente)
         Try
-            AggiungeServizio("T5TAB1", 1, 2010, #9/15/2010#, #6/30/2011#, "IncAn")
-            AggiungeServizio("T5TAB1", 2, 2011, #10/1/2011#, #1/31/2012#, "SupTe")
-            AggiungeServizio("T5TAB1", 3, 2011, #2/1/2012#, #6/30/2012#, "SupFA")
+            AggiungeServizio("TTAB01", 1, 2010, #9/15/2010#, #6/30/2011#, "IncAn")
+            AggiungeServizio("TTAB01", 2, 2011, #10/1/2011#, #1/31/2012#, "SupTe")
+            AggiungeServizio("TTAB01", 3, 2011, #2/1/2012#, #6/30/2012#, "SupFA")
 
-            C_Servizi_Prestati.CodiceDipende = "T5TAB1"
+            C_Servizi_Prestati.CodiceDipende = "TTAB01"
             Assert.True(C_Servizi_Prestati.Calcola(1900))
 
             With C_Servizi_Prestati
@@ -47,7 +47,7 @@ Public Class TabelleTest
 
                 ' One useful-data row per year, with the days and flags that InserisciInDatiUtili
                 ' reads: only the annual appointment (IncAn) of 2010 counts for the steps.
-                Dim Utili() As DataRow = .TabDatiUtili_Calcolati.Select("CodiceDipende = 'T5TAB1'", "CodiceAnno")
+                Dim Utili() As DataRow = .TabDatiUtili_Calcolati.Select("CodiceDipende = 'TTAB01'", "CodiceAnno")
                 Assert.Equal(2, Utili.Length)
                 Assert.Equal({286, 270}, Utili.Select(Function(R) CInt(R("GiorniTotali"))).ToArray)
                 Assert.Equal({True, False}, Utili.Select(Function(R) CBool(R("Valido_Scatti"))).ToArray)
@@ -55,17 +55,17 @@ Public Class TabelleTest
 
                 ' Under 180 days a year is valid only with service from 1 February on, unbroken
                 ' to June: not for 1/9-31/1 (code 227), but for 7/1-31/3 and 1/4-30/6 (code 221).
-                AggiungeServizio("T5TAB1", 4, 2012, #9/1/2012#, #1/31/2013#, "IncAn")
-                AggiungeServizio("T5TAB1", 5, 2013, #1/7/2014#, #3/31/2014#, "SupTe")
-                AggiungeServizio("T5TAB1", 6, 2013, #4/1/2014#, #6/30/2014#, "SupTe")
+                AggiungeServizio("TTAB01", 4, 2012, #9/1/2012#, #1/31/2013#, "IncAn")
+                AggiungeServizio("TTAB01", 5, 2013, #1/7/2014#, #3/31/2014#, "SupTe")
+                AggiungeServizio("TTAB01", 6, 2013, #4/1/2014#, #6/30/2014#, "SupTe")
                 Assert.True(C_Servizi_Prestati.Calcola(1900))
-                Utili = .TabDatiUtili_Calcolati.Select("CodiceDipende = 'T5TAB1' AND CodiceAnno > 2011", "CodiceAnno")
+                Utili = .TabDatiUtili_Calcolati.Select("CodiceDipende = 'TTAB01' AND CodiceAnno > 2011", "CodiceAnno")
                 Assert.Equal({227, 221}, Utili.Select(Function(R) CInt(R("CodiceMotivazione"))).ToArray)
                 Assert.Equal({False, True}, Utili.Select(Function(R) CBool(R("AnnoValido_Calcolato"))).ToArray)
             End With
         Finally
             ' Deleting the employee takes his services with him (the relation cascades).
-            DsArchivi.Anagrafe.FindByCodiceLavoratore("T5TAB1").Delete()
+            DsArchivi.Anagrafe.FindByCodiceLavoratore("TTAB01").Delete()
         End Try
     End Sub
 End Class
