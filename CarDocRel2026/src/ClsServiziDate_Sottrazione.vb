@@ -122,23 +122,23 @@ Public Class ClsServiziDate_Sottrazione
             For Each recA As DataRow In TabellaRicalcolata.Rows
                 Dim DataInizio As Date = recA("DataInizio")
                 Dim DataFine As Date = recA("DataFine")
-                Dim cls5 As New ClsDati_PeriodiTra_DataIn_e_DataFin
-                cls5.DataIn(False) = DataInizio
-                cls5.DataFin(True) = DataFine
+                Dim Periodo As New ClsDati_PeriodiTra_DataIn_e_DataFin
+                Periodo.DataIn(False) = DataInizio
+                Periodo.DataFin(True) = DataFine
 
                 ' The year code is recomputed from the dates. A mismatch only raises a warning,
                 ' and the row is still updated.
-                If recA("CodiceAnno") <> cls5.CodiceAnnoCorrente Then
+                If recA("CodiceAnno") <> Periodo.CodiceAnnoCorrente Then
                     MsgBox("Errore nella sottrazione date " & recA("CodiceAnno").ToString, vbCritical, "Attenzione")
                 End If
 
                 ' Rows added by the split carry only dates and CodiceAnno. These derived columns
                 ' are filled here for every row.
-                recA("Annoscolastico") = cls5.AnnoCorrente
-                recA("Mesi") = cls5.Mesi
-                recA("Giorni") = cls5.Giorni
+                recA("Annoscolastico") = Periodo.AnnoCorrente
+                recA("Mesi") = Periodo.Mesi
+                recA("Giorni") = Periodo.Giorni
 
-                recA("GiorniTotali_TraLeDate") = cls5.GiorniComplessiviTraledate
+                recA("GiorniTotali_TraLeDate") = Periodo.GiorniComplessiviTraledate
             Next
 
             Return True

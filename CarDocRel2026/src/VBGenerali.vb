@@ -724,8 +724,8 @@ Trappola:
 
         Try
             Dat1 = CDate(DataCorrente)
-            Dim vuTes As String() = Split(DataCorrente, "/")
-            Anno1 = vuTes(2).ToString
+            Dim PartiData As String() = Split(DataCorrente, "/")
+            Anno1 = PartiData(2).ToString
             AnnoCor = CInt(Anno1)
             If AnnoCor < 1000 Then
                 ' manca l' anno
@@ -775,19 +775,19 @@ Trappola:
     ''' without two slashes, returns False.
     ''' </summary>
     Friend Function ControllaDataCor(ByVal TestoCor As String) As Boolean
-        Dim vuTes As String()
+        Dim PartiData As String()
 
         Try
 
             Dim Dat1 As Date
             Dat1 = CDate(TestoCor)
-            vuTes = TestoCor.Split("/"c)
-            If vuTes(0).Length = 0 Then
+            PartiData = TestoCor.Split("/"c)
+            If PartiData(0).Length = 0 Then
                 Return False
-            ElseIf vuTes(1).Length = 0 Then
+            ElseIf PartiData(1).Length = 0 Then
                 Return False
 
-            ElseIf vuTes(2).Length < 4 Then
+            ElseIf PartiData(2).Length < 4 Then
                 Return False
 
             End If

@@ -69,7 +69,7 @@ Module VbAvvioCarriera
     ''' </summary>
     Friend FileSettaggio As String = "PosArc.Dat"
     Friend FileLicenza As String = "CNProgLic.dat"
-    Friend CAV_CalcoloTasse_Dll As New ClsTabelleIRPEF
+    Friend TabelleIRPEF As New ClsTabelleIRPEF
     Friend FlagCalcolaCarriera As Integer = 0
     Friend FlagCalcolaStipendio As Integer = 0
     Friend AltriAnni As Integer = 0

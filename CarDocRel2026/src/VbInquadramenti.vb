@@ -42,7 +42,7 @@ Module VbInquadramenti
         Dim StipendioTot As Decimal
         Dim StipendioTot96 As Decimal
         Dim RifAdPersona As Integer
-        Dim aaa95 As Decimal
+        Dim ImpStipendioAttuale95 As Decimal
         Dim ImpDiffStipendio As Decimal
         Dim ImpDiffFunzione As Decimal
         Dim IncrementoClasse As Decimal
@@ -281,7 +281,7 @@ Module VbInquadramenti
                 HhClasse = 1200
         End Select
 
-        aaa95 = SpInquadra.ImpStipendi(AnnoClasseStipendio, CodMansione96, #12/31/1995#)
+        ImpStipendioAttuale95 = SpInquadra.ImpStipendi(AnnoClasseStipendio, CodMansione96, #12/31/1995#)
 
         Dim MMClasseCorrente As Integer
         Dim giorniEcoCorrente As Integer
@@ -298,7 +298,7 @@ Module VbInquadramenti
         ' This is the pay step from the current class year to the one reached after MesiMancGiur
         ' more months, at 1995 tariffs. IncreClasseInizio is deducted once for each scatto of
         ' difference between the two positions.
-        ImpDiffStipendio = SpInquadra.ImpStipendi(AnnoClasseStipendioSucc, CodMansione96, #12/31/1995#) - aaa95 -
+        ImpDiffStipendio = SpInquadra.ImpStipendi(AnnoClasseStipendioSucc, CodMansione96, #12/31/1995#) - ImpStipendioAttuale95 -
                            (AnniClasse - hhDataSucc) * IncreClasseInizio
         ImpDiffFunzione = SpInquadra.ImpFunzione(AnnoClasseStipendioSucc, MansioneFunzione95, #12/31/1995#) - SpInquadra.ImpFunzione(AnnoClasseStipendio, MansioneFunzione95, #12/31/1995#)
         IncrementoClasse = ImpDiffStipendio + ImpDiffFunzione
@@ -1176,39 +1176,39 @@ errore:
     End Sub
 
     Friend Function FDataRecuperoAnzianita(ByVal DataImGiuridica As Date, ByVal Mansione As Integer, ByVal GiorniGiuridici As Integer) As Date
-        Dim Aa11 As Integer
-        Dim Mm11 As Integer
-        Dim gg11 As Integer
-        Dim Stato11 As Integer
+        Dim Anni As Integer
+        Dim Mesi As Integer
+        Dim Giorni As Integer
+        Dim Stato As Integer
 
         ' Up to 1440 days the date is returned unchanged.
         If GiorniGiuridici <= 1440 Then
             Return DataImGiuridica
         End If
-        Dim Limite11 As Integer
-        Limite11 = 0
+        Dim MesiRecupero As Integer
+        MesiRecupero = 0
         Select Case Mansione
 
             Case 1, 2, 17, 18, 19, 20, 21 ' socc direttore
-                Limite11 = 240
+                MesiRecupero = 240
             Case 3, 4, 5, 6, 7
-                Limite11 = 216
+                MesiRecupero = 216
             Case 8
-                Limite11 = 192
+                MesiRecupero = 192
             Case 9  'Ausiliari
-                Limite11 = 288
+                MesiRecupero = 288
         End Select
-        If GiorniGiuridici > Limite11 * 30 Then
+        If GiorniGiuridici > MesiRecupero * 30 Then
             Return DataImGiuridica
         End If
 
-        Call DividiGiorni(Limite11 * 30 - GiorniGiuridici, Aa11, Mm11, gg11, Stato11) 'trova il nr. giorni economici
-        If gg11 > 15 Then Mm11 += 1 'calcola i mesi giuridici
-        Mm11 = Mm11 + Aa11 * 12
+        Call DividiGiorni(MesiRecupero * 30 - GiorniGiuridici, Anni, Mesi, Giorni, Stato) 'trova il nr. giorni economici
+        If Giorni > 15 Then Mesi += 1 'calcola i mesi giuridici
+        Mesi = Mesi + Anni * 12
 
         'AGGIUNGE I MESI GIURIDICI PER AVERE GLI ANNI
 
-        Return DateAdd(DateInterval.Month, Mm11, DataImGiuridica)
+        Return DateAdd(DateInterval.Month, Mesi, DataImGiuridica)
 
     End Function
 End Module
