@@ -1211,7 +1211,6 @@ Public Class ClsCarrieraCalcolo_2023
 
             MostraErrore(ex, "Salvataggio carriera", "")
         Catch ex As Exception
-            Dim Pur As String = ex.ToString
             MostraErrore(ex, "Salvataggio carriera", "")
         End Try
         Return False

@@ -624,8 +624,7 @@ Public Class ClsStampaCarriera
                                 ' none. Under an English culture 1234.5 prints as 1,234.50, 0 as
                                 ' 0 and -12.40 as -12.40. A null value fails the Decimal
                                 ' conversion and leaves the cell undrawn.
-                                Dim isZero As Boolean = ddd = 0
-                                If Not isZero Then
+                                If ddd <> 0 Then
                                     campoC.Testo = ddd.ToString("N2")
                                 Else
 
@@ -1690,8 +1689,7 @@ Public Class ClsStampaCarriera
                             Case 3 To 10
                                 Dim ddd As Decimal = rigaDati.Item(CampiDb(J))
 
-                                Dim isZero As Boolean = ddd = 0
-                                If Not isZero Then
+                                If ddd <> 0 Then
                                     campoC.Testo = ddd.ToString("N2")
                                 Else
                                     campoC.Testo = ddd.ToString("N0")

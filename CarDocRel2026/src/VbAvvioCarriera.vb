@@ -702,7 +702,7 @@ Label1:
 
         ' A saved code that is missing, blank, or equal to CodiceDipendePredefinito in any letter
         ' case goes to the placeholder branch.
-        If CodiceDipendeSalvatoInUscita > "" AndAlso CodiceDipendeSalvatoInUscita.ToString.ToUpper <> CodiceDipendePredefinito Then
+        If CodiceDipendeSalvatoInUscita > "" AndAlso CodiceDipendeSalvatoInUscita.ToUpper <> CodiceDipendePredefinito Then
             LeggeBdsDipende(CodiceDipendeSalvatoInUscita)
         Else
             Dim Posizione As Integer = BdsAnagrafe.Find("CodiceLavoratore", CodiceDipendePredefinito)

@@ -588,13 +588,13 @@ Module VbStampaFunzioni
         ' Width split into tens with integer division. Example: 709 \ 10 = 70 parts, and 709 /
         ' 70 is about 10.13 units per part. The divisor 10 is a constant, so this step cannot
         ' divide by zero.
-        Dim MultipliX As Single = CType(CType(aPosiXin, Integer) / CType(NumeroSuddivisioniGrigia, Integer), Single)
-        Dim MultipliY As Single = CType(CType(aPosiXFin, Integer) / CType(NumeroSuddivisioniGrigia, Integer), Single)
+        Dim MultipliX As Single = CType(aPosiXin / NumeroSuddivisioniGrigia, Single)
+        Dim MultipliY As Single = CType(aPosiXFin / NumeroSuddivisioniGrigia, Single)
         Dim VetoreTabulatori(NumeroSuddivisioniGrigia) As TipoTabulatore
         Dim StepTabulatori As Integer = 10
         Dim j As Integer
         For j = 0 To NumeroSuddivisioniGrigia - 1
-            VetoreTabulatori(j).mill = CType(j * StepTabulatori, Integer)
+            VetoreTabulatori(j).mill = j * StepTabulatori
         Next
         ''''''''''''''''''''''' FINE SCHEMA STAMPA 
         Dim NumeroRiga As Integer = 1
@@ -880,8 +880,8 @@ Module VbStampaFunzioni
             Next
             'FINE INIZIALIZZAZIONI
             Dim NumeroSuddivisioniGrigia As Integer = aPosiXin \ 10
-            Dim MultipliX As Single = CType(CType(aPosiXin, Integer) / CType(NumeroSuddivisioniGrigia, Integer), Single)
-            Dim MultipliY As Single = CType(CType(aPosiXFin, Integer) / CType(NumeroSuddivisioniGrigia, Integer), Single)
+            Dim MultipliX As Single = CType(aPosiXin / NumeroSuddivisioniGrigia, Single)
+            Dim MultipliY As Single = CType(aPosiXFin / NumeroSuddivisioniGrigia, Single)
             ''''''''''''''''''''''' FINE SCHEMA STAMPA 
             Dim NumeroRiga As Integer = 1
             Dim x1 As Integer = MargineXsinistro
@@ -1152,13 +1152,13 @@ Module VbStampaFunzioni
             '
             'FINE INIZIALIZZAZIONI
             Dim NumeroSuddivisioniGrigia As Integer = aPosiXin \ 10
-            Dim MultipliX As Single = CType(CType(aPosiXin, Integer) / CType(NumeroSuddivisioniGrigia, Integer), Single)
-            Dim MultipliY As Single = CType(CType(aPosiXFin, Integer) / CType(NumeroSuddivisioniGrigia, Integer), Single)
+            Dim MultipliX As Single = CType(aPosiXin / NumeroSuddivisioniGrigia, Single)
+            Dim MultipliY As Single = CType(aPosiXFin / NumeroSuddivisioniGrigia, Single)
             Dim VetoreTabulatori(NumeroSuddivisioniGrigia) As TipoTabulatore
             Dim StepTabulatori As Integer = 10
             Dim j As Integer
             For j = 0 To NumeroSuddivisioniGrigia - 1
-                VetoreTabulatori(j).mill = CType(j * StepTabulatori, Integer)
+                VetoreTabulatori(j).mill = j * StepTabulatori
             Next
             ''''''''''''''''''''''' FINE SCHEMA STAMPA 
             Dim NumeroRiga As Integer = 1
@@ -1610,12 +1610,12 @@ Module VbStampaFunzioni
         '=================================================================================================================================
         '                                  Creazione Rettangoli di Stampa 
         Dim NumeroSuddivisioniGrigia As Integer = aPosiXin \ 10
-        Dim MultipliX As Single = CType(CType(aPosiXin, Integer) / CType(NumeroSuddivisioniGrigia, Integer), Single)
-        Dim MultipliY As Single = CType(CType(aPosiXFin, Integer) / CType(NumeroSuddivisioniGrigia, Integer), Single)
+        Dim MultipliX As Single = CType(aPosiXin / NumeroSuddivisioniGrigia, Single)
+        Dim MultipliY As Single = CType(aPosiXFin / NumeroSuddivisioniGrigia, Single)
         Dim VetoreTabulatori(NumeroSuddivisioniGrigia) As TipoTabulatore
         Dim StepTabulatori As Integer = 10
         For j As Integer = 0 To NumeroSuddivisioniGrigia - 1
-            VetoreTabulatori(j).mill = CType(j * StepTabulatori, Integer)
+            VetoreTabulatori(j).mill = j * StepTabulatori
         Next
         ''''''''''''''''''''''' FINE SCHEMA STAMPA 
         e.Graphics.DrawRectangle(Pens.Black, aRectangle)
