@@ -428,7 +428,7 @@ Public Class ClsCarriera_Base
         '-----------------------
         Dim DataAumentoClasse As Date = C_Inquadramento.DataRecuperoAnzianita
         Dim GiorniTot As Integer = 0
-        Dim DataAbsAumAnni As Date = #1/1/1900#
+        Dim DataAbsAumAnni As Date = DataErrata
         Dim giorniAumMancantiCustom As Integer
         Dim FlagPrimoPassaggio As Boolean
         '-------------------
@@ -440,7 +440,7 @@ Public Class ClsCarriera_Base
         ' A recovery date up to the end of 1995 counts as no pending recovery. The sentinel
         ' 1/1/1900 marks that state.
         If DataAumentoClasse <= #12/31/1995# Then
-            DataAumentoClasse = #1/1/1900#
+            DataAumentoClasse = DataErrata
         Else
             ' occorre verificare se l'aumento maturato nel 96 già ha la data di prossima classe
             If DataProssima < DataAumentoClasse Then
@@ -449,7 +449,7 @@ Public Class ClsCarriera_Base
                 GiorniTotali += AnniMaturatiEco * 360 + MesiMaturati * 30 + GiorniMAturati
                 CodAumento = 137
                 DataCalcolo = DataProssima
-                DataProssima = #1/1/1900#
+                DataProssima = DataErrata
             ElseIf DataProssima < DataAumentoClasse Then
                 ' aggiorno i giorni
                 CalcDiffDate(DataCalcolo, DataProssima, AnniMaturatiEco, MesiMaturati, GiorniMAturati, 0)
@@ -457,16 +457,16 @@ Public Class ClsCarriera_Base
                 Giornieconomici = 0
                 CodAumento = 107
                 DataCalcolo = DataProssima
-                DataAumentoClasse = #1/1/1900#
-                DataProssima = #1/1/1900#
+                DataAumentoClasse = DataErrata
+                DataProssima = DataErrata
             Else
                 CalcDiffDate(DataCalcolo, DataAumentoClasse, AnniMaturatiEco, MesiMaturati, GiorniMAturati, 0)
                 GiorniTotali += AnniMaturatiEco * 360 + MesiMaturati * 30 + GiorniMAturati
                 Giornieconomici = 0
                 DataCalcolo = DataAumentoClasse
                 CodAumento = 107
-                DataAumentoClasse = #1/1/1900#
-                DataProssima = #1/1/1900#
+                DataAumentoClasse = DataErrata
+                DataProssima = DataErrata
             End If
             FlagPrimoPassaggio = False
         End If
@@ -519,7 +519,7 @@ Public Class ClsCarriera_Base
                                             GiorniMAturati, DifferenzaGiorni)
                 SalvaCarriera(TabellaDati, -1, DataAumentoClasse, CodiceMansione, AnnoClasse, NomeClasse, AnniMaturatiTot, MesiMaturatiTot, GiorniMaturatiTot, AnniEconomici, MesiEconomici, Orario, CodiceAumento, Adpersonam, CodAumento, 0)
                 FlagPrimoPassaggio = True
-                DataAumentoClasse = #1/1/1900#
+                DataAumentoClasse = DataErrata
                 CodAumento = 137
             End If
             DataProssima = DateAdd("m", AnniMaturati, DataCalcolo)

@@ -110,8 +110,8 @@ Module VbGestioneArchivi
             If C_Anagrafe.CodiceComuneRes > "" Then NuovaRiga("Codicecomuneres") = C_Anagrafe.CodiceComuneRes
             ' 1 Jan 1900 marks an unset date; empty strings and a zero code are also skipped,
             ' keeping the row's value.
-            If C_Anagrafe.DataImmissioneGiuridica <> #1/1/1900# Then NuovaRiga("DataImmissioneGiuridica") = C_Anagrafe.DataImmissioneGiuridica
-            If C_Anagrafe.DataImmissioneEconomica <> #1/1/1900# Then NuovaRiga("DataImmissioneEconomica") = C_Anagrafe.DataImmissioneEconomica
+            If C_Anagrafe.DataImmissioneGiuridica <> C_Anagrafe.DataErrata Then NuovaRiga("DataImmissioneGiuridica") = C_Anagrafe.DataImmissioneGiuridica
+            If C_Anagrafe.DataImmissioneEconomica <> C_Anagrafe.DataErrata Then NuovaRiga("DataImmissioneEconomica") = C_Anagrafe.DataImmissioneEconomica
             If C_Anagrafe.CodiceMansioneRicostruzione > 0 Then NuovaRiga("CodiceMansioneImmissione") = C_Anagrafe.CodiceMansioneRicostruzione
         Catch ex As Exception
             VBGenerali.MostraErrore(ex, "Salvataggio ", "")
