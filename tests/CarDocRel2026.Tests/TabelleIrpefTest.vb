@@ -8,7 +8,7 @@ Public Class TabelleIrpefTest
         Dim Date0 = VBGenerali.DsArchiviIrpef.Tables("TabDateIrpef")
         Assert.True(Date0.Rows.Count > 0)
         Dim DataInizio As Date = Date0.Rows(0)("DataInizio")
-        Dim Scaglioni = VBGenerali.DsArchiviIrpef.Tables("TabAliquoteIrpef").Select("DataInizio = #" & DataInizio.ToString("MM/dd/yyyy") & "#")
+        Dim Scaglioni = VBGenerali.DsArchiviIrpef.Tables("TabAliquoteIrpef").Select("DataInizio = #" & DataInizio.ToString("MM/dd/yyyy", Globalization.CultureInfo.InvariantCulture) & "#")
         Assert.True(Scaglioni.Length > 1)
     End Sub
 End Class
