@@ -76,12 +76,11 @@ Public Class ClsCarriera_Base
         Else
             CalcolaCarrieraPrima96(_TabellaCarriera, C_Inquadramento)
         End If
-        If Not CalcolaCarrieraDopo96(_TabellaCarriera,
+        Return CalcolaCarrieraDopo96(_TabellaCarriera,
                               DataCalcolo_Old,
                               DataProssimoCambio,
                               GiorniTotaliGiuridici_Old,
-                              EconomiciEcoClasse) Then Return False
-        Return True
+                              EconomiciEcoClasse)
     End Function
     ''' <summary>
     ''' Validates the date, the role and the pre-tenure years, and computes the initial grading. It

@@ -1612,11 +1612,6 @@ Module VbStampaFunzioni
         Dim NumeroSuddivisioniGrigia As Integer = aPosiXin \ 10
         Dim MultipliX As Single = CType(aPosiXin / NumeroSuddivisioniGrigia, Single)
         Dim MultipliY As Single = CType(aPosiXFin / NumeroSuddivisioniGrigia, Single)
-        Dim VetoreTabulatori(NumeroSuddivisioniGrigia) As TipoTabulatore
-        Dim StepTabulatori As Integer = 10
-        For j As Integer = 0 To NumeroSuddivisioniGrigia - 1
-            VetoreTabulatori(j).mill = j * StepTabulatori
-        Next
         ''''''''''''''''''''''' FINE SCHEMA STAMPA 
         e.Graphics.DrawRectangle(Pens.Black, aRectangle)
         'verticale a sx e dx 
