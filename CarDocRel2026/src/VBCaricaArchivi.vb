@@ -341,7 +341,7 @@ Module VBCaricaArchivi
 
 
         Try
-            Dim CodiceMotivazione() As Integer = {350, 351, 352, 353, 354, 356, 357, 358, 359, 360, 361, 362, 363}
+            Dim CodiceMotivazione() As Integer = {350, 351, 352, 353, 354, 355, 356, 357, 358, 359, 360, 361, 362, 363}
             Dim NomeMotivazione() As String = {"Assenza per malattia",
                         "Aspettativa famiglia ecc.",
                         "Aspettativa ricongiungimento coniuge",

@@ -610,7 +610,7 @@ F2:     If Risp > "" And (Len(Risp) > 6 Or Len(Risp) < 11) Then
             If RisC.Length = 0 Then
                 ' non c'è più nell'anagrafe, cancella le righe in ServiziPeruolo
                 ' legge le righe della tabella servizipreruolo
-                RisC2 = VbAvvioCarriera.DsArchivi.Tables("ServiziPreruolo").Select(Criterio2)
+                RisC2 = DsControllo.Tables("ServiziPreruolo").Select(Criterio2)
                 ' cancella le righe corrispondenti
                 For Each RiC2 As DataRow In RisC2
                     RiC2.Delete()
@@ -643,7 +643,7 @@ F2:     If Risp > "" And (Len(Risp) > 6 Or Len(Risp) < 11) Then
             If RisC.Length = 0 Then
                 ' non c'è più nell'anagrafe, cancella le righe in DatiUtili
                 ' legge le righe della tabella DatiUtili
-                RisC2 = VbAvvioCarriera.DsArchivi.Tables("DatiUtili").Select(Criterio2)
+                RisC2 = DsControllo.Tables("DatiUtili").Select(Criterio2)
                 ' cancella le righe corrispondenti
                 For Each RiC2 As DataRow In RisC2
                     RiC2.Delete()
@@ -651,7 +651,7 @@ F2:     If Risp > "" And (Len(Risp) > 6 Or Len(Risp) < 11) Then
                 ' effettua update
                 Try
                     VbAvvioCarriera.CnArcDip.Open()
-                    VbAvvioCarriera.DaServiziPreRuolo.Update(DsControllo, "DatiUtili")
+                    VbAvvioCarriera.DaDatiUtili.Update(DsControllo, "DatiUtili")
                     DsControllo.AcceptChanges()
                 Catch DBExcept As DBConcurrencyException
                     Dim MsgErr As String = "Concurrency violation" & vbCrLf

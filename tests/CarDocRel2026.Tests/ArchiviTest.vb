@@ -54,6 +54,28 @@ Public Class ArchiviTest
         Return Cartella
     End Function
 
+    ''' <summary>
+    ''' Services and dati utili left without their employee stop the load of the archives; the
+    ''' check that follows takes them out of the archive.
+    ''' </summary>
+    <Fact>
+    Public Sub CaricamentoTogliRigheSenzaDipendente()
+        AvviaDati()
+        Using Cn As New SqliteConnection("Data Source=" & DatabaseArcDip)
+            Cn.Open()
+            Using Cmd As New SqliteCommand("INSERT INTO ServiziPreruolo (CodiceLavoratore, Numero_Riga, CodiceTipoNomina, CodiceMansione, DataInizio, DataFine, CodiceTipoScuola) VALUES ('TARO001', 1, 'IncAn', 27, '2010-09-01 00:00:00', '2011-06-30 00:00:00', 'ScSta');" &
+                                           "INSERT INTO DatiUtiliPreruolo (CodiceLavoratore, CodiceAnno, CodiceMansione) VALUES ('TARO001', 2010, 27)", Cn)
+                Cmd.ExecuteNonQuery()
+            End Using
+        End Using
+        Messaggi(Sub() CaricaDsArchivi())
+        Assert.Equal(0L, ContaNellArchivio("ServiziPreruolo", "TARO"))
+        Assert.Equal(0L, ContaNellArchivio("DatiUtiliPreruolo", "TARO"))
+        ' The failed load leaves the row it read in memory and the constraints off.
+        DsArchivi.ServiziPreruolo.Rows.Remove(DsArchivi.ServiziPreruolo.Select("CodiceLavoratore = 'TARO001'").Single)
+        DsArchivi.EnforceConstraints = True
+    End Sub
+
     <Fact>
     Public Sub AzzeraArchiviCancellaDipendentiEServizi()
         AvviaDati()

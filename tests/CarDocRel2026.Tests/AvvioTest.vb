@@ -4,6 +4,8 @@ Public Class AvvioTest
         AvviaDati()
         Assert.True(DsArchivi.TabMansione.Rows.Count > 0)
         Assert.True(DsArchivi.AnniScolastici.Rows.Count > 0)
+        ' The leave reasons run from 350 to 363, one name each.
+        Assert.Equal("Altri casi", DsArchivi.TabMotivazione.Select("CodiceMotivazione = 363").Single()("NomeMotivazione"))
         ' Up to 1974 a school year runs 1/10 to 30/9, its last day included.
         Dim CodiceAnno As Integer
         Assert.True(TrovaAnnoPerData(#9/30/1972#, , , CodiceAnno))
