@@ -208,8 +208,9 @@ Module VbCalcoliTasse
                         If FigliF < 0 Then FigliF = 0
                     End If
                 End If
-                ValoreB = CDec(ValoreB + NumeroFigliMag3 * DeduzioniFamiliRow.Last().Item("Deduzioneperfiglio"))
-                ValoreB = CDec(ValoreB + NumiglioMin3 * DeduzioniFamiliRow.Last().Item("Deduzionefigliomenotreanni"))
+                ' FigliF children are deducted, those under three first.
+                ValoreB = CDec(ValoreB + Math.Max(FigliF - NumiglioMin3, 0) * DeduzioniFamiliRow.Last().Item("Deduzioneperfiglio"))
+                ValoreB = CDec(ValoreB + Math.Min(FigliF, NumiglioMin3) * DeduzioniFamiliRow.Last().Item("Deduzionefigliomenotreanni"))
                 ValoreC = CDec(DeduzioniFamiliRow.Last().Item("Deduzionealtrifamiliari") * NumeroAltloFamiliari)
 
                 ValoreD = ValoreA + ValoreB + ValoreC
@@ -605,7 +606,7 @@ Module VbCalcoliTasse
 
     End Function
 
-    Public Function PercMaxsuIrpef(ByVal Importo As Decimal, ByVal DataCalcolo As Date, ByVal PercMed As Single) As Single
+    Public Function PercMaxsuIrpef(ByVal Importo As Decimal, ByVal DataCalcolo As Date, ByRef PercMed As Single) As Single
 
         Dim dsIrpef As New DataSet
         Dim StrSelect As String = "SELECT * From IRPEF ORDER BY Datainizio,ImportoFinale"

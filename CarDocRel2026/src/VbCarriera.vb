@@ -952,19 +952,19 @@ L0:
         ' case covers 2004 only.
         Select Case DataCorrente
             Case Is <= DateSerial(2003, 12, 31)
-
-                IrpefLordo = CalcoloIrpef(ImponibileTot - DeduzioniMensili * 12, AliquotaMedia, DataCorrente)
+                FaseStipendio = ImponibileTot - DeduzioniMensili * 12
+                IrpefLordo = CalcoloIrpef(FaseStipendio, AliquotaMedia, DataCorrente)
 
             Case DateSerial(2003, 12, 31) To DateSerial(2004, 12, 31)
                 FaseStipendio = StipendioAnnuo - DeduzioneBase - RitenuteAnnue
 
                 IrpefLordo = CalcoloIrpef(FaseStipendio, AliquotaMarginale, DataCorrente)
-                AliquotaMedia = AdPp * 100 / FaseStipendio
+                AliquotaMedia = IrpefLordo * 100 / FaseStipendio
 
             Case DateSerial(2005, 1, 1) To DateSerial(2006, 12, 31)
                 FaseStipendio = StipendioAnnuo - DeduzioneBase - DeduzioneFamiliare - RitenuteAnnue
                 IrpefLordo = CalcoloIrpef(FaseStipendio, AliquotaMarginale, DataCorrente)
-                AliquotaMedia = AdPp * 100 / FaseStipendio
+                AliquotaMedia = IrpefLordo * 100 / FaseStipendio
             Case Is >= DateSerial(2007, 1, 1)
                 FaseStipendio = StipendioAnnuo - RitenuteAnnue
                 IrpefLordo = CalcoloIrpef(FaseStipendio, AliquotaMedia, DataCorrente)
@@ -995,9 +995,11 @@ L0:
             ImpTredicesima = 0
         End If
 
-        ' Detrazioni are subtracted as annual amounts, except in 2005 and 2006.
+        ' Detrazioni are subtracted as annual amounts, except in 2005 and 2006, which have none.
         If DataCorrente < DateSerial(2005, 1, 1) Or DataCorrente > DateSerial(2006, 12, 31) Then
             AdPp = IrpefLordo - (DetConiuge + DetFigli + DetLavDip + DetAltriFamiliari) * 12
+        Else
+            AdPp = IrpefLordo
         End If
 
         AdPp = AdPp + DeltaIrpefAdPersonam * 12

@@ -200,6 +200,18 @@ Public Class CalcoliTest
         Assert.Equal(2031.87D, Math.Round(CDec(Mese("StipendioNetto")), 2))
         Assert.Equal(2871.75D.ToString("N2"), Resoconti.EtiTotaleImpStipendio.Text)
         Assert.Equal(2031.87D.ToString("N2"), Resoconti.EtiSipendioNetto.Text)
+
+        ' October 2005 reads the row of 1/9/2005 (2002 table, 17400 a year): 2050 gross. That year
+        ' has no detrazioni, so the IRPEF withheld is the whole gross tax, 394.70 of 13 payments.
+        CreaDipende("TCASTI2", 27, 2000, 8, DataTitolo:=#7/1/1999#)
+        C_Anagrafe.AnnoCalcoloStipendio = 2005
+        C_Anagrafe.MeseCalcoloStipendio = 10
+        Esegui(Function(M) M.EseguiCalcolaStipendi("SchedaStipendio"), "SchedaStipendio")
+        Mese = DsCalcoliRuolo.StipendioMese.Rows(0)
+        Assert.Equal(2050D, CDec(Mese("TotaleImpStipendio")))
+        Assert.Equal(CDec(Mese("IrpefLordo")), CDec(Mese("Irpef")))
+        Assert.Equal(394.7D, Math.Round(CDec(Mese("Irpef")), 2))
+        Assert.Equal(1427.92D, Math.Round(CDec(Mese("StipendioNetto")), 2))
     End Sub
 
     <Fact>
