@@ -315,7 +315,7 @@ Public Class ClsTabelleIRPEF
         Importi = New Decimal() {0, 3000, 8000, 15000, 55000, 0, 15000, 28000, 50000}
         ImportiFinali = New Decimal() {3000, 8000, 15000, 55000, 10000000, 15000, 28000, 50000, 10000000}
         Detrazione = New Decimal() {0, 1840, 1338, 1338, 0, 1880, 1190, 1910, 0}
-        DetrazioneMin = New Decimal() {690, 690, 0, 1725, 1255, 1255, 0, 713, 700, 700, 0}
+        DetrazioneMin = New Decimal() {690, 690, 0, 0, 0, 690, 0, 0, 0}
 
         For Each DataI As Date In TabelleDateInizio
             Dim DRigaDask As DataRow = TabDateDetrazioniLavoroDipendente.NewRow
@@ -323,8 +323,6 @@ Public Class ClsTabelleIRPEF
             TabDateDetrazioniLavoroDipendente.Rows.Add(DRigaDask)
         Next
 
-        ' Only the first Importi.Count entries (9) of each array are read. Entries beyond that
-        ' position are never loaded.
         For N As Integer = 0 To Importi.Count - 1
             Dim DRiga As DataRow = TabDetrazioniLavoroDipendente.NewRow
             DRiga.Item("DataInizio") = TabelleDateIniziali(N)
