@@ -450,9 +450,9 @@ Public Class ClsAnagrafe
     Friend ReadOnly Property DataInizioPossessoTitolo() As Date
         '>Data inizio incarico Superiore
         Get
-            ' Code 0 selects the elementary date and every other code selects the superiore one.
-            ' This is broader than the 25/26 test used when searching the archive.
-            If _CodiceMansioneRicostruzione = 0 Then
+            ' Codes 25 and 26 select the elementary date and every other code the superiore one,
+            ' as when searching the archive.
+            If _CodiceMansioneRicostruzione = 25 Or _CodiceMansioneRicostruzione = 26 Then
                 Return _DataInizioPossessoTitoloElementare
             Else
                 Return _DataInizioPossessoTitoloSuperiore
@@ -528,7 +528,7 @@ Public Class ClsAnagrafe
 
     Private Function TrovaDataInizioPossessoTitolo(ByRef DataTrovata As Date, ByVal CodiceDipende As String, ByVal _CodiceMansione As Integer) _
     As Boolean
-        ' Any mansione other than 25 or 26 is searched under the elementary code.
+        ' Any mansione other than 25 or 26 is searched under the superiore code.
         Dim CodiceMotivazione As Integer = 202
         Dim DatiDaTrovare() As DataRow
         Try

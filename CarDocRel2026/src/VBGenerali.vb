@@ -425,7 +425,7 @@ Trappola:
         End Try
     End Sub
 
-    Friend Function CambiaLireEuro(ByVal Importo As Decimal, ByVal Data As Date) As Boolean
+    Friend Function CambiaLireEuro(ByRef Importo As Decimal, ByVal Data As Date) As Boolean
         Dim App1 As Date
 
         'se i calcoli sono in euro:

@@ -871,6 +871,7 @@ End Function
 
 					DaServiziRuolo.Update(DsArchivi, "ServiziRuolo")
 					DaServiziPreRuolo.Update(DsArchivi, "ServiziPreRuolo")
+					DaDatiPeriodiPensione.Update(DsArchivi, "DatiPeriodiPensione")
 					DaCompensiMensiliTotali.Update(DsArchivi, "CompensiMensiliTotali")
 				Catch ex As Exception
 					MostraErrore(ex, "Errore in salvataggio")
@@ -1317,7 +1318,6 @@ End Function
 		Dim stringaFiltro As String
 
 		If CodiceDaSalvare = "NESSUNO" Then
-			CancellaDipende("NESSUNO")
 			DsArchivi.AcceptChanges()
 
 		Else
@@ -1375,6 +1375,7 @@ End Function
 
 				DaServiziRuolo.Update(DsArchivi, "ServiziRuolo")
 				DaServiziPreRuolo.Update(DsArchivi, "ServiziPreRuolo")
+				DaDatiPeriodiPensione.Update(DsArchivi, "DatiPeriodiPensione")
 				DaCompensiMensiliTotali.Update(DsArchivi, "CompensiMensiliTotali")
 			Catch ex As Exception
 				MostraErrore(ex, "Errore in salvataggio")
