@@ -63,8 +63,11 @@ Public Class ArchiviTest
         AvviaDati()
         Using Cn As New SqliteConnection("Data Source=" & DatabaseArcDip)
             Cn.Open()
-            Using Cmd As New SqliteCommand("INSERT INTO ServiziPreruolo (CodiceLavoratore, Numero_Riga, CodiceTipoNomina, CodiceMansione, DataInizio, DataFine, CodiceTipoScuola) VALUES ('TARO001', 1, 'IncAn', 27, '2010-09-01 00:00:00', '2011-06-30 00:00:00', 'ScSta');" &
-                                           "INSERT INTO DatiUtiliPreruolo (CodiceLavoratore, CodiceAnno, CodiceMansione) VALUES ('TARO001', 2010, 27)", Cn)
+            Using Cmd As New SqliteCommand("INSERT INTO ServiziPreruolo (CodiceLavoratore, Numero_Riga, CodiceTipoNomina, CodiceMansione, DataInizio, DataFine, CodiceTipoScuola) VALUES (?, ?, ?, ?, ?, ?, ?);" &
+                                           "INSERT INTO DatiUtiliPreruolo (CodiceLavoratore, CodiceAnno, CodiceMansione) VALUES (?, ?, ?)", Cn)
+                For Each Valore As Object In {"TARO001", 1, "IncAn", 27, "2010-09-01 00:00:00", "2011-06-30 00:00:00", "ScSta", "TARO001", 2010, 27}
+                    Cmd.Parameters.Add(New SqliteParameter With {.Value = Valore})
+                Next
                 Cmd.ExecuteNonQuery()
             End Using
         End Using
